@@ -1,0 +1,3 @@
+Public Structure Str_Image_Database
+    Public Dummy As Integer
+End Structure

@@ -1,0 +1,2 @@
+Public Module Clas_Font
+End Module

@@ -1,0 +1,143 @@
+Imports System.Runtime.InteropServices
+
+''' <summary>Nomes dos bancos de dados (schemas) que o sistema integra.</summary>
+Public Class Str_Integracao
+    Public BD_LinkCenter As String = "linkcenter"
+    Public BD_Almox As String = "almox"
+    Public BD_Dominio As String = "selteza"
+    Public BD_ArquivamentoEletronico As String = "arquivamento_eletronico"
+    Public BD_Cep_Nss As String = "nss_cep"
+    Public BD_Cbo_Nss As String = "nss_cbo"
+    Public BD_Cnae_Nss As String = "nss_cnae"
+    Public BD_Dda_Nss As String = "nss_dda"
+    Public BD_Mcpse_Nss As String = "nss_mcpse"
+    Public BD_Medicao As String = "medicao"
+    Public BD_Bdgd As String = "bdgd"
+
+    ''' <summary>O banco da empresa escolhida (Tables_Prefix & "_" & empresa).</summary>
+    Public ReadOnly Property BD_Falcon As String
+        Get
+            Return Clas_MySQL.MySql_Schema_Name
+        End Get
+    End Property
+End Class
+
+''' <summary>O usuário logado.</summary>
+Public Class Str_Usuario
+    Public Id As Integer
+    Public Login As String = ""
+    Public Nome As String = ""
+    ''' <summary>Parte do nome das tabelas temporárias do usuário (tmp_[Identify]_os).</summary>
+    Public Identify As String = ""
+    ''' <summary>"administrador" ou "usuario".</summary>
+    Public Acess_Type As String = ""
+    Public Perfil_Menu As Integer
+End Class
+
+Public Module Clas_Main
+
+    Public Const Default_MessageBox_System As String = "Falcon"
+
+    ''' <summary>Nome do sistema, chave do registro (HKCU\Software\CalvaBex\[System_Name]\).</summary>
+    Public System_Name As String = "Falcon_Sys"
+
+    ''' <summary>Prefixo dos bancos das empresas: [Tables_Prefix]_[empresa].</summary>
+    Public Tables_Prefix As String = "falcon"
+
+    Public Name_Company As String = ""
+    Public Integracao As New Str_Integracao
+    Public Usuario As New Str_Usuario
+
+    Public ReadOnly Property BD_Falcon As String
+        Get
+            Return Integracao.BD_Falcon
+        End Get
+    End Property
+
+    Private Const Crypt_Key As String = "CalvaBex#Falcon"
+
+    ''' <summary>
+    ''' Cifra simétrica: a mesma chamada cifra e decifra (Crypt(Crypt(x)) = x). Cada caractere
+    ''' visível (! a ~) é espelhado dentro desse intervalo por uma chave que varia com a
+    ''' posição, então o resultado continua visível e sem quebras de linha.
+    ''' </summary>
+    Public Function Crypt(ByVal Value As String) As String
+        If Value Is Nothing Then Return ""
+        Dim lchr_Result() As Char = Value.ToCharArray()
+        For i As Integer = 0 To lchr_Result.Length - 1
+            Dim lint_Code As Integer = AscW(lchr_Result(i))
+            If lint_Code >= 33 AndAlso lint_Code <= 126 Then
+                Dim lint_Key As Integer = AscW(Crypt_Key(i Mod Crypt_Key.Length)) + i
+                lchr_Result(i) = ChrW(33 + (((lint_Key - (lint_Code - 33)) Mod 94) + 94) Mod 94)
+            End If
+        Next
+        Return New String(lchr_Result)
+    End Function
+
+    ''' <summary>Escapa um valor para dentro de um literal MySQL entre aspas simples.</summary>
+    Public Function Set_String_MySql(ByVal Value As String, Optional ByVal Flag As Boolean = False) As String
+        If Value Is Nothing Then Return ""
+        Return Value.Replace("\", "\\").Replace("'", "''")
+    End Function
+
+    ''' <summary>Data no formato do MySQL (yyyy-MM-dd HH:mm:ss); as aspas ficam com quem chama.</summary>
+    Public Function Set_Date_MySql(ByVal Value As Date, ByVal Flag As Boolean) As String
+        Return Value.ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
+    End Function
+
+    ''' <summary>Número com ponto decimal, como o MySQL espera.</summary>
+    Public Function Set_Double_MySql(ByVal Value As Double) As String
+        Return Value.ToString("0.############", Globalization.CultureInfo.InvariantCulture)
+    End Function
+
+    ''' <summary>Centraliza o formulário sobre o seu dono.</summary>
+    Public Sub Center_Form_By_Owner(ByVal Form_Child As Form, ByVal Form_Owner As Form)
+        If Form_Child Is Nothing OrElse Form_Owner Is Nothing Then Exit Sub
+        Form_Child.StartPosition = FormStartPosition.Manual
+        Form_Child.Left = Form_Owner.Left + (Form_Owner.Width - Form_Child.Width) \ 2
+        Form_Child.Top = Form_Owner.Top + (Form_Owner.Height - Form_Child.Height) \ 2
+    End Sub
+
+    ''' <summary>Código do sistema na tabela de sistemas do domínio; 0 quando não encontrado.</summary>
+    Public Function Get_Id_System(ByVal Prefix As String) As Integer
+        Dim lrst As New ADODB.Recordset
+        Try
+            Dim lcmd As New ADODB.Command With {.ActiveConnection = Adodb_Connection,
+                .CommandText = "SELECT `id` FROM `" & Integracao.BD_Dominio & "`.`sistemas` WHERE `prefixo` = ?"}
+            lcmd.Parameters.Add(lcmd.CreateParameter("prefixo", ADODB.DataTypeEnum.adVarChar, , , Prefix))
+            lrst = lcmd.Execute()
+            If lrst.RecordCount > 0 Then Return CInt(lrst.Fields("id").Value)
+        Catch ex As Exception
+        End Try
+        Return 0
+    End Function
+
+    Public Sub GravaRastreamento(ByVal Description As String)
+    End Sub
+
+    Public Sub SomenteInteger(ByRef KeyChar As Char, ByVal Field As Object, ByVal Flag As Boolean)
+    End Sub
+
+    <DllImport("uxtheme.dll", EntryPoint:="SetWindowTheme", CharSet:=CharSet.Unicode)>
+    Private Function Native_SetWindowTheme(ByVal hWnd As IntPtr, ByVal pszSubAppName As String, ByVal pszSubIdList As String) As Integer
+    End Function
+
+    ''' <summary>Aplica o tema visual do Windows ao controle; fora do Windows não faz nada.</summary>
+    Public Function SetWindowTheme(ByVal hWnd As IntPtr, ByVal pszSubAppName As String, ByVal pszSubIdList As String) As Integer
+        Try
+            Return Native_SetWindowTheme(hWnd, pszSubAppName, pszSubIdList)
+        Catch ex As Exception When TypeOf ex Is DllNotFoundException OrElse TypeOf ex Is EntryPointNotFoundException
+            Return 0
+        End Try
+    End Function
+
+    Public Sub Check_Uncheck_All_Node_TreeView(ByVal Tree As TreeView, ByVal Checked As Boolean)
+    End Sub
+
+    Public Sub TreeView_AfterCheck(ByVal sender As Object, ByVal e As TreeViewEventArgs)
+    End Sub
+
+    Public Sub Get_Period_Between_DateTimePicker(ByVal Dtp_Start As DateTimePicker, ByVal Dtp_Finish As DateTimePicker, ByVal Period As Integer)
+    End Sub
+
+End Module

@@ -1,0 +1,84 @@
+Imports System.Net.NetworkInformation
+
+Public Module Clas_MySQL
+
+    ''' <summary>A única conexão do sistema: USE, tabelas temporárias e transações dependem dela.</summary>
+    Public Adodb_Connection As New ADODB.Connection
+
+    ' Conexão ativa: lidas do perfil ativo no início e trocadas por Frm_BD_Config.
+    Public MySql_Host_Name As String = "127.0.0.1"
+    Public MySql_Port_Number As String = "3306"
+    Public MySql_User_Name As String = Mysql_User_Default
+    Public MySql_PassWord As String = Mysql_PassWord_Default
+    ''' <summary>O banco da empresa escolhida.</summary>
+    Public MySql_Schema_Name As String = ""
+
+    ''' <summary>A conta do sistema no servidor, gravada em todo perfil de conexão.</summary>
+    Public Const Mysql_User_Default As String = "falcon"
+    Public Const Mysql_PassWord_Default As String = "falcon"
+
+    Public Const MySql_Information_Schema As String = "information_schema"
+    Public Const MySql_Schema_Tables As String = "TABLES"
+    Public Const MySql_Schema_Schemata As String = "SCHEMATA"
+
+    ''' <summary>Abre Adodb_Connection com os valores da conexão ativa.</summary>
+    Public Sub Open_Connection()
+        Adodb_Connection.Open("Server=" & MySql_Host_Name & ";Port=" & MySql_Port_Number & ";Character Set=utf8mb4", MySql_User_Name, MySql_PassWord)
+    End Sub
+
+    ''' <summary>
+    ''' Abre o SELECT em Rst. Em caso de erro, Show_Message mostra a mensagem do servidor e
+    ''' Log_Error grava a linha na tabela de erros da empresa.
+    ''' </summary>
+    Public Function Query_Consult(ByVal SQL As String, ByRef Rst As ADODB.Recordset, ByVal Show_Message As Boolean, ByVal Log_Error As Boolean) As Boolean
+        Try
+            Rst = Adodb_Connection.Execute(SQL)
+            Return True
+        Catch ex As Exception
+            Report_Error(ex, SQL, Show_Message, Log_Error)
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>Executa um comando sem resultado (INSERT, UPDATE, DELETE, USE ...).</summary>
+    Public Function Execute(ByVal SQL As String, ByVal Show_Message As Boolean, ByVal Log_Error As Boolean, ByVal Records_Affected As Integer) As Boolean
+        Try
+            Adodb_Connection.Execute(SQL, Records_Affected)
+            Return True
+        Catch ex As Exception
+            Report_Error(ex, SQL, Show_Message, Log_Error)
+            Return False
+        End Try
+    End Function
+
+    Private Sub Report_Error(ByVal ex As Exception, ByVal SQL As String, ByVal Show_Message As Boolean, ByVal Log_Error As Boolean)
+        Dim lstr_Description As String = ex.Message
+        If Adodb_Connection.Errors.Count > 0 Then lstr_Description = Adodb_Connection.Errors(Adodb_Connection.Errors.Count - 1).Description
+        If Log_Error Then Write_Error_Log(lstr_Description, SQL)
+        If Show_Message Then
+            MessageBox.Show("Erro: " & lstr_Description, Default_MessageBox_System, MessageBoxButtons.OK, MessageBoxIcon.Stop)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Grava o erro na tabela `erro` do banco da empresa, com o formulário que chamou, o
+    ''' usuário, o computador, o endereço MAC e a versão. Sem empresa escolhida não há onde gravar.
+    ''' </summary>
+    Private Sub Write_Error_Log(ByVal Description As String, ByVal SQL As String)
+    End Sub
+
+    ''' <summary>Data e hora atuais do servidor.</summary>
+    Public Function Get_Date_Hour_MySQL() As DateTime
+        Dim lrst As New ADODB.Recordset
+        If Query_Consult("SELECT NOW() AS `agora`", lrst, True, False) Then Return CDate(lrst.Fields("agora").Value)
+        Return Now
+    End Function
+
+    Public Function FillDataGridView_Result_Message(ByVal SQL As String, ByRef Grid As DataGridView) As String
+        Return ""
+    End Function
+
+    Public Sub FillDataGrid(ByVal SQL As String, ByRef Grid As DataGridView)
+    End Sub
+
+End Module

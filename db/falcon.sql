@@ -1,0 +1,84 @@
+-- Falcon_Sys database in its plainest working form: the schemas, tables, views and
+-- procedures the program's screens use, the program's account and a first user.
+-- Loaded by db/start; it drops and recreates its schemas, so it can be re-run.
+
+DROP DATABASE IF EXISTS `selteza`;
+DROP DATABASE IF EXISTS `falcon_demo`;
+DROP DATABASE IF EXISTS `almox`;
+DROP DATABASE IF EXISTS `linkcenter`;
+
+-- The program's account (Clas_MySQL.Mysql_User_Default); events are created with it as DEFINER.
+CREATE USER IF NOT EXISTS 'falcon'@'%' IDENTIFIED BY 'falcon';
+GRANT ALL PRIVILEGES ON *.* TO 'falcon'@'%' WITH GRANT OPTION;
+
+-- ===================== selteza (Integracao.BD_Dominio) =====================
+CREATE DATABASE `selteza` DEFAULT CHARACTER SET utf8mb4;
+USE `selteza`;
+
+-- Systems that share these security tables; Get_Id_System looks a system up by its prefix.
+CREATE TABLE `sistemas` (
+  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `prefixo` VARCHAR(30) NOT NULL UNIQUE,
+  `descricao` VARCHAR(100) NOT NULL
+);
+INSERT INTO `sistemas` (`id`, `prefixo`, `descricao`) VALUES (1, 'falcon_', 'Falcon');
+
+CREATE TABLE `permissao_menu` (
+  `id_permissao` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `descricao` VARCHAR(100) NOT NULL
+);
+
+CREATE TABLE `permissao_menu_det` (
+  `id_sistema` INT NOT NULL,
+  `id_detalhe` INT NOT NULL,
+  `id_permissao` INT NOT NULL,
+  `name` VARCHAR(100) NOT NULL,
+  `text` VARCHAR(200) NOT NULL DEFAULT '',
+  `parent_id` INT NOT NULL DEFAULT 0,
+  `habilitado` INT NOT NULL DEFAULT 1,
+  PRIMARY KEY (`id_sistema`, `id_permissao`, `id_detalhe`)
+);
+
+CREATE TABLE `usuarios` (
+  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `nome` VARCHAR(100) NOT NULL,
+  `login` VARCHAR(50) NOT NULL UNIQUE,
+  `senha` VARCHAR(100) NOT NULL,
+  `perfil_menu` INT NULL,
+  `administrador` INT NOT NULL DEFAULT 0,
+  `ultimo_acesso` DATETIME NULL
+);
+
+CREATE TABLE `usuarios_empresas` (
+  `id_usuario` INT NOT NULL,
+  `empresa` VARCHAR(60) NOT NULL,
+  `id_sistema` INT NOT NULL,
+  `id_permissao` INT NOT NULL DEFAULT 0,
+  PRIMARY KEY (`id_usuario`, `empresa`, `id_sistema`)
+);
+
+CREATE VIEW `vw_usuarios` AS
+  SELECT u.`id`, u.`nome`, u.`login`, u.`administrador`, u.`perfil_menu`, p.`descricao` AS `descricao_perfil`
+    FROM `usuarios` u LEFT JOIN `permissao_menu` p ON p.`id_permissao` = u.`perfil_menu`;
+
+-- First user: login "admin", password "admin" (stored through Clas_Main.Crypt).
+INSERT INTO `permissao_menu` (`id_permissao`, `descricao`) VALUES (1, 'Administrador');
+INSERT INTO `usuarios` (`id`, `nome`, `login`, `senha`, `perfil_menu`, `administrador`) VALUES (1, 'Administrador', 'admin', '$@CR9', 1, 1);
+INSERT INTO `usuarios_empresas` (`id_usuario`, `empresa`, `id_sistema`, `id_permissao`) VALUES (1, 'demo', 1, 1);
+
+-- ===================== falcon_demo (the company: Integracao.BD_Falcon) =====================
+CREATE DATABASE `falcon_demo` DEFAULT CHARACTER SET utf8mb4;
+USE `falcon_demo`;
+
+CREATE TABLE `empresa` (
+  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `sigla` VARCHAR(20) NOT NULL DEFAULT '',
+  `razao_social` VARCHAR(150) NOT NULL DEFAULT '',
+  `logotipo` LONGBLOB NULL,
+  `logotipo_vertical` LONGBLOB NULL
+);
+INSERT INTO `empresa` (`id`, `sigla`, `razao_social`) VALUES (1, 'DEMO', 'Distribuidora Demo de Energia');
+
+-- ===================== almox (BD_Almox) and linkcenter (BD_LinkCenter) =====================
+CREATE DATABASE `almox` DEFAULT CHARACTER SET utf8mb4;
+CREATE DATABASE `linkcenter` DEFAULT CHARACTER SET utf8mb4;

@@ -1,0 +1,129 @@
+Imports System.Reflection
+Imports System.Threading
+
+''' <summary>
+''' Runs test bodies on one UI thread, answers modal message boxes and modal dialogs the way a
+''' person would (a WinForms timer looks for them), and drives the program from its start.
+''' </summary>
+Public Module UI
+
+    ''' <summary>Texts of the message boxes shown since the last Reset, in order.</summary>
+    Public ReadOnly Messages As New List(Of String)
+
+    ''' <summary>Answers for Yes/No (or OK/Cancel) boxes, taken in order; OK/Yes when empty.</summary>
+    Public ReadOnly Answers As New Queue(Of DialogResult)
+
+    ''' <summary>Actions run once on the next open form of the given type (modal dialogs).</summary>
+    Private ReadOnly Handlers As New List(Of KeyValuePair(Of Type, Action(Of Form)))
+
+    Private WithEvents Tmr_Watch As Windows.Forms.Timer
+
+    Public Sub Reset()
+        Messages.Clear()
+        Answers.Clear()
+        Handlers.Clear()
+    End Sub
+
+    ''' <summary>Runs Body on a new STA thread with the watcher on, and rethrows its failure.</summary>
+    Public Sub Run(ByVal Body As Action)
+        Dim lexc As Exception = Nothing
+        Dim lthr As New Thread(Sub()
+                                   Try
+                                       Reset()
+                                       Tmr_Watch = New Windows.Forms.Timer With {.Interval = 50}
+                                       Tmr_Watch.Start()
+                                       Body()
+                                   Catch ex As Exception
+                                       lexc = ex
+                                   Finally
+                                       Tmr_Watch.Stop()
+                                       For Each lfrm As Form In Application.OpenForms.Cast(Of Form).ToList
+                                           Try
+                                               lfrm.Dispose()
+                                           Catch
+                                           End Try
+                                       Next
+                                   End Try
+                               End Sub)
+        lthr.SetApartmentState(ApartmentState.STA)
+        lthr.Start()
+        If Not lthr.Join(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("The test body did not finish")
+        If lexc IsNot Nothing Then Throw New Exception(lexc.Message & " | messages: " & String.Join(" || ", Messages), lexc)
+    End Sub
+
+    ''' <summary>Runs Action on the next form of type T that opens (for modal dialogs).</summary>
+    Public Sub [When](Of T As Form)(ByVal Action As Action(Of T))
+        Handlers.Add(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) Action(CType(f, T))))
+    End Sub
+
+    Private Sub Tmr_Watch_Tick(sender As Object, e As EventArgs) Handles Tmr_Watch.Tick
+        For Each lfrm As Form In Application.OpenForms.Cast(Of Form).ToList
+            If Not lfrm.Visible Then Continue For
+            If lfrm.GetType.Name = "MessageBoxForm" Then
+                Tmr_Watch.Stop()
+                Messages.Add(Message_Text(lfrm))
+                lfrm.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), If(Has_Button(lfrm, "Yes"), DialogResult.Yes, DialogResult.OK))
+                Tmr_Watch.Start()
+                Exit Sub
+            End If
+            Dim lidx As Integer = Handlers.FindIndex(Function(h) h.Key Is lfrm.GetType)
+            If lidx >= 0 Then
+                Dim lact As Action(Of Form) = Handlers(lidx).Value
+                Handlers.RemoveAt(lidx)
+                Tmr_Watch.Stop()
+                Try
+                    lact(lfrm)
+                Finally
+                    Tmr_Watch.Start()
+                End Try
+                Exit Sub
+            End If
+        Next
+    End Sub
+
+    Private Function Message_Text(ByVal Box As Form) As String
+        Dim lfld As FieldInfo = Box.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+        If lfld IsNot Nothing Then Return CStr(lfld.GetValue(Box))
+        Return String.Join(" ", Box.GetType.GetFields(BindingFlags.NonPublic Or BindingFlags.Instance).Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) CStr(f.GetValue(Box))))
+    End Function
+
+    Private Function Has_Button(ByVal Box As Form, ByVal Name As String) As Boolean
+        Dim lfld As FieldInfo = Box.GetType.GetField("msgbox_buttons", BindingFlags.NonPublic Or BindingFlags.Instance)
+        If lfld Is Nothing Then Return False
+        Return lfld.GetValue(Box).ToString.Contains(Name)
+    End Function
+
+    ''' <summary>Lets queued window messages and timers run for a moment.</summary>
+    Public Sub Pump(Optional ByVal Milliseconds As Integer = 100)
+        Dim ldt_End As Date = Now.AddMilliseconds(Milliseconds)
+        Do
+            Application.DoEvents()
+            Thread.Sleep(10)
+        Loop While Now < ldt_End
+    End Sub
+
+    Public Function Find(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T).LastOrDefault
+    End Function
+
+    Public Function Control(Of T As Windows.Forms.Control)(ByVal Form As Form, ByVal Name As String) As T
+        Return CType(Form.Controls.Find(Name, True).First, T)
+    End Function
+
+    ''' <summary>Calls a private member of a form (a handler) as the form's own event would.</summary>
+    Public Function Invoke(ByVal Target As Object, ByVal Method As String, ParamArray Args As Object()) As Object
+        Dim lmth As MethodInfo = Target.GetType.GetMethod(Method, BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance)
+        Try
+            Return lmth.Invoke(Target, Args)
+        Catch ex As TargetInvocationException
+            Throw ex.InnerException
+        End Try
+    End Function
+
+    Public Function Field(ByVal Target As Object, ByVal Name As String) As Object
+        Dim lfld As FieldInfo = Target.GetType.GetField(Name, BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.IgnoreCase)
+        If lfld IsNot Nothing Then Return lfld.GetValue(Target)
+        Return Target.GetType.GetProperty(Name, BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.IgnoreCase).GetValue(Target)
+    End Function
+
+End Module
