@@ -70,12 +70,8 @@ Public Module UI
             If lidx >= 0 Then
                 Dim lact As Action(Of Form) = Handlers(lidx).Value
                 Handlers.RemoveAt(lidx)
-                Tmr_Watch.Stop()
-                Try
-                    lact(lfrm)
-                Finally
-                    Tmr_Watch.Start()
-                End Try
+                ' The watcher keeps running, so message boxes and dialogs the action opens are answered too.
+                lact(lfrm)
                 Exit Sub
             End If
         Next
@@ -108,6 +104,24 @@ Public Module UI
 
     Public Function Control(Of T As Windows.Forms.Control)(ByVal Form As Form, ByVal Name As String) As T
         Return CType(Form.Controls.Find(Name, True).First, T)
+    End Function
+
+    ''' <summary>Clicks a toolbar button (or a plain button) of the form by its Name, then lets events run.</summary>
+    Public Sub Click(ByVal Form As Form, ByVal Name As String)
+        For Each ltsp As ToolStrip In All_Controls(Form).OfType(Of ToolStrip)
+            Dim litm As ToolStripItem() = ltsp.Items.Find(Name, True)
+            If litm.Length > 0 Then
+                litm(0).PerformClick()
+                Pump()
+                Exit Sub
+            End If
+        Next
+        Control(Of Button)(Form, Name).PerformClick()
+        Pump()
+    End Sub
+
+    Private Function All_Controls(ByVal Parent As Windows.Forms.Control) As IEnumerable(Of Windows.Forms.Control)
+        Return Parent.Controls.Cast(Of Windows.Forms.Control).SelectMany(Function(c) {c}.Concat(All_Controls(c)))
     End Function
 
     ''' <summary>Calls a private member of a form (a handler) as the form's own event would.</summary>
