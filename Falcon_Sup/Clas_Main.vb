@@ -112,10 +112,31 @@ Public Module Clas_Main
         Return 0
     End Function
 
+    ''' <summary>
+    ''' Rastreamento: grava no domínio (`rastreamento`) uma linha com a data do servidor, o
+    ''' usuário logado e a descrição da alteração feita. Uma falha na gravação não interrompe
+    ''' quem chamou.
+    ''' </summary>
     Public Sub GravaRastreamento(ByVal Description As String)
+        Try
+            Dim lcmd As New ADODB.Command With {.ActiveConnection = Adodb_Connection,
+                .CommandText = "INSERT INTO `" & Integracao.BD_Dominio.Replace("`", "") & "`.`rastreamento` (`data`, `id_usuario`, `login`, `descricao`) VALUES (NOW(), ?, ?, ?)"}
+            lcmd.Parameters.Add(lcmd.CreateParameter("id_usuario", ADODB.DataTypeEnum.adInteger, , , Usuario.Id))
+            lcmd.Parameters.Add(lcmd.CreateParameter("login", ADODB.DataTypeEnum.adVarChar, , , Usuario.Login))
+            lcmd.Parameters.Add(lcmd.CreateParameter("descricao", ADODB.DataTypeEnum.adVarChar, , , Description))
+            lcmd.Execute()
+        Catch ex As Exception
+        End Try
     End Sub
 
+    ''' <summary>
+    ''' Filtro do KeyPress: deixa passar dígitos e teclas de controle (Backspace, Enter); com
+    ''' Flag aceita também o sinal negativo. Qualquer outro caractere vira ChrW(0) e é descartado.
+    ''' </summary>
     Public Sub SomenteInteger(ByRef KeyChar As Char, ByVal Field As Object, ByVal Flag As Boolean)
+        If Char.IsDigit(KeyChar) OrElse Char.IsControl(KeyChar) Then Exit Sub
+        If Flag AndAlso KeyChar = "-"c Then Exit Sub
+        KeyChar = ChrW(0)
     End Sub
 
     <DllImport("uxtheme.dll", EntryPoint:="SetWindowTheme", CharSet:=CharSet.Unicode)>

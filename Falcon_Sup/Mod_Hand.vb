@@ -13,11 +13,27 @@ Public Module Mod_Hand
         Return Nothing
     End Function
 
+    ''' <summary>
+    ''' True quando existe ao menos um registro em `Schema`.Table que atende ao Criterion (quem
+    ''' chama decide assim entre UPDATE e INSERT). Field e Table chegam com ou sem crases.
+    ''' </summary>
     Public Function Valid_Registry_Table(ByVal Field As String, ByVal Table As String, ByVal Criterion As String, ByVal Schema As String) As Boolean
+        Dim lrst As New ADODB.Recordset
+        Dim lstr_Sql As String = "SELECT `" & Field.Replace("`", "") & "` FROM `" & Schema.Replace("`", "") & "`.`" & Table.Replace("`", "") & "`"
+        If Criterion.Trim <> "" Then lstr_Sql &= " WHERE " & Criterion
+        If Query_Consult(lstr_Sql & " LIMIT 1", lrst, True, True) Then Return lrst.RecordCount > 0
         Return False
     End Function
 
+    ''' <summary>
+    ''' Código gerado pelo último INSERT desta sessão (LAST_INSERT_ID() da conexão do sistema),
+    ''' que é o registro recém-incluído em Table; 0 quando não há.
+    ''' </summary>
     Public Function Get_Last_Insert_ID(ByVal Table As String, ByVal Schema As String) As Double
+        Dim lrst As New ADODB.Recordset
+        If Query_Consult("SELECT LAST_INSERT_ID() AS `id`", lrst, True, True) Then
+            If lrst.RecordCount > 0 Then Return CDbl(lrst.Fields("id").Value)
+        End If
         Return 0
     End Function
 

@@ -66,6 +66,16 @@ INSERT INTO `permissao_menu` (`id_permissao`, `descricao`) VALUES (1, 'Administr
 INSERT INTO `usuarios` (`id`, `nome`, `login`, `senha`, `perfil_menu`, `administrador`) VALUES (1, 'Administrador', 'admin', '$@CR9', 1, 1);
 INSERT INTO `usuarios_empresas` (`id_usuario`, `empresa`, `id_sistema`, `id_permissao`) VALUES (1, 'demo', 1, 1);
 
+-- Users, menu permission profiles and special access rights
+-- Audit trail written by Clas_Main.GravaRastreamento after each change in the user screen.
+CREATE TABLE `rastreamento` (
+  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `data` DATETIME NOT NULL,
+  `id_usuario` INT NOT NULL,
+  `login` VARCHAR(50) NOT NULL DEFAULT '',
+  `descricao` VARCHAR(255) NOT NULL
+);
+
 -- ===================== falcon_demo (the company: Integracao.BD_Falcon) =====================
 CREATE DATABASE `falcon_demo` DEFAULT CHARACTER SET utf8mb4;
 USE `falcon_demo`;
@@ -78,6 +88,26 @@ CREATE TABLE `empresa` (
   `logotipo_vertical` LONGBLOB NULL
 );
 INSERT INTO `empresa` (`id`, `sigla`, `razao_social`) VALUES (1, 'DEMO', 'Distribuidora Demo de Energia');
+
+-- Users, menu permission profiles and special access rights
+-- A user's special rights (Frm_Cadastro_Cnf_User_Access_Profile); id_usuario and
+-- dt_ultima_movimentacao are the fields Clas_PreDef_Df.Set_User_Table_Name appends.
+CREATE TABLE `cnf_user_access_profile` (
+  `id_user` BIGINT NOT NULL PRIMARY KEY,
+  `id_profile` INT NOT NULL,
+  `rule_new` INT NOT NULL DEFAULT 1,
+  `rule_save` INT NOT NULL DEFAULT 1,
+  `rule_delete` INT NOT NULL DEFAULT 1,
+  `rule_search` INT NOT NULL DEFAULT 1,
+  `rule_print` INT NOT NULL DEFAULT 1,
+  `rule_default` INT NOT NULL DEFAULT 1,
+  `rule_mov_include` INT NOT NULL DEFAULT 1,
+  `rule_mov_remove` INT NOT NULL DEFAULT 1,
+  `rule_mov_replace` INT NOT NULL DEFAULT 1,
+  `dt_cadastro` DATETIME NULL,
+  `id_usuario` INT NULL,
+  `dt_ultima_movimentacao` DATETIME NULL
+);
 
 -- ===================== almox (BD_Almox) and linkcenter (BD_LinkCenter) =====================
 CREATE DATABASE `almox` DEFAULT CHARACTER SET utf8mb4;

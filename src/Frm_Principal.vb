@@ -32,9 +32,34 @@ Public Class Frm_Principal
         Form.Show(Me)
     End Sub
 
+    ''' <summary>
+    ''' Aplica ao menu o perfil do usuário logado (usuarios.perfil_menu, lido no login): um item
+    ''' cuja linha deste sistema em permissao_menu_det não está habilitada não é oferecido.
+    ''' Itens sem linha gravada continuam disponíveis.
+    ''' </summary>
+    Private Sub Apply_Menu_Profile()
+        Dim lcmd As New ADODB.Command With {.ActiveConnection = Clas_MySQL.Adodb_Connection,
+            .CommandText = "SELECT `name` FROM `" & Clas_Main.Integracao.BD_Dominio.Replace("`", "") & "`.`permissao_menu_det` " &
+                           "WHERE `id_sistema` = ? AND `id_permissao` = ? AND `habilitado` = 0"}
+        lcmd.Parameters.Add(lcmd.CreateParameter("id_sistema", ADODB.DataTypeEnum.adInteger, , , Mod_Hand.Id_System))
+        lcmd.Parameters.Add(lcmd.CreateParameter("id_permissao", ADODB.DataTypeEnum.adInteger, , , Clas_Main.Usuario.Perfil_Menu))
+        Dim lrst As ADODB.Recordset = lcmd.Execute()
+        While Not lrst.EOF
+            For Each litem As ToolStripItem In Mns_Principal.Items.Find(lrst.Fields("name").Value.ToString, True)
+                litem.Available = False
+            Next
+            lrst.MoveNext()
+        End While
+    End Sub
+
 #End Region
 
 #Region "Form Events"
+
+    ''' <summary>O principal só é mostrado depois da escolha da empresa: aplica o perfil de menu.</summary>
+    Private Sub Frm_Principal_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        Apply_Menu_Profile()
+    End Sub
 
     Private Sub Frm_Principal_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         ' O login é o formulário inicial: fechá-lo encerra o sistema.
