@@ -44,12 +44,20 @@ Public Class Frm_Principal
         lcmd.Parameters.Add(lcmd.CreateParameter("id_sistema", ADODB.DataTypeEnum.adInteger, , , Mod_Hand.Id_System))
         lcmd.Parameters.Add(lcmd.CreateParameter("id_permissao", ADODB.DataTypeEnum.adInteger, , , Clas_Main.Usuario.Perfil_Menu))
         Dim lrst As ADODB.Recordset = lcmd.Execute()
+        Dim lhst_Disabled As New HashSet(Of String)
         While Not lrst.EOF
-            For Each litem As ToolStripItem In Mns_Principal.Items.Find(lrst.Fields("name").Value.ToString, True)
-                litem.Available = False
-            Next
+            lhst_Disabled.Add(lrst.Fields("name").Value.ToString)
             lrst.MoveNext()
         End While
+        Hide_Menu_Items(Mns_Principal.Items, lhst_Disabled)
+    End Sub
+
+    ''' <summary>Percorre o menu e seus submenus escondendo os itens cujo Name está em Disabled.</summary>
+    Private Sub Hide_Menu_Items(ByVal Items As ToolStripItemCollection, ByVal Disabled As HashSet(Of String))
+        For Each litem As ToolStripItem In Items
+            If Disabled.Contains(litem.Name) Then litem.Available = False
+            If TypeOf litem Is ToolStripDropDownItem Then Hide_Menu_Items(CType(litem, ToolStripDropDownItem).DropDownItems, Disabled)
+        Next
     End Sub
 
 #End Region
