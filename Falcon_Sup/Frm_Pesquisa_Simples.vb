@@ -20,7 +20,7 @@ Public Class Frm_Pesquisa_Simples
     Private ReadOnly Btn_Search As New Button With {.Name = "Btn_Search", .Text = "&Pesquisar", .AutoSize = True}
     Private ReadOnly Dwg_Result As New DataGridView With {.Name = "Dwg_Result", .Dock = DockStyle.Fill, .ReadOnly = True,
         .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .RowHeadersVisible = False, .MultiSelect = False,
-        .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.AllCells}
+        .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill}
     Private ReadOnly Lbl_Count As New Label With {.Name = "Lbl_Count", .AutoSize = True, .Margin = New Padding(3, 9, 3, 3)}
     Private ReadOnly Btn_Select As New Button With {.Name = "Btn_Select", .Text = "&Selecionar", .AutoSize = True}
     Private ReadOnly Btn_Close As New Button With {.Name = "Btn_Close", .Text = "&Fechar", .AutoSize = True}
