@@ -18,7 +18,11 @@ Public Module UI
 
     Private WithEvents Tmr_Watch As Windows.Forms.Timer
 
+    ''' <summary>The first failure of an action run by When.</summary>
+    Private Failure As Exception
+
     Public Sub Reset()
+        Failure = Nothing
         Messages.Clear()
         Answers.Clear()
         Handlers.Clear()
@@ -33,6 +37,7 @@ Public Module UI
                                        Tmr_Watch = New Windows.Forms.Timer With {.Interval = 50}
                                        Tmr_Watch.Start()
                                        Body()
+                                       If Failure IsNot Nothing Then Throw Failure
                                    Catch ex As Exception
                                        lexc = ex
                                    Finally
@@ -47,7 +52,7 @@ Public Module UI
                                End Sub)
         lthr.SetApartmentState(ApartmentState.STA)
         lthr.Start()
-        If Not lthr.Join(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("The test body did not finish")
+        If Not lthr.Join(TimeSpan.FromSeconds(60)) Then Throw New TimeoutException("The test body did not finish")
         If lexc IsNot Nothing Then Throw New Exception(lexc.Message & " | messages: " & String.Join(" || ", Messages), lexc)
     End Sub
 
@@ -70,8 +75,16 @@ Public Module UI
             If lidx >= 0 Then
                 Dim lact As Action(Of Form) = Handlers(lidx).Value
                 Handlers.RemoveAt(lidx)
-                ' The watcher keeps running, so message boxes and dialogs the action opens are answered too.
-                lact(lfrm)
+                ' Run outside the Tick (Mono does not tick a busy timer again), so message boxes and
+                ' dialogs that the action opens are answered too; a failure is kept for Run.
+                lfrm.BeginInvoke(New MethodInvoker(Sub()
+                                                        Try
+                                                            lact(lfrm)
+                                                        Catch ex As Exception
+                                                            If Failure Is Nothing Then Failure = ex
+                                                            lfrm.Close()
+                                                        End Try
+                                                    End Sub))
                 Exit Sub
             End If
         Next
