@@ -20,20 +20,43 @@ Public Class Clas_Objetos
     Public Const CO_Column_Id_Un_Transformador As String = "id_un_transformador", CO_Column_Id_Tipo_Fase_Conexao As String = "id_tipo_fase_conexao", CO_Column_Id_Segmento_Condutor As String = "id_segmento_condutor"
     Public Const CO_Column_Id_Material_Almox_Fase As String = "id_material_almox_fase", CO_Column_Id_Material_Almox_Neutro As String = "id_material_almox_neutro"
     Public Const CO_Column_Id_Ponto_Notavel_1 As String = "id_ponto_notavel_1", CO_Column_Id_Ponto_Notavel_2 As String = "id_ponto_notavel_2"
+    ''' <summary>
+    ''' Critério base dos parâmetros de configuração: o administrador vê todos; os demais
+    ''' usuários só os de `acesso` = 1.
+    ''' </summary>
     Public Shared ReadOnly Property CO_Criterion_Setting_Parameters_Acess As String
         Get
-            Return ""
+            If Falcon_Sup.Clas_Main.Usuario.Acess_Type.ToLower = "administrador" Then Return ""
+            Return "`acesso` = 1"
         End Get
     End Property
+    ''' <summary>Critério da caixa de pesquisa: o texto em qualquer parte do nome, do valor ou da descrição.</summary>
     Public Shared Function CO_Criterio_Setting_Parameters_Filter(ByVal Criterion As String) As String
-        Return ""
+        Dim lstr_Like As String = "LIKE '%" & Falcon_Sup.Clas_Main.Set_String_MySql(Criterion.Trim) & "%'"
+        Return "(`nome` " & lstr_Like & " OR `valor` " & lstr_Like & " OR `descricao` " & lstr_Like & ")"
     End Function
     Public Shared Function Get_Fields_Control(ByVal Form As Control, ByVal Table As String, ByVal Value As Integer, ByVal Text As String, ByVal Flag As Boolean) As Control()
         Return Nothing
     End Function
     Public Shared Sub Search_Sub_Table_Click(ByVal Form As Form, ByVal Button As Button, ByVal A As String, ByVal B As String, ByVal C As String, ByVal Flag As Boolean)
     End Sub
+    ''' <summary>
+    ''' Guarda no Tag de cada caixa Txt_[coluna] de Form a precisão e a escala ("14;3") das
+    ''' colunas decimais de Table no banco da empresa; Mod_Head.Format_Number_Tag as usa.
+    ''' </summary>
     Public Shared Sub Set_Format_Field_Decimal(ByVal Form As Control, ByVal Table As String)
+        Dim lcmd As New ADODB.Command With {.ActiveConnection = Falcon_Sup.Clas_MySQL.Adodb_Connection,
+            .CommandText = "SELECT `COLUMN_NAME`, `NUMERIC_PRECISION`, `NUMERIC_SCALE` FROM `information_schema`.`COLUMNS` " &
+                           "WHERE `TABLE_SCHEMA` = ? AND `TABLE_NAME` = ? AND `NUMERIC_SCALE` > 0"}
+        lcmd.Parameters.Add(lcmd.CreateParameter("schema", ADODB.DataTypeEnum.adVarChar, , , Falcon_Sup.Clas_Main.Integracao.BD_Falcon.Replace("`", "")))
+        lcmd.Parameters.Add(lcmd.CreateParameter("table", ADODB.DataTypeEnum.adVarChar, , , Table.Replace("`", "")))
+        Dim lrst As ADODB.Recordset = lcmd.Execute()
+        While Not lrst.EOF
+            For Each lctl As Control In Form.Controls.Find("Txt_" & lrst.Fields("COLUMN_NAME").Value.ToString, True)
+                lctl.Tag = lrst.Fields("NUMERIC_PRECISION").Value.ToString & ";" & lrst.Fields("NUMERIC_SCALE").Value.ToString
+            Next
+            lrst.MoveNext()
+        End While
     End Sub
     Public Shared Sub Set_Value_Field_Id(ByVal Form As Form, ByVal Field As String, ByVal Value As Double)
     End Sub

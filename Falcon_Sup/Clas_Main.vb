@@ -137,7 +137,14 @@ Public Module Clas_Main
     Public Sub TreeView_AfterCheck(ByVal sender As Object, ByVal e As TreeViewEventArgs)
     End Sub
 
+    ''' <summary>
+    ''' Período padrão de uma pesquisa, terminando no dia de Dtp_Start: o fim vai para as
+    ''' 23:59:59 desse dia e o início para as 00:00:00 de Period dias antes (0 = só esse dia).
+    ''' </summary>
     Public Sub Get_Period_Between_DateTimePicker(ByVal Dtp_Start As DateTimePicker, ByVal Dtp_Finish As DateTimePicker, ByVal Period As Integer)
+        Dim ldt_Day As Date = Dtp_Start.Value.Date
+        Dtp_Finish.Value = ldt_Day.AddDays(1).AddSeconds(-1)
+        Dtp_Start.Value = ldt_Day.AddDays(-Period)
     End Sub
 
 End Module

@@ -65,6 +65,45 @@ Public Module Clas_MySQL
     ''' usuário, o computador, o endereço MAC e a versão. Sem empresa escolhida não há onde gravar.
     ''' </summary>
     Private Sub Write_Error_Log(ByVal Description As String, ByVal SQL As String)
+        If MySql_Schema_Name.Trim.Length = 0 Then Exit Sub
+        Try
+            ' O formulário é o primeiro da pilha de chamadas que não é desta biblioteca.
+            Dim ltyp_Form As Type = Nothing
+            For Each lstf_Frame As Diagnostics.StackFrame In New Diagnostics.StackTrace().GetFrames()
+                Dim ltyp As Type = lstf_Frame.GetMethod()?.DeclaringType
+                If ltyp IsNot Nothing AndAlso GetType(Form).IsAssignableFrom(ltyp) AndAlso ltyp.Assembly IsNot GetType(Clas_MySQL).Assembly Then
+                    ltyp_Form = ltyp
+                    Exit For
+                End If
+            Next
+            Dim lasm As Reflection.Assembly = If(ltyp_Form IsNot Nothing, ltyp_Form.Assembly, Reflection.Assembly.GetEntryAssembly())
+            Dim lstr_Version As String = If(lasm IsNot Nothing, lasm.GetName().Version.ToString, "")
+            ' O primeiro adaptador de rede ativo que não é o de loopback.
+            Dim lstr_Mac As String = ""
+            For Each lnic As NetworkInterface In NetworkInterface.GetAllNetworkInterfaces()
+                If lnic.OperationalStatus = OperationalStatus.Up AndAlso lnic.NetworkInterfaceType <> NetworkInterfaceType.Loopback Then
+                    lstr_Mac = String.Join("-", lnic.GetPhysicalAddress().GetAddressBytes().Select(Function(b) b.ToString("X2")))
+                    If lstr_Mac.Length > 0 Then Exit For
+                End If
+            Next
+            Dim lcmd As New ADODB.Command With {.ActiveConnection = Adodb_Connection,
+                .CommandText = "INSERT INTO `" & MySql_Schema_Name.Replace("`", "") & "`.`erro` " &
+                               "(`data`, `descricao`, `sql`, `form`, `cod_usuario`, `login_usuario`, `nome_computador`, `mac_address`, `versao`) " &
+                               "VALUES (NOW(), ?, ?, ?, ?, ?, ?, ?, ?)"}
+            With lcmd
+                .Parameters.Add(.CreateParameter("descricao", ADODB.DataTypeEnum.adVarChar, , , Description))
+                .Parameters.Add(.CreateParameter("sql", ADODB.DataTypeEnum.adVarChar, , , SQL))
+                .Parameters.Add(.CreateParameter("form", ADODB.DataTypeEnum.adVarChar, , , If(ltyp_Form IsNot Nothing, ltyp_Form.Name, "")))
+                .Parameters.Add(.CreateParameter("cod_usuario", ADODB.DataTypeEnum.adInteger, , , Usuario.Id))
+                .Parameters.Add(.CreateParameter("login_usuario", ADODB.DataTypeEnum.adVarChar, , , Usuario.Login))
+                .Parameters.Add(.CreateParameter("nome_computador", ADODB.DataTypeEnum.adVarChar, , , Environment.MachineName))
+                .Parameters.Add(.CreateParameter("mac_address", ADODB.DataTypeEnum.adVarChar, , , lstr_Mac))
+                .Parameters.Add(.CreateParameter("versao", ADODB.DataTypeEnum.adVarChar, , , lstr_Version))
+                .Execute()
+            End With
+        Catch ex As Exception
+            ' O registro do erro nunca pode gerar outro erro.
+        End Try
     End Sub
 
     ''' <summary>Data e hora atuais do servidor.</summary>

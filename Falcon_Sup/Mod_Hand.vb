@@ -13,8 +13,12 @@ Public Module Mod_Hand
         Return Nothing
     End Function
 
+    ''' <summary>True quando existe em Schema.Table uma linha que atende Criterion.</summary>
     Public Function Valid_Registry_Table(ByVal Field As String, ByVal Table As String, ByVal Criterion As String, ByVal Schema As String) As Boolean
-        Return False
+        Dim lrst As New ADODB.Recordset
+        Dim lstr_SQL As String = "SELECT " & Field & " FROM " & IIf(Schema.Replace("`", "").Trim.Length > 0, "`" & Schema.Replace("`", "") & "`.", "") &
+                                 "`" & Table.Replace("`", "") & "`" & IIf(Criterion.Trim.Length > 0, " WHERE " & Criterion, "") & " LIMIT 1"
+        Return Query_Consult(lstr_SQL, lrst, True, True) AndAlso lrst.RecordCount > 0
     End Function
 
     Public Function Get_Last_Insert_ID(ByVal Table As String, ByVal Schema As String) As Double

@@ -72,12 +72,52 @@ USE `falcon_demo`;
 
 CREATE TABLE `empresa` (
   `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
-  `sigla` VARCHAR(20) NOT NULL DEFAULT '',
-  `razao_social` VARCHAR(150) NOT NULL DEFAULT '',
+  `id_empresa` BIGINT NULL UNIQUE,
+  `sigla` VARCHAR(255) NOT NULL DEFAULT '',
+  `razao_social` VARCHAR(255) NOT NULL DEFAULT '',
+  `cnpj` VARCHAR(20) NOT NULL DEFAULT '',
+  `inscricao_estadual` VARCHAR(20) NOT NULL DEFAULT '',
+  `inscricao_municipal` VARCHAR(20) NOT NULL DEFAULT '',
+  `endereco` VARCHAR(255) NOT NULL DEFAULT '',
+  `numero` VARCHAR(20) NOT NULL DEFAULT '',
+  `complemento` VARCHAR(100) NOT NULL DEFAULT '',
+  `cidade` VARCHAR(255) NOT NULL DEFAULT '',
+  `bairro` VARCHAR(255) NOT NULL DEFAULT '',
+  `uf` VARCHAR(2) NOT NULL DEFAULT '',
+  `cep` VARCHAR(11) NOT NULL DEFAULT '',
+  `fone` VARCHAR(15) NOT NULL DEFAULT '',
+  `fax` VARCHAR(15) NOT NULL DEFAULT '',
+  `endereco_web` VARCHAR(255) NOT NULL DEFAULT '',
   `logotipo` LONGBLOB NULL,
   `logotipo_vertical` LONGBLOB NULL
 );
-INSERT INTO `empresa` (`id`, `sigla`, `razao_social`) VALUES (1, 'DEMO', 'Distribuidora Demo de Energia');
+INSERT INTO `empresa` (`id`, `id_empresa`, `sigla`, `razao_social`) VALUES (1, 1, 'DEMO', 'Distribuidora Demo de Energia');
+
+-- Company record, error log and system parameters
+-- The error log: one row per failing statement, written by Clas_MySQL when its flag says so.
+CREATE TABLE `erro` (
+  `id` BIGINT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `data` DATETIME NOT NULL,
+  `descricao` TEXT NULL,
+  `sql` TEXT NULL,
+  `form` VARCHAR(100) NOT NULL DEFAULT '',
+  `cod_usuario` INT NULL,
+  `login_usuario` VARCHAR(50) NOT NULL DEFAULT '',
+  `nome_computador` VARCHAR(100) NOT NULL DEFAULT '',
+  `mac_address` VARCHAR(30) NOT NULL DEFAULT '',
+  `versao` VARCHAR(30) NOT NULL DEFAULT '',
+  KEY `ix_erro_data` (`data`)
+);
+
+-- System parameters (Clas_Objetos.CO_Table_Configuracoes); column comments are the grid headers.
+CREATE TABLE `configuracoes` (
+  `nome` VARCHAR(100) NOT NULL PRIMARY KEY COMMENT 'Nome',
+  `tipo` VARCHAR(30) NOT NULL DEFAULT 'String' COMMENT 'Tipo',
+  `valor` TEXT NULL COMMENT 'Valor',
+  `valor_padrao` TEXT NULL COMMENT 'Valor Padrão',
+  `descricao` VARCHAR(255) NOT NULL DEFAULT '' COMMENT 'Descrição',
+  `acesso` INT NOT NULL DEFAULT 1 COMMENT 'Acesso'
+);
 
 -- ===================== almox (BD_Almox) and linkcenter (BD_LinkCenter) =====================
 CREATE DATABASE `almox` DEFAULT CHARACTER SET utf8mb4;
