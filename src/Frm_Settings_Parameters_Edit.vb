@@ -135,8 +135,7 @@ Public Class Frm_Settings_Parameters_Edit
 
         If istr_Method_Owner.Trim.Length > 0 Then
 
-            ' The dialog stays open after saving; closing is left to the user. The array goes
-            ' inside an Object() so the owner gets it as one argument.
+            ' The dialog stays open after saving; closing is left to the user.
             CallByName(Me.Owner, istr_Method_Owner, CallType.Method, New Object() {Get_Paramter_Fields_Values})
 
         End If

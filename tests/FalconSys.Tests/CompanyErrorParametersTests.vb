@@ -108,7 +108,7 @@ Public Class CompanyErrorParametersTests
         UI.Run(Sub()
                    Dim lfrm_Main As Frm_Principal = Login()
                    Dim lfrm As Frm_Empresa = Open_Menu(Of Frm_Empresa)(lfrm_Main, "Mnu_Empresa")
-                   Assert.Equal("DEMO", UI.Control(Of TextBox)(lfrm, "Txt_Sigla").Text)
+                   Assert.Equal("1", UI.Control(Of TextBox)(lfrm, "Txt_Id_Empresa").Text)
 
                    UI.Control(Of TextBox)(lfrm, "Txt_Sigla").Text = "DEMO4"
                    For Each lpar In {({"Txt_Cnpj", "11222333000181", "Txt_Cnpj_LostFocus"}), ({"Txt_Cep", "30140071", "Txt_Cep_LostFocus"}),
