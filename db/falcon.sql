@@ -73,8 +73,8 @@ USE `falcon_demo`;
 CREATE TABLE `empresa` (
   `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
   `id_empresa` BIGINT NULL UNIQUE,
-  `sigla` VARCHAR(255) NOT NULL DEFAULT '',
-  `razao_social` VARCHAR(255) NOT NULL DEFAULT '',
+  `sigla` VARCHAR(20) NOT NULL DEFAULT '',
+  `razao_social` VARCHAR(150) NOT NULL DEFAULT '',
   `cnpj` VARCHAR(20) NOT NULL DEFAULT '',
   `inscricao_estadual` VARCHAR(20) NOT NULL DEFAULT '',
   `inscricao_municipal` VARCHAR(20) NOT NULL DEFAULT '',
