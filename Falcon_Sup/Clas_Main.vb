@@ -59,17 +59,20 @@ Public Module Clas_Main
     ''' <summary>
     ''' Cifra simétrica: a mesma chamada cifra e decifra (Crypt(Crypt(x)) = x). Cada caractere
     ''' visível (! a ~) é espelhado dentro desse intervalo por uma chave que varia com a
-    ''' posição, então o resultado continua visível e sem quebras de linha.
+    ''' posição na linha, então o resultado continua visível e com as mesmas quebras de linha: um texto
+    ''' de várias linhas cifrado inteiro se decifra linha a linha (Frm_DB_Update).
     ''' </summary>
     Public Function Crypt(ByVal Value As String) As String
         If Value Is Nothing Then Return ""
         Dim lchr_Result() As Char = Value.ToCharArray()
+        Dim lint_Position As Integer = 0
         For i As Integer = 0 To lchr_Result.Length - 1
             Dim lint_Code As Integer = AscW(lchr_Result(i))
             If lint_Code >= 33 AndAlso lint_Code <= 126 Then
-                Dim lint_Key As Integer = AscW(Crypt_Key(i Mod Crypt_Key.Length)) + i
+                Dim lint_Key As Integer = AscW(Crypt_Key(lint_Position Mod Crypt_Key.Length)) + lint_Position
                 lchr_Result(i) = ChrW(33 + (((lint_Key - (lint_Code - 33)) Mod 94) + 94) Mod 94)
             End If
+            lint_Position = If(lint_Code = 10 OrElse lint_Code = 13, 0, lint_Position + 1)
         Next
         Return New String(lchr_Result)
     End Function

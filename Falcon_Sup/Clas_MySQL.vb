@@ -74,8 +74,33 @@ Public Module Clas_MySQL
         Return Now
     End Function
 
+    ''' <summary>
+    ''' Console SQL: executa um comando qualquer em Adodb_Connection. Um comando com resultado enche a
+    ''' grade com as suas colunas e linhas; os outros deixam a grade vazia. Devolve a mensagem do
+    ''' resultado (registros retornados ou afetados). Uma falha sobe como exceção, com a mensagem do
+    ''' servidor em Adodb_Connection.Errors.
+    ''' </summary>
     Public Function FillDataGridView_Result_Message(ByVal SQL As String, ByRef Grid As DataGridView) As String
-        Return ""
+        Dim lobj_Affected As Object = 0
+        Dim lrst As ADODB.Recordset = Adodb_Connection.Execute(SQL, lobj_Affected)
+        Grid.DataSource = Nothing
+        Grid.Rows.Clear()
+        Grid.Columns.Clear()
+        If lrst.State <> ADODB.ObjectStateEnum.adStateOpen Then Return CLng(lobj_Affected) & " registro(s) afetado(s)."
+
+        ' As colunas vêm do resultado, na ordem dele; nomes repetidos (a.id, b.id) ficam lado a lado.
+        For i As Integer = 0 To lrst.Fields.Count - 1
+            Grid.Columns.Add(lrst.Fields(i).Name, lrst.Fields(i).Name)
+        Next
+        While Not lrst.EOF
+            Dim lobj_Row(lrst.Fields.Count - 1) As Object
+            For i As Integer = 0 To lrst.Fields.Count - 1
+                lobj_Row(i) = lrst.Fields(i).Value
+            Next
+            Grid.Rows.Add(lobj_Row)
+            lrst.MoveNext()
+        End While
+        Return lrst.RecordCount & " registro(s) retornado(s)."
     End Function
 
     Public Sub FillDataGrid(ByVal SQL As String, ByRef Grid As DataGridView)

@@ -71,7 +71,8 @@ Public Class Frm_DB_Update
 
     Private Sub Tsp_Tools_Bars_Tsb_Record_Path_File_Click(sender As Object, e As EventArgs) Handles Tsp_Tools_Bars_Tsb_Record_Path_File.Click
         If Txt_Path_File.Text.Trim() <> "" Then
-            If Txt_Path_File.Text.Contains("\") Then
+            ' A file opened under Mono has a "/" path, not a "\" one; both mean a full path.
+            If Txt_Path_File.Text.Contains("\") OrElse Txt_Path_File.Text.Contains("/") Then
                 Saved_File(Txt_Path_File.Text.Trim() & IIf(Strings.Right(Txt_Path_File.Text.Trim(), 4) <> ".txt", ".txt", ""))
             Else
                 With Fbd_Aux
