@@ -58,7 +58,7 @@ Public Class DbToolsTests
         UI.Run(Sub()
                    Dim lfrm As Frm_BD_Backup_Tables = Open_Screen(Of Frm_BD_Backup_Tables)("Mnu_BD_Backup_Tables")
                    Answer_Dialog(New_Folder("missing")) : Click(lfrm, "Tsp_Tools_Bars_Tsb_Explorer")
-                   CType(UI.Field(lfrm, "Tsp_Tools_Bars_Tst_Path"), ToolStripTextBox).Text = IO.Path.Combine(IO.Path.GetTempPath, "falcon5_nao_existe")
+                   CType(UI.Field(lfrm, "Tsp_Tools_Bars_Tst_Path"), ToolStripTextBox).Text = IO.Path.Combine(IO.Path.GetTempPath, "falcon_dbtools_nao_existe")
                    Click(lfrm, "Tsp_Tools_Bars_Tsb_BackUp")
                    Assert.Equal({"O caminho selecionado para backup não existe!" & vbCrLf & vbCrLf & "Por favor, selecione um caminho válido."}, UI.Messages.ToArray)
                End Sub)
@@ -321,9 +321,10 @@ Public Class DbToolsTests
         Return UI.Control(Of DataGridView)(Form, "Dwg_Result")
     End Function
 
-    ''' <summary>A new empty folder of this test.</summary>
+    ''' <summary>An empty folder of this test (what an earlier run left there is removed).</summary>
     Private Shared Function New_Folder(ByVal Name As String) As String
-        Dim lstr_Dir As String = IO.Path.Combine(IO.Path.GetTempPath, "falcon5_" & Name & "_" & Guid.NewGuid.ToString("N").Substring(0, 8))
+        Dim lstr_Dir As String = IO.Path.Combine(IO.Path.GetTempPath, "falcon_dbtools_" & Name)
+        If IO.Directory.Exists(lstr_Dir) Then IO.Directory.Delete(lstr_Dir, True)
         IO.Directory.CreateDirectory(lstr_Dir)
         Return lstr_Dir
     End Function
