@@ -35,9 +35,13 @@ Public Class Clas_Objetos
     End Sub
     Public Shared Sub Set_Format_Field_Decimal(ByVal Form As Control, ByVal Table As String)
     End Sub
+    ''' <summary>Escreve o código no controle de nome Field do formulário.</summary>
     Public Shared Sub Set_Value_Field_Id(ByVal Form As Form, ByVal Field As String, ByVal Value As Double)
+        Form.Controls.Find(Field, True)(0).Text = Falcon_Sup.Clas_Main.Set_Double_MySql(Value)
     End Sub
+    ''' <summary>Escreve o texto no controle de nome Field do formulário.</summary>
     Public Shared Sub Set_Value_Field_Value_String(ByVal Form As Form, ByVal Field As String, ByVal Value As String)
+        Form.Controls.Find(Field, True)(0).Text = Value
     End Sub
     Public Shared Sub Set_Value_Field_Value_Decimal(ByVal Form As Form, ByVal Field As String, ByVal Value As Double)
     End Sub

@@ -1,12 +1,17 @@
 Public Module Mod_Business_Rules
+    ''' <summary>
+    ''' Critério das O.S. comerciais abertas (sem data de encerramento), com as colunas
+    ''' prefixadas por Alias_Name & "_" (`os_dt_encerramento`).
+    ''' </summary>
     Public Function Get_Criterion_Default_OrderService_Commercial_Open(ByVal Alias_Name As String) As String
-        Return ""
+        Return "`" & Alias_Name & "_dt_encerramento` IS NULL"
     End Function
     Public Function Get_Criterion_Id_Un_Consumer_Id_Notable_Point(ByVal Id As Double) As String
         Return ""
     End Function
+    ''' <summary>Critério dos itens (saida_det) da requisição do almoxarifado Id.</summary>
     Public Function Get_Criterion_Out_Details_Warehouse(ByVal Id As Double) As String
-        Return ""
+        Return "`id_saida` = " & Falcon_Sup.Clas_Main.Set_Double_MySql(Id)
     End Function
     Public Const Message_Notable_Point_Not_Segment_Medium_Voltage As String = ""
     Public Const Message_Notable_Point_Not_Segment_Low_Voltage As String = ""

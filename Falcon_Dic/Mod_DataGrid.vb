@@ -1,13 +1,103 @@
 Public Module Mod_DataGrid
+    ''' <summary>
+    ''' Troca os cabeçalhos do Gride pelos comentários das colunas (information_schema). Para
+    ''' cada i, as colunas cujo nome começa com Prefixes(i) recebem o comentário da coluna de
+    ''' mesmo nome, sem o prefixo, de Schemas(i).Tables(i); Prefixes = Nothing vale para todas as
+    ''' colunas.
+    ''' </summary>
     Public Sub Fill_DataGrigView_Replace_Headers(ByRef Grid As DataGridView, ByVal Prefixes As String(), ByVal Tables As String(), ByVal Schemas As String(), ByVal Options As String())
+        For lint_Idx As Integer = 0 To Tables.Length - 1
+            Dim lstr_Prefix As String = If(Prefixes Is Nothing, "", Prefixes(lint_Idx))
+            Dim lstr_Table As String = Tables(lint_Idx).Replace("`", "")
+            Dim lcmd As New ADODB.Command With {.ActiveConnection = Falcon_Sup.Clas_MySQL.Adodb_Connection,
+                .CommandText = "SELECT `COLUMN_NAME`, `COLUMN_COMMENT` FROM `information_schema`.`COLUMNS` WHERE `TABLE_SCHEMA` = ? AND `TABLE_NAME` = ? AND `COLUMN_COMMENT` <> ''"}
+            lcmd.Parameters.Add(lcmd.CreateParameter("schema", ADODB.DataTypeEnum.adVarChar, , , Schemas(lint_Idx).Replace("`", "")))
+            lcmd.Parameters.Add(lcmd.CreateParameter("table", ADODB.DataTypeEnum.adVarChar, , , lstr_Table))
+            Dim lrst As ADODB.Recordset = lcmd.Execute()
+            Dim ldic_Comments As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+            Do While Not lrst.EOF
+                ldic_Comments(lrst.Fields("COLUMN_NAME").Value) = lrst.Fields("COLUMN_COMMENT").Value
+                lrst.MoveNext()
+            Loop
+            For Each lcol As DataGridViewColumn In Grid.Columns
+                If lcol.Name.StartsWith(lstr_Prefix, StringComparison.OrdinalIgnoreCase) AndAlso ldic_Comments.ContainsKey(lcol.Name.Substring(lstr_Prefix.Length)) Then
+                    lcol.HeaderText = ldic_Comments(lcol.Name.Substring(lstr_Prefix.Length))
+                End If
+            Next
+        Next
     End Sub
     Public Sub Load_Sub_Tables_DataGridView(ByVal Table As String, ByVal Grids As DataGridView(), ByVal Criterion As String, Optional ByVal S1 As String = "", Optional ByVal F1 As Boolean = False, Optional ByVal Status As StatusStrip = Nothing, Optional ByVal Schema As String = "", Optional ByVal F2 As Boolean = False, Optional ByVal Setting As Integer = -1, Optional ByVal F3 As Boolean = False)
+        Dim lstr_Schema As String = IIf(Schema.Trim.Length > 0, Schema, Falcon_Sup.Clas_Main.Integracao.BD_Falcon).Replace("`", "")
+        For Each ldwg As DataGridView In Grids
+            Fill_DataGridView("SELECT * FROM `" & lstr_Schema & "`.`" & Table.Replace("`", "") & "`" & IIf(Criterion.Trim.Length > 0, " WHERE " & Criterion, ""), ldwg)
+            Fill_DataGrigView_Replace_Headers(ldwg, Nothing, {Table}, {lstr_Schema}, {"1"})
+        Next
     End Sub
+    ''' <summary>
+    ''' Executa o SELECT e mostra as linhas no Gride. As colunas que o Gride já tem com o mesmo
+    ''' nome ficam como estão (cabeçalho e ordem de exibição); as que faltam são criadas com o
+    ''' nome da coluna. Quem quer colunas novas limpa as colunas antes. NULL fica DBNull.
+    ''' </summary>
     Public Sub Fill_DataGridView(ByVal SQL As String, ByRef Grid As DataGridView)
+        Dim lrst As New ADODB.Recordset
+        If Not Falcon_Sup.Clas_MySQL.Query_Consult(SQL, lrst, True, True) Then Exit Sub
+        Grid.Rows.Clear()
+        Dim lint_Index(lrst.Fields.Count - 1) As Integer
+        For lint_Col As Integer = 0 To lrst.Fields.Count - 1
+            Dim lstr_Name As String = lrst.Fields(lint_Col).Name
+            If Not Grid.Columns.Contains(lstr_Name) Then
+                ' A ordenação fica com o menu do cabeçalho (Frm_Action_DataGridView).
+                Grid.Columns(Grid.Columns.Add(lstr_Name, lstr_Name)).SortMode = DataGridViewColumnSortMode.Programmatic
+            End If
+            lint_Index(lint_Col) = Grid.Columns(lstr_Name).Index
+        Next
+        Do While Not lrst.EOF
+            Dim lrow As New DataGridViewRow
+            lrow.CreateCells(Grid)
+            For lint_Col As Integer = 0 To lrst.Fields.Count - 1
+                lrow.Cells(lint_Index(lint_Col)).Value = lrst.Fields(lint_Col).Value
+            Next
+            Grid.Rows.Add(lrow)
+            lrst.MoveNext()
+        Loop
     End Sub
+    ''' <summary>
+    ''' Aplica ao Gride a ordem das colunas gravada para o usuário por
+    ''' Save_Cnf_User_Display_Index_All_Columns (tabela cnf_user_display_index da empresa).
+    ''' </summary>
     Public Sub Upd_DataGrigView_DisplayIndex(ByRef Grid As DataGridView)
+        Dim lcmd As New ADODB.Command With {.ActiveConnection = Falcon_Sup.Clas_MySQL.Adodb_Connection,
+            .CommandText = "SELECT `coluna`, `display_index` FROM `" & Falcon_Sup.Clas_Main.Integracao.BD_Falcon.Replace("`", "") & "`.`cnf_user_display_index` " &
+                           "WHERE `id_usuario` = ? AND `formulario` = ? AND `gride` = ? ORDER BY `display_index`"}
+        lcmd.Parameters.Add(lcmd.CreateParameter("id_usuario", ADODB.DataTypeEnum.adInteger, , , Falcon_Sup.Clas_Main.Usuario.Id))
+        lcmd.Parameters.Add(lcmd.CreateParameter("formulario", ADODB.DataTypeEnum.adVarChar, , , Grid.FindForm.Name))
+        lcmd.Parameters.Add(lcmd.CreateParameter("gride", ADODB.DataTypeEnum.adVarChar, , , Grid.Name))
+        Dim lrst As ADODB.Recordset = lcmd.Execute()
+        ' Em ordem crescente cada coluna vai para o seu lugar sem tirar as anteriores do delas.
+        Do While Not lrst.EOF
+            If Grid.Columns.Contains(lrst.Fields("coluna").Value) AndAlso lrst.Fields("display_index").Value < Grid.Columns.Count Then
+                Grid.Columns(lrst.Fields("coluna").Value).DisplayIndex = lrst.Fields("display_index").Value
+            End If
+            lrst.MoveNext()
+        Loop
     End Sub
+    ''' <summary>Grava para o usuário a ordem de exibição (DisplayIndex) de todas as colunas do Gride.</summary>
     Public Sub Save_Cnf_User_Display_Index_All_Columns(ByVal Grid As DataGridView)
+        Dim lstr_Table As String = "`" & Falcon_Sup.Clas_Main.Integracao.BD_Falcon.Replace("`", "") & "`.`cnf_user_display_index`"
+        Dim lcmd As New ADODB.Command With {.ActiveConnection = Falcon_Sup.Clas_MySQL.Adodb_Connection,
+            .CommandText = "DELETE FROM " & lstr_Table & " WHERE `id_usuario` = ? AND `formulario` = ? AND `gride` = ?"}
+        lcmd.Parameters.Add(lcmd.CreateParameter("id_usuario", ADODB.DataTypeEnum.adInteger, , , Falcon_Sup.Clas_Main.Usuario.Id))
+        lcmd.Parameters.Add(lcmd.CreateParameter("formulario", ADODB.DataTypeEnum.adVarChar, , , Grid.FindForm.Name))
+        lcmd.Parameters.Add(lcmd.CreateParameter("gride", ADODB.DataTypeEnum.adVarChar, , , Grid.Name))
+        lcmd.Execute()
+        lcmd.CommandText = "INSERT INTO " & lstr_Table & " (`id_usuario`, `formulario`, `gride`, `coluna`, `display_index`) VALUES (?, ?, ?, ?, ?)"
+        lcmd.Parameters.Add(lcmd.CreateParameter("coluna", ADODB.DataTypeEnum.adVarChar))
+        lcmd.Parameters.Add(lcmd.CreateParameter("display_index", ADODB.DataTypeEnum.adInteger))
+        For Each lcol As DataGridViewColumn In Grid.Columns
+            lcmd.Parameters(3).Value = lcol.Name
+            lcmd.Parameters(4).Value = lcol.DisplayIndex
+            lcmd.Execute()
+        Next
     End Sub
     Public Sub Export_DataGridView(ByVal Grid As DataGridView)
     End Sub

@@ -131,10 +131,37 @@ Public Module Clas_Main
         End Try
     End Function
 
+    ''' <summary>Marca ou desmarca todos os nós do TreeView, em todos os níveis.</summary>
     Public Sub Check_Uncheck_All_Node_TreeView(ByVal Tree As TreeView, ByVal Checked As Boolean)
+        For Each lnod As TreeNode In Tree.Nodes
+            Check_Uncheck_Node(lnod, Checked)
+        Next
     End Sub
 
+    Private Sub Check_Uncheck_Node(ByVal Node As TreeNode, ByVal Checked As Boolean)
+        Node.Checked = Checked
+        For Each lnod As TreeNode In Node.Nodes
+            Check_Uncheck_Node(lnod, Checked)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' AfterCheck comum dos TreeViews: o nó que o usuário marca ou desmarca leva junto os seus
+    ''' filhos, e um nó marcado marca também os seus pais. As mudanças feitas aqui (Action
+    ''' Unknown) não se propagam de novo.
+    ''' </summary>
     Public Sub TreeView_AfterCheck(ByVal sender As Object, ByVal e As TreeViewEventArgs)
+        If e.Action = TreeViewAction.Unknown Then Exit Sub
+        For Each lnod As TreeNode In e.Node.Nodes
+            Check_Uncheck_Node(lnod, e.Node.Checked)
+        Next
+        If e.Node.Checked Then
+            Dim lnod_Parent As TreeNode = e.Node.Parent
+            Do While lnod_Parent IsNot Nothing
+                lnod_Parent.Checked = True
+                lnod_Parent = lnod_Parent.Parent
+            Loop
+        End If
     End Sub
 
     Public Sub Get_Period_Between_DateTimePicker(ByVal Dtp_Start As DateTimePicker, ByVal Dtp_Finish As DateTimePicker, ByVal Period As Integer)

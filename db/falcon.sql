@@ -79,6 +79,99 @@ CREATE TABLE `empresa` (
 );
 INSERT INTO `empresa` (`id`, `sigla`, `razao_social`) VALUES (1, 'DEMO', 'Distribuidora Demo de Energia');
 
+-- Commercial service orders, warehouse materials and the grid dialogs
+-- Order of the grid columns each user set (Mod_DataGrid.Save_Cnf_User_Display_Index_All_Columns).
+CREATE TABLE `cnf_user_display_index` (
+  `id_usuario` INT NOT NULL,
+  `formulario` VARCHAR(100) NOT NULL,
+  `gride` VARCHAR(100) NOT NULL,
+  `coluna` VARCHAR(64) NOT NULL,
+  `display_index` INT NOT NULL,
+  PRIMARY KEY (`id_usuario`, `formulario`, `gride`, `coluna`)
+);
+
+-- Consumer units: only the columns the service orders show (the full list belongs to the
+-- consumer-unit screens).
+CREATE TABLE `un_consumidor` (
+  `id` BIGINT NOT NULL PRIMARY KEY COMMENT 'U.C.',
+  `nome` VARCHAR(150) NOT NULL DEFAULT '' COMMENT 'Consumidor'
+);
+CREATE VIEW `vw_un_consumidor` AS SELECT * FROM `un_consumidor`;
+
+-- CALL sql_commercial_service_order('<user>_os', "<criterion on `os`.`col`>"): the session's
+-- tmp_<user>_os with the orders of linkcenter (os_*) and their consumer unit (uc_*; uc_id 0 = none).
+DELIMITER $$
+CREATE PROCEDURE `sql_commercial_service_order`(IN p_tmp VARCHAR(64), IN p_where TEXT)
+BEGIN
+  SET @lstr_sql = CONCAT('DROP TEMPORARY TABLE IF EXISTS `tmp_', p_tmp, '`');
+  PREPARE lstm FROM @lstr_sql; EXECUTE lstm; DEALLOCATE PREPARE lstm;
+  SET @lstr_sql = CONCAT('CREATE TEMPORARY TABLE `tmp_', p_tmp, '` AS SELECT ',
+    'os.`id` AS `os_id`, os.`protocolo` AS `os_protocolo`, os.`sub_protocolo` AS `os_sub_protocolo`, ',
+    'os.`servico` AS `os_servico`, os.`dt_abertura` AS `os_dt_abertura`, os.`dt_encerramento` AS `os_dt_encerramento`, ',
+    'IFNULL(uc.`id`, 0) AS `uc_id`, uc.`nome` AS `uc_nome` ',
+    'FROM `linkcenter`.`os` os LEFT JOIN `vw_un_consumidor` uc ON uc.`id` = os.`id_un_consumidor`',
+    IF(IFNULL(p_where, '') <> '', CONCAT(' WHERE ', p_where), ''));
+  PREPARE lstm FROM @lstr_sql; EXECUTE lstm; DEALLOCATE PREPARE lstm;
+END$$
+
+-- CALL sql_material_almox('<user>_mat', '<criterion>'): the session's tmp_<user>_mat with the
+-- materials (ma_*) of almox and their family (fa_*).
+CREATE PROCEDURE `sql_material_almox`(IN p_tmp VARCHAR(64), IN p_where TEXT)
+BEGIN
+  SET @lstr_sql = CONCAT('DROP TEMPORARY TABLE IF EXISTS `tmp_', p_tmp, '`');
+  PREPARE lstm FROM @lstr_sql; EXECUTE lstm; DEALLOCATE PREPARE lstm;
+  SET @lstr_sql = CONCAT('CREATE TEMPORARY TABLE `tmp_', p_tmp, '` AS SELECT ',
+    'ma.`id` AS `ma_id`, ma.`descricao` AS `ma_descricao`, ma.`unidade` AS `ma_unidade`, ',
+    'fa.`id` AS `fa_id`, fa.`descricao` AS `fa_descricao` ',
+    'FROM `almox`.`material` ma LEFT JOIN `almox`.`familia` fa ON fa.`id` = ma.`id_familia`',
+    IF(IFNULL(p_where, '') <> '', CONCAT(' WHERE ', p_where), ''));
+  PREPARE lstm FROM @lstr_sql; EXECUTE lstm; DEALLOCATE PREPARE lstm;
+END$$
+DELIMITER ;
+
 -- ===================== almox (BD_Almox) and linkcenter (BD_LinkCenter) =====================
 CREATE DATABASE `almox` DEFAULT CHARACTER SET utf8mb4;
 CREATE DATABASE `linkcenter` DEFAULT CHARACTER SET utf8mb4;
+
+-- Commercial service orders, warehouse materials and the grid dialogs
+-- Column comments become grid headers.
+USE `almox`;
+CREATE TABLE `familia` (
+  `id` BIGINT NOT NULL PRIMARY KEY COMMENT 'Cód. Família',
+  `descricao` VARCHAR(100) NOT NULL DEFAULT '' COMMENT 'Família'
+);
+CREATE TABLE `material` (
+  `id` BIGINT NOT NULL PRIMARY KEY COMMENT 'Código',
+  `descricao` VARCHAR(150) NOT NULL DEFAULT '' COMMENT 'Material',
+  `unidade` VARCHAR(10) NOT NULL DEFAULT '' COMMENT 'Unidade',
+  `id_familia` BIGINT NULL COMMENT 'Família'
+);
+-- Warehouse requisitions (Mod_Query.Set_Dmv_Requisicao_Almoxarifado) and their items.
+CREATE TABLE `saida` (
+  `id` BIGINT NOT NULL PRIMARY KEY COMMENT 'Requisição',
+  `descricao` VARCHAR(255) NOT NULL DEFAULT '' COMMENT 'Descrição',
+  `dt_requisicao` DATETIME NOT NULL COMMENT 'Data Requisição',
+  `dt_saida` DATETIME NULL COMMENT 'Data Saída',
+  `id_ordem` BIGINT NOT NULL DEFAULT 0 COMMENT 'Cód. Ordem',
+  `ordem` VARCHAR(30) NOT NULL DEFAULT '' COMMENT 'Ordem',
+  `sub_ordem` VARCHAR(30) NOT NULL DEFAULT '' COMMENT 'Sub-Ordem',
+  `tipo_ordem` VARCHAR(10) NOT NULL DEFAULT '' COMMENT 'Tipo'
+);
+CREATE TABLE `saida_det` (
+  `id` BIGINT NOT NULL AUTO_INCREMENT PRIMARY KEY COMMENT 'Item',
+  `id_saida` BIGINT NOT NULL COMMENT 'Requisição',
+  `id_material` BIGINT NOT NULL COMMENT 'Material',
+  `quantidade` DECIMAL(14,3) NOT NULL DEFAULT 0 COMMENT 'Quantidade',
+  KEY (`id_saida`)
+);
+
+USE `linkcenter`;
+CREATE TABLE `os` (
+  `id` BIGINT NOT NULL PRIMARY KEY COMMENT 'O.S.',
+  `protocolo` BIGINT NOT NULL DEFAULT 0 COMMENT 'Protocolo',
+  `sub_protocolo` INT NOT NULL DEFAULT 0 COMMENT 'Sub-Protocolo',
+  `servico` VARCHAR(100) NOT NULL DEFAULT '' COMMENT 'Serviço',
+  `dt_abertura` DATETIME NOT NULL COMMENT 'Abertura',
+  `dt_encerramento` DATETIME NULL COMMENT 'Encerramento',
+  `id_un_consumidor` BIGINT NULL COMMENT 'U.C.'
+);

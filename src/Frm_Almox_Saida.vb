@@ -101,6 +101,12 @@ Public Class Frm_Almox_Saida
             '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
             If e.Button = MouseButtons.Left Then
                 '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
+                If New Frm_Action_DataGridView(DirectCast(sender, DataGridView), e.ColumnIndex, Control.MousePosition).ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+                    '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
+                    Call New Frm_Reorder_DataGridView(DirectCast(sender, DataGridView)).ShowDialog(Me)
+                    '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
+                End If
+                '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
             ElseIf e.Button = MouseButtons.Right Then
                 '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
                 With New Frm_Filters_DataGridView(DirectCast(sender, DataGridView), e.ColumnIndex, Control.MousePosition, sender.Item(e.ColumnIndex, 0).Value.GetType)

@@ -87,7 +87,12 @@ Public Class Frm_Os_Comercial
         With sender
             If .Rows.Count > 0 Then
                 If e.Button = Windows.Forms.MouseButtons.Left Then
-
+                    'Ordenação da coluna; o OK pede a reordenação das colunas.
+                    Dim Obj_Action As Frm_Action_DataGridView = New Frm_Action_DataGridView(sender, e.ColumnIndex, Windows.Forms.Control.MousePosition)
+                    If Obj_Action.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+                        Dim Obj_Reorder As Frm_Reorder_DataGridView = New Frm_Reorder_DataGridView(sender)
+                        Obj_Reorder.ShowDialog(Me)
+                    End If
                 ElseIf e.Button = Windows.Forms.MouseButtons.Right Then
                     Dim Obj_Filters As Frm_Filters_DataGridView = New Frm_Filters_DataGridView(sender, e.ColumnIndex, Windows.Forms.Control.MousePosition, .Item(e.ColumnIndex, 0).Value.GetType)
                     With Obj_Filters

@@ -44,6 +44,7 @@ Partial Class Frm_Principal
         Me.Mnu_Comercial = New System.Windows.Forms.ToolStripMenuItem()
         Me.Mnu_Os_Comercial = New System.Windows.Forms.ToolStripMenuItem()
         Me.Mnu_Almox_Saida = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Mnu_Os_Requisicao_Almox = New System.Windows.Forms.ToolStripMenuItem()
         Me.Mnu_Rede = New System.Windows.Forms.ToolStripMenuItem()
         Me.Mnu_DePara_Un_Transformador = New System.Windows.Forms.ToolStripMenuItem()
         Me.Mnu_Trf_Pip_Pnt = New System.Windows.Forms.ToolStripMenuItem()
@@ -166,7 +167,7 @@ Partial Class Frm_Principal
         '
         'Mnu_Comercial
         '
-        Me.Mnu_Comercial.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Mnu_Os_Comercial, Me.Mnu_Almox_Saida})
+        Me.Mnu_Comercial.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Mnu_Os_Comercial, Me.Mnu_Almox_Saida, Me.Mnu_Os_Requisicao_Almox})
         Me.Mnu_Comercial.Name = "Mnu_Comercial"
         Me.Mnu_Comercial.Text = "&Comercial"
         '
@@ -179,6 +180,11 @@ Partial Class Frm_Principal
         '
         Me.Mnu_Almox_Saida.Name = "Mnu_Almox_Saida"
         Me.Mnu_Almox_Saida.Text = "Requisição de &Materiais (Almoxarifado)"
+        '
+        'Mnu_Os_Requisicao_Almox
+        '
+        Me.Mnu_Os_Requisicao_Almox.Name = "Mnu_Os_Requisicao_Almox"
+        Me.Mnu_Os_Requisicao_Almox.Text = "O.S. - Requisição do &Almoxarifado"
         '
         'Mnu_Rede
         '
@@ -253,6 +259,7 @@ Partial Class Frm_Principal
     Friend WithEvents Mnu_Comercial As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Mnu_Os_Comercial As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Mnu_Almox_Saida As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu_Os_Requisicao_Almox As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Mnu_Rede As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Mnu_DePara_Un_Transformador As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Mnu_Trf_Pip_Pnt As System.Windows.Forms.ToolStripMenuItem

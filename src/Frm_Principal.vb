@@ -113,6 +113,10 @@ Public Class Frm_Principal
         Open_Form(New Frm_Almox_Saida(Method_Exclude_Form_List), True)
     End Sub
 
+    Private Sub Mnu_Os_Requisicao_Almox_Click(sender As Object, e As EventArgs) Handles Mnu_Os_Requisicao_Almox.Click
+        Open_Form(New Frm_Os_Requisicao_Almox)
+    End Sub
+
     Private Sub Mnu_DePara_Un_Transformador_Click(sender As Object, e As EventArgs) Handles Mnu_DePara_Un_Transformador.Click
         Open_Form(New Frm_DePara_Un_Transformador(Method_Exclude_Form_List), True)
     End Sub
