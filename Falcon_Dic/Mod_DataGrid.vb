@@ -36,22 +36,33 @@ Public Module Mod_DataGrid
     ''' <summary>
     ''' Executa o SELECT e mostra as linhas no Gride. As colunas que o Gride já tem com o mesmo
     ''' nome ficam como estão (cabeçalho e ordem de exibição); as que faltam são criadas com o
-    ''' nome da coluna. Quem quer colunas novas limpa as colunas antes. NULL fica DBNull.
+    ''' nome e o tipo (ValueType) da coluna, para ordenar datas e números pelo valor. Quem quer
+    ''' colunas novas limpa as colunas antes. NULL fica DBNull.
     ''' </summary>
     Public Sub Fill_DataGridView(ByVal SQL As String, ByRef Grid As DataGridView)
         Dim lrst As New ADODB.Recordset
         If Not Falcon_Sup.Clas_MySQL.Query_Consult(SQL, lrst, True, True) Then Exit Sub
         Grid.Rows.Clear()
         Dim lint_Index(lrst.Fields.Count - 1) As Integer
+        Dim lbln_Typed(lrst.Fields.Count - 1) As Boolean
         For lint_Col As Integer = 0 To lrst.Fields.Count - 1
             Dim lstr_Name As String = lrst.Fields(lint_Col).Name
-            If Not Grid.Columns.Contains(lstr_Name) Then
+            lbln_Typed(lint_Col) = Grid.Columns.Contains(lstr_Name)
+            If Not lbln_Typed(lint_Col) Then
                 ' A ordenação fica com o menu do cabeçalho (Frm_Action_DataGridView).
                 Grid.Columns(Grid.Columns.Add(lstr_Name, lstr_Name)).SortMode = DataGridViewColumnSortMode.Programmatic
             End If
             lint_Index(lint_Col) = Grid.Columns(lstr_Name).Index
         Next
         Do While Not lrst.EOF
+            For lint_Col As Integer = 0 To lrst.Fields.Count - 1
+                ' O tipo da coluna nova (e das suas células) é o do primeiro valor que não é NULL.
+                If Not lbln_Typed(lint_Col) AndAlso Not IsDBNull(lrst.Fields(lint_Col).Value) Then
+                    Grid.Columns(lint_Index(lint_Col)).ValueType = lrst.Fields(lint_Col).Value.GetType
+                    Grid.Columns(lint_Index(lint_Col)).CellTemplate.ValueType = lrst.Fields(lint_Col).Value.GetType
+                    lbln_Typed(lint_Col) = True
+                End If
+            Next
             Dim lrow As New DataGridViewRow
             lrow.CreateCells(Grid)
             For lint_Col As Integer = 0 To lrst.Fields.Count - 1
@@ -76,10 +87,23 @@ Public Module Mod_DataGrid
         ' Em ordem crescente cada coluna vai para o seu lugar sem tirar as anteriores do delas.
         Do While Not lrst.EOF
             If Grid.Columns.Contains(lrst.Fields("coluna").Value) AndAlso lrst.Fields("display_index").Value < Grid.Columns.Count Then
-                Grid.Columns(lrst.Fields("coluna").Value).DisplayIndex = lrst.Fields("display_index").Value
+                Set_DataGridView_Column_DisplayIndex(Grid.Columns(lrst.Fields("coluna").Value), lrst.Fields("display_index").Value)
             End If
             lrst.MoveNext()
         Loop
+    End Sub
+    ''' <summary>
+    ''' Põe a coluna na posição de exibição Value. No Mono, a coluna que chega a uma posição
+    ''' ocupada fica do lado de onde veio (uma posição antes ou depois de Value); então ela (ou a
+    ''' coluna que ficou em Value) é passada adiante para ficar exatamente em Value.
+    ''' </summary>
+    Public Sub Set_DataGridView_Column_DisplayIndex(ByVal Column As DataGridViewColumn, ByVal Value As Integer)
+        Column.DisplayIndex = Value
+        If Column.DisplayIndex > Value Then
+            Column.DataGridView.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.DisplayIndex = Value).DisplayIndex = Value + 2
+        ElseIf Column.DisplayIndex < Value Then
+            Column.DisplayIndex = Value + 1
+        End If
     End Sub
     ''' <summary>Grava para o usuário a ordem de exibição (DisplayIndex) de todas as colunas do Gride.</summary>
     Public Sub Save_Cnf_User_Display_Index_All_Columns(ByVal Grid As DataGridView)

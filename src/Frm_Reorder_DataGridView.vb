@@ -94,7 +94,7 @@ Public Class Frm_Reorder_DataGridView
             With Dwg_Owner.Columns
                 ' Cell 2 holds the column's Index as an Integer, so Item finds the column by
                 ' position, not by name.
-                .Item(Row.Cells(2).Value).DisplayIndex = Row.Cells(3).Value
+                Falcon_Dic.Mod_DataGrid.Set_DataGridView_Column_DisplayIndex(.Item(Row.Cells(2).Value), Row.Cells(3).Value)
             End With
         Next
         Me.DialogResult = System.Windows.Forms.DialogResult.OK

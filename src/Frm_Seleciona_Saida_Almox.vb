@@ -135,6 +135,7 @@ Public Class Frm_Seleciona_Saida_Almox
                 Else
                     MessageBox.Show("Voxê precisa informar uma requisição do almoxarifado!", Clas_Main.Default_MessageBox_System, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Txt_Id_Saida_Almox.Select()
+                    Exit Sub
                 End If
 
             Else
@@ -147,6 +148,8 @@ Public Class Frm_Seleciona_Saida_Almox
             End If
 
         End If
+
+        Me.DialogResult = Windows.Forms.DialogResult.OK
 
     End Sub
 
