@@ -101,11 +101,16 @@ Public Class Frm_Almox_Saida
             '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
             If e.Button = MouseButtons.Left Then
                 '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
-                If New Frm_Action_DataGridView(DirectCast(sender, DataGridView), e.ColumnIndex, Control.MousePosition).ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+                With New Frm_Action_DataGridView(DirectCast(sender, DataGridView), e.ColumnIndex, Control.MousePosition)
                     '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
-                    Call New Frm_Reorder_DataGridView(DirectCast(sender, DataGridView)).ShowDialog(Me)
+                    If .ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+                        '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
+                        Dim Frm_Reorder As New Frm_Reorder_DataGridView(DirectCast(sender, DataGridView))
+                        Frm_Reorder.ShowDialog(Me)
+                        '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
+                    End If
                     '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
-                End If
+                End With
                 '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
             ElseIf e.Button = MouseButtons.Right Then
                 '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''

@@ -167,6 +167,10 @@ Public Class CommercialOrdersTests
                                                           Next
                                                       End Sub)
                    Assert.Equal({"65001", "65003"}, Values(ldwg, "ma_id").OrderBy(Function(v) v))
+
+                   UI.When(Of Frm_Action_DataGridView)(Sub(f) UI.Invoke(f, "Rbt_Sort_Descendent_Click", Nothing, EventArgs.Empty))
+                   Header_Click(lfrm, ldwg, "ma_id", MouseButtons.Left)
+                   Assert.Equal({"65003", "65001"}, Values(ldwg, "ma_id"))
                End Sub)
     End Sub
 
