@@ -94,7 +94,7 @@ CREATE TABLE `cnf_user_display_index` (
 -- consumer-unit screens).
 CREATE TABLE `un_consumidor` (
   `id` BIGINT NOT NULL PRIMARY KEY COMMENT 'U.C.',
-  `nome` VARCHAR(150) NOT NULL DEFAULT '' COMMENT 'Consumidor'
+  `descricao` VARCHAR(100) NOT NULL DEFAULT '' COMMENT 'Consumidor'
 );
 CREATE VIEW `vw_un_consumidor` AS SELECT * FROM `un_consumidor`;
 
@@ -108,7 +108,7 @@ BEGIN
   SET @lstr_sql = CONCAT('CREATE TEMPORARY TABLE `tmp_', p_tmp, '` AS SELECT ',
     'os.`id` AS `os_id`, os.`protocolo` AS `os_protocolo`, os.`sub_protocolo` AS `os_sub_protocolo`, ',
     'os.`servico` AS `os_servico`, os.`dt_abertura` AS `os_dt_abertura`, os.`dt_encerramento` AS `os_dt_encerramento`, ',
-    'IFNULL(uc.`id`, 0) AS `uc_id`, uc.`nome` AS `uc_nome` ',
+    'IFNULL(uc.`id`, 0) AS `uc_id`, uc.`descricao` AS `uc_descricao` ',
     'FROM `linkcenter`.`os` os LEFT JOIN `vw_un_consumidor` uc ON uc.`id` = os.`id_un_consumidor`',
     IF(IFNULL(p_where, '') <> '', CONCAT(' WHERE ', p_where), ''));
   PREPARE lstm FROM @lstr_sql; EXECUTE lstm; DEALLOCATE PREPARE lstm;

@@ -34,7 +34,7 @@ Public Class CommercialOrdersTests
 
     <Fact>
     Public Sub Service_Orders_Open_With_Headers_And_Search_Lists_Them_Again()
-        Db.Exec("INSERT INTO `falcon_demo`.`un_consumidor` (`id`, `nome`) VALUES (6101, 'CLIENTE 6')")
+        Db.Exec("INSERT INTO `falcon_demo`.`un_consumidor` (`id`, `descricao`) VALUES (6101, 'CLIENTE 6')")
         Db.Exec(Os_Insert, 61001, "LIGAÇÃO 6", New Date(2020, 1, 2), DBNull.Value, DBNull.Value)
         Db.Exec(Os_Insert, 61002, "RELIGAÇÃO 6", New Date(2020, 1, 3), DBNull.Value, 6101)
         Db.Exec(Os_Insert, 61003, "CORTE 6", New Date(2020, 1, 4), New Date(2020, 2, 1), DBNull.Value)
