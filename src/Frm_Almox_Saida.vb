@@ -101,6 +101,17 @@ Public Class Frm_Almox_Saida
             '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
             If e.Button = MouseButtons.Left Then
                 '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
+                With New Frm_Action_DataGridView(DirectCast(sender, DataGridView), e.ColumnIndex, Control.MousePosition)
+                    '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
+                    If .ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+                        '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
+                        Dim Frm_Reorder As New Frm_Reorder_DataGridView(DirectCast(sender, DataGridView))
+                        Frm_Reorder.ShowDialog(Me)
+                        '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
+                    End If
+                    '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
+                End With
+                '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
             ElseIf e.Button = MouseButtons.Right Then
                 '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
                 With New Frm_Filters_DataGridView(DirectCast(sender, DataGridView), e.ColumnIndex, Control.MousePosition, sender.Item(e.ColumnIndex, 0).Value.GetType)
