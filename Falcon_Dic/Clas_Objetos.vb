@@ -28,10 +28,47 @@ Public Class Clas_Objetos
     Public Shared Function CO_Criterio_Setting_Parameters_Filter(ByVal Criterion As String) As String
         Return ""
     End Function
+    ''' <summary>
+    ''' Controles do formulário ligados às colunas da tabela (ou view) do banco da empresa: o Name
+    ''' sem o prefixo de três letras é o nome da coluna (Txt_Descricao -> descricao). Value, Text e
+    ''' Flag não mudam o resultado. Tabela inexistente dá uma lista vazia.
+    ''' </summary>
     Public Shared Function Get_Fields_Control(ByVal Form As Control, ByVal Table As String, ByVal Value As Integer, ByVal Text As String, ByVal Flag As Boolean) As Control()
-        Return Nothing
+        Dim llst_Controls As New List(Of Control)
+        Dim llst_Columns As New List(Of String)
+        Dim lcmd_Columns As New ADODB.Command With {.ActiveConnection = Falcon_Sup.Clas_MySQL.Adodb_Connection, .CommandText = "SELECT `COLUMN_NAME` FROM `information_schema`.`COLUMNS` WHERE `TABLE_SCHEMA` = ? AND `TABLE_NAME` = ?"}
+        lcmd_Columns.Parameters.Add(lcmd_Columns.CreateParameter("schema", ADODB.DataTypeEnum.adVarChar, , , Falcon_Sup.Clas_Main.Integracao.BD_Falcon.Replace("`", "")))
+        lcmd_Columns.Parameters.Add(lcmd_Columns.CreateParameter("table", ADODB.DataTypeEnum.adVarChar, , , Table.Replace("`", "")))
+        Dim lrst_Columns As ADODB.Recordset = lcmd_Columns.Execute()
+        While Not lrst_Columns.EOF
+            llst_Columns.Add(lrst_Columns.Fields("COLUMN_NAME").Value.ToString.ToLower)
+            lrst_Columns.MoveNext()
+        End While
+        Add_Fields_Control(Form, llst_Columns, llst_Controls)
+        Return llst_Controls.ToArray
     End Function
+
+    Private Shared Sub Add_Fields_Control(ByVal Parent As Control, ByVal Columns As List(Of String), ByVal Controls As List(Of Control))
+        For Each lctr_Control As Control In Parent.Controls
+            If Columns.Contains(Falcon_Sup.Mod_Head.Normalize_Table_Name(lctr_Control.Name)) Then Controls.Add(lctr_Control)
+            Add_Fields_Control(lctr_Control, Columns, Controls)
+        Next
+    End Sub
+
+    ''' <summary>Método público dos formulários que recebe o registro escolhido na pesquisa de uma sub-tabela (Id, Table_Name).</summary>
+    Private Const CO_Method_Search_Sub_Tables As String = "Localizar_Sub_Tabelas"
+
+    ''' <summary>
+    ''' Pesquisa da sub-tabela de um botão Btn_Localiza_[Sub_Tabela] (o sufixo do grupo já foi
+    ''' tirado pelo formulário): abre a pesquisa sobre a view da sub-tabela (ou a tabela, sem view)
+    ''' e devolve o registro escolhido a Form.Localizar_Sub_Tabelas(Id, sub-tabela). A (critério),
+    ''' B (ordem) e C (agrupamento) vão para a pesquisa; Flag é o P15_Prefix.
+    ''' </summary>
     Public Shared Sub Search_Sub_Table_Click(ByVal Form As Form, ByVal Button As Button, ByVal A As String, ByVal B As String, ByVal C As String, ByVal Flag As Boolean)
+        Dim lstr_Table As String = Button.Name.Replace(CO_Button_Search & "_", "").ToLower
+        Dim lstr_Search As String = "vw_" & lstr_Table
+        If Not Mod_Structure_Table.Valid_Table_Exists(lstr_Search, "") Then lstr_Search = lstr_Table
+        Clas_Pesquisa.Search_Table_Dinamic(Form, CO_Method_Search_Sub_Tables, lstr_Search, A, B, Nothing, C, 0, Flag, False, False, lstr_Table)
     End Sub
     Public Shared Sub Set_Format_Field_Decimal(ByVal Form As Control, ByVal Table As String)
     End Sub

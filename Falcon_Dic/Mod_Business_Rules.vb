@@ -2,8 +2,9 @@ Public Module Mod_Business_Rules
     Public Function Get_Criterion_Default_OrderService_Commercial_Open(ByVal Alias_Name As String) As String
         Return ""
     End Function
+    ''' <summary>Critério das cargas (unidades consumidoras, pontos de iluminação) ligadas ao ponto notável.</summary>
     Public Function Get_Criterion_Id_Un_Consumer_Id_Notable_Point(ByVal Id As Double) As String
-        Return ""
+        Return "`id_ponto_notavel` = " & Id
     End Function
     Public Function Get_Criterion_Out_Details_Warehouse(ByVal Id As Double) As String
         Return ""
@@ -16,7 +17,18 @@ Public Module Mod_Business_Rules
     Public Function IsValid_Notable_Point_Not_Segment_Low_Voltage(ByVal Id_Notable_Point As Double, ByVal Criterion As String) As Boolean
         Return False
     End Function
+    ''' <summary>
+    ''' Regra da transferência de cargas entre pontos notáveis: os dois pontos precisam estar
+    ''' cadastrados. Devolve "" quando a transferência pode ser feita, senão a mensagem a mostrar.
+    ''' Criterion ("`id` IN(...)") traz as unidades da tela; a regra não depende delas.
+    ''' </summary>
     Public Function IsValid_Trf_Consumer_Unit_Notable_Point_Structure(ByVal Id_New As Double, ByVal Id_Old As Double, ByVal Criterion As String) As String
+        If Falcon_Sup.Mod_Hand.Get_Count_Registry_Table(Clas_Objetos.CO_Table_Ponto_Notavel, "`id` = " & Id_Old, Falcon_Sup.Clas_Main.Integracao.BD_Falcon) = 0 Then
+            Return "O ponto notável origem não está cadastrado!"
+        End If
+        If Falcon_Sup.Mod_Hand.Get_Count_Registry_Table(Clas_Objetos.CO_Table_Ponto_Notavel, "`id` = " & Id_New, Falcon_Sup.Clas_Main.Integracao.BD_Falcon) = 0 Then
+            Return "O ponto notável destino não está cadastrado!"
+        End If
         Return ""
     End Function
 End Module

@@ -1,26 +1,118 @@
 Public Module Mod_Query
+    ''' <summary>
+    ''' Critério dos segmentos de rede que tocam o ponto notável: Position 1 ou 2 é a ponta do
+    ''' segmento (`id_ponto_notavel_1` / `_2`); qualquer outro valor aceita as duas pontas.
+    ''' </summary>
+    Private Function Get_Criterion_Segment_Notable_Point(ByVal Id_Notable_Point As Long, ByVal Position As Integer) As String
+        Select Case Position
+            Case 1, 2
+                Return "`id_ponto_notavel_" & Position & "` = " & Id_Notable_Point
+            Case Else
+                Return "(`id_ponto_notavel_1` = " & Id_Notable_Point & " OR `id_ponto_notavel_2` = " & Id_Notable_Point & ")"
+        End Select
+    End Function
+
+    ''' <summary>
+    ''' Primeiro valor positivo de Field nos segmentos de baixa tensão (Low_Voltage) ou de média e
+    ''' baixa tensão que tocam o ponto notável e atendem o critério extra; 0 quando não há.
+    ''' </summary>
+    Private Function Get_Id_Flow_In_Notable_Point(ByVal Field As String, ByVal Id_Notable_Point As Long, ByVal Position As Integer, ByVal Criterion As String, ByVal Low_Voltage As Boolean) As Double
+        Dim lstr_Criterion As String = Get_Criterion_Segment_Notable_Point(Id_Notable_Point, Position) & " AND `" & Field & "` > 0" & Criterion
+        Dim ldbl_Id As Double = Falcon_Sup.Mod_Hand.Get_Value_Field_Table(Field, Clas_Objetos.CO_Table_Segmento_Baixa_Tensao, lstr_Criterion, 0, Falcon_Sup.Clas_Main.Integracao.BD_Falcon, False, True)
+        If ldbl_Id = 0 AndAlso Not Low_Voltage Then ldbl_Id = Falcon_Sup.Mod_Hand.Get_Value_Field_Table(Field, Clas_Objetos.CO_Table_Segmento_Media_Tensao, lstr_Criterion, 0, Falcon_Sup.Clas_Main.Integracao.BD_Falcon, False, True)
+        Return ldbl_Id
+    End Function
+
+    ''' <summary>Subestação que alimenta o ponto notável (pelos segmentos de rede ligados a ele); 0 quando não há.</summary>
     Public Function Get_Id_Substation_In_Notable_Point(ByVal Id_Notable_Point As Long, ByVal Position As Integer) As Double
-        Return 0
+        Return Get_Id_Flow_In_Notable_Point("id_subestacao", Id_Notable_Point, Position, "", False)
     End Function
+
+    ''' <summary>Alimentador da subestação que chega ao ponto notável; 0 quando não há.</summary>
     Public Function Get_Id_Feeder_In_Notable_Point(ByVal Id_Notable_Point As Long, ByVal Position As Integer, ByVal Id_Substation As Long) As Double
-        Return 0
+        Return Get_Id_Flow_In_Notable_Point("id_alimentador", Id_Notable_Point, Position, " AND `id_subestacao` = " & Id_Substation, False)
     End Function
+
+    ''' <summary>Unidade transformadora da rede de baixa tensão que chega ao ponto notável; 0 quando não há.</summary>
     Public Function Get_Id_Un_Transformer_In_Notable_Point(ByVal Id_Notable_Point As Long, ByVal Position As Integer, ByVal Id_Substation As Long, ByVal Id_Feeder As Long) As Double
-        Return 0
+        Return Get_Id_Flow_In_Notable_Point("id_un_transformador", Id_Notable_Point, Position, " AND `id_subestacao` = " & Id_Substation & " AND `id_alimentador` = " & Id_Feeder, True)
     End Function
+
+    ''' <summary>Unidade seccionadora que protege a unidade transformadora; 0 quando não há.</summary>
     Public Function Get_Id_Un_Seccionador_In_Un_Transformer(ByVal Id_Un_Transformer As Long, ByVal Id_Substation As Long, ByVal Id_Feeder As Long) As Double
-        Return 0
+        Return Falcon_Sup.Mod_Hand.Get_Value_Field_Table("id", Clas_Objetos.CO_Table_Un_Seccionador, "`id_un_transformador` = " & Id_Un_Transformer, 0, Falcon_Sup.Clas_Main.Integracao.BD_Falcon, False, True)
     End Function
+
+    ''' <summary>Unidade seccionadora do segmento de média tensão que chega ao ponto notável; 0 quando não há.</summary>
     Public Function Get_Id_Un_Seccionador_In_Segment_Medium_Voltage_In_Notable_Point(ByVal Id_Notable_Point As Long, ByVal Position As Integer, ByVal Id_Substation As Long, ByVal Id_Feeder As Long) As Double
-        Return 0
+        Return Falcon_Sup.Mod_Hand.Get_Value_Field_Table("id_un_seccionador", Clas_Objetos.CO_Table_Segmento_Media_Tensao, Get_Criterion_Segment_Notable_Point(Id_Notable_Point, Position) & " AND `id_un_seccionador` > 0 AND `id_subestacao` = " & Id_Substation & " AND `id_alimentador` = " & Id_Feeder, 0, Falcon_Sup.Clas_Main.Integracao.BD_Falcon, False, True)
     End Function
+
+    ''' <summary>
+    ''' Preenche o grupo (Group = CO_Rule_GroupBox_Old/New) do formulário com o ponto notável Id:
+    ''' Txt_Id/Sg/Ds_Ponto_Notavel_[Group], Txt_Id/Sg/Ds_Regiao_[Group] e Dtp_Dt_Instalacao_[Group].
+    ''' Ponto não cadastrado deixa o código e limpa os demais campos.
+    ''' </summary>
     Public Sub Set_FromTo_Notable_Point(ByVal Form As Form, ByVal Id As Double, ByVal Group As String)
+        Dim lcmd_Point As New ADODB.Command With {.ActiveConnection = Falcon_Sup.Clas_MySQL.Adodb_Connection, .CommandText = "SELECT `sigla`, `descricao`, `id_regiao`, `sg_regiao`, `ds_regiao`, `dt_instalacao` FROM `" & Falcon_Sup.Clas_Main.Integracao.BD_Falcon.Replace("`", "") & "`.`" & Clas_Objetos.CO_View_Ponto_Notavel & "` WHERE `id` = ?"}
+        lcmd_Point.Parameters.Add(lcmd_Point.CreateParameter("id", ADODB.DataTypeEnum.adDouble, , , Id))
+        Dim lrst_Point As ADODB.Recordset = lcmd_Point.Execute()
+        Dim lbln_Found As Boolean = lrst_Point.RecordCount > 0
+        Set_Text_Control(Form, "Txt_Id_Ponto_Notavel_" & Group, Id)
+        For Each lstr_Field As String In New String() {"sigla", "descricao", "id_regiao", "sg_regiao", "ds_regiao"}
+            Set_Text_Control(Form, Get_Name_Control_Notable_Point(lstr_Field) & "_" & Group, IIf(lbln_Found, lrst_Point.Fields(lstr_Field).Value, ""))
+        Next
+        For Each lctr_Date As Control In Form.Controls.Find("Dtp_Dt_Instalacao_" & Group, True)
+            If lbln_Found AndAlso Not IsDBNull(lrst_Point.Fields("dt_instalacao").Value) Then CType(lctr_Date, DateTimePicker).Value = lrst_Point.Fields("dt_instalacao").Value
+        Next
     End Sub
-    Public Function Trf_Notable_Point_Lighting_Point(ByVal Id_Old As Double, ByVal Id_New As Double, ByVal Id As Double, ByVal Id_Substation As Double, ByVal Id_Feeder As Double, ByVal Id_Un_Transformer As Double) As Boolean
-        Return False
+
+    ''' <summary>Nome do controle de um campo do ponto notável (sigla -> Txt_Sg_Ponto_Notavel, id_regiao -> Txt_Id_Regiao).</summary>
+    Private Function Get_Name_Control_Notable_Point(ByVal Field As String) As String
+        Select Case Field
+            Case "sigla" : Return "Txt_Sg_Ponto_Notavel"
+            Case "descricao" : Return "Txt_Ds_Ponto_Notavel"
+            Case Else : Return "Txt_" & StrConv(Field.Replace("_", " "), VbStrConv.ProperCase).Replace(" ", "_")
+        End Select
     End Function
+
+    ''' <summary>Escreve o valor (nulo vira "") no Text dos controles com esse nome.</summary>
+    Private Sub Set_Text_Control(ByVal Form As Form, ByVal Name As String, ByVal Value As Object)
+        For Each lctr_Control As Control In Form.Controls.Find(Name, True)
+            lctr_Control.Text = IIf(IsDBNull(Value), "", Value).ToString
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Transfere o ponto de iluminação Id do ponto notável Id_Old para Id_New, com o fluxo elétrico
+    ''' do destino. Verdadeiro quando o registro foi transferido.
+    ''' </summary>
+    Public Function Trf_Notable_Point_Lighting_Point(ByVal Id_Old As Double, ByVal Id_New As Double, ByVal Id As Double, ByVal Id_Substation As Double, ByVal Id_Feeder As Double, ByVal Id_Un_Transformer As Double) As Boolean
+        Return Trf_Notable_Point_Load(Clas_Objetos.CO_Table_Ponto_Iluminacao, "", New Object() {Id_New, Id_Substation, Id_Feeder, Id_Un_Transformer, Id, Id_Old})
+    End Function
+
+    ''' <summary>
+    ''' Transfere a unidade consumidora Id do ponto notável Id_Old para Id_New, com o fluxo elétrico
+    ''' do destino (inclusive a unidade seccionadora). Verdadeiro quando o registro foi transferido.
+    ''' </summary>
     Public Function Trf_Notable_Point_Consumer_Unit(ByVal Id_Old As Double, ByVal Id_New As Double, ByVal Id As Double, ByVal Id_Substation As Double, ByVal Id_Feeder As Double, ByVal Id_Un_Seccionador As Double, ByVal Id_Un_Transformer As Double) As Boolean
-        Return False
+        Return Trf_Notable_Point_Load(Clas_Objetos.CO_Table_Un_Consumidor, ", `id_un_seccionador` = ?", New Object() {Id_New, Id_Substation, Id_Feeder, Id_Un_Transformer, Id_Un_Seccionador, Id, Id_Old})
+    End Function
+
+    ''' <summary>UPDATE da transferência: os valores vão na ordem dos "?" (destino, fluxo, [seccionadora], id, origem).</summary>
+    Private Function Trf_Notable_Point_Load(ByVal Table As String, ByVal Extra_Fields As String, ByVal Values As Object()) As Boolean
+        Dim lobj_Affected As Object = 0
+        Dim lcmd_Transfer As New ADODB.Command With {.ActiveConnection = Falcon_Sup.Clas_MySQL.Adodb_Connection, .CommandText = "UPDATE `" & Falcon_Sup.Clas_Main.Integracao.BD_Falcon.Replace("`", "") & "`.`" & Table & "` SET `id_ponto_notavel` = ?, `id_subestacao` = ?, `id_alimentador` = ?, `id_un_transformador` = ?" & Extra_Fields & " WHERE `id` = ? AND `id_ponto_notavel` = ?"}
+        For Each lobj_Value As Object In Values
+            lcmd_Transfer.Parameters.Add(lcmd_Transfer.CreateParameter("", ADODB.DataTypeEnum.adDouble, , , lobj_Value))
+        Next
+        Try
+            lcmd_Transfer.Execute(lobj_Affected)
+        Catch ex As Exception
+            MessageBox.Show("Erro: " & ex.Message, Falcon_Sup.Clas_Main.Default_MessageBox_System, MessageBoxButtons.OK, MessageBoxIcon.Stop)
+            Return False
+        End Try
+        Return CLng(lobj_Affected) > 0
     End Function
     Public Sub Set_Dmv_Requisicao_Almoxarifado(ByVal Form As Form, ByVal Id As Double, ByVal Sequencia_Os As Double, ByVal Protocolo As Double, ByVal Sub_Protocolo As Integer, ByVal Flag As Boolean, ByVal Text As String)
     End Sub

@@ -5,12 +5,32 @@ Public Module Mod_Hand
     ''' <summary>Código deste sistema (Get_Id_System(Tables_Prefix & "_")), guardado no login.</summary>
     Public Id_System As Integer
 
+    ''' <summary>
+    ''' Quantidade de registros de `Schema`.`Table` que atendem o critério (sem critério, todos).
+    ''' </summary>
     Public Function Get_Count_Registry_Table(ByVal Table As String, ByVal Criterion As String, ByVal Schema As String) As Long
+        Dim lrst_Count As New ADODB.Recordset
+        Dim lstr_Query As String = "SELECT COUNT(*) AS `qtde` FROM `" & Schema.Replace("`", "") & "`.`" & Table.Replace("`", "") & "`" & IIf(Criterion.Trim.Length > 0, " WHERE " & Criterion, "")
+        If Query_Consult(lstr_Query, lrst_Count, True, True) Then
+            If lrst_Count.RecordCount > 0 Then Return CLng(lrst_Count.Fields("qtde").Value)
+        End If
         Return 0
     End Function
 
+    ''' <summary>
+    ''' Valor do campo Field no primeiro registro de `Schema`.`Table` que atende o critério; sem
+    ''' registro (ou com o campo nulo) devolve Default_Value. Flag1 e Flag2 são o Show_Message e o Log_Error de
+    ''' Query_Consult. O campo pode vir com ou sem crases.
+    ''' </summary>
     Public Function Get_Value_Field_Table(ByVal Field As String, ByVal Table As String, ByVal Criterion As String, ByVal Default_Value As Object, ByVal Schema As String, ByVal Flag1 As Boolean, ByVal Flag2 As Boolean) As Object
-        Return Nothing
+        Dim lrst_Value As New ADODB.Recordset
+        Dim lstr_Query As String = "SELECT `" & Field.Replace("`", "") & "` FROM `" & Schema.Replace("`", "") & "`.`" & Table.Replace("`", "") & "`" & IIf(Criterion.Trim.Length > 0, " WHERE " & Criterion, "") & " LIMIT 1"
+        If Query_Consult(lstr_Query, lrst_Value, Flag1, Flag2) Then
+            If lrst_Value.RecordCount > 0 Then
+                If Not IsDBNull(lrst_Value.Fields(0).Value) Then Return lrst_Value.Fields(0).Value
+            End If
+        End If
+        Return Default_Value
     End Function
 
     Public Function Valid_Registry_Table(ByVal Field As String, ByVal Table As String, ByVal Criterion As String, ByVal Schema As String) As Boolean
@@ -83,8 +103,16 @@ Public Module Mod_Hand
 
 #End Region
 
+    ''' <summary>
+    ''' Verdadeiro enquanto o evento (job) Name_Job existir no banco Schema. O evento de uma só
+    ''' execução, sem ON COMPLETION PRESERVE, é apagado pelo servidor depois de executado.
+    ''' </summary>
     Public Function IsValid_Job_Runnnig(ByVal Name_Job As String, ByVal Schema As String) As Boolean
-        Return False
+        If Name_Job.Trim.Length = 0 Then Return False
+        Dim lcmd_Job As New ADODB.Command With {.ActiveConnection = Adodb_Connection, .CommandText = "SELECT COUNT(*) AS `qtde` FROM `information_schema`.`EVENTS` WHERE `EVENT_SCHEMA` = ? AND `EVENT_NAME` = ?"}
+        lcmd_Job.Parameters.Add(lcmd_Job.CreateParameter("schema", ADODB.DataTypeEnum.adVarChar, , , Schema.Replace("`", "")))
+        lcmd_Job.Parameters.Add(lcmd_Job.CreateParameter("job", ADODB.DataTypeEnum.adVarChar, , , Name_Job))
+        Return CLng(lcmd_Job.Execute().Fields("qtde").Value) > 0
     End Function
 
 End Module

@@ -79,6 +79,117 @@ CREATE TABLE `empresa` (
 );
 INSERT INTO `empresa` (`id`, `sigla`, `razao_social`) VALUES (1, 'DEMO', 'Distribuidora Demo de Energia');
 
+-- Rede: De-Para de unidades transformadoras e transferências entre pontos notáveis
+CREATE TABLE `regiao` (
+  `id` BIGINT NOT NULL PRIMARY KEY,
+  `sigla` VARCHAR(20) NOT NULL DEFAULT '',
+  `descricao` VARCHAR(100) NOT NULL DEFAULT ''
+);
+
+CREATE TABLE `subestacao` (
+  `id` BIGINT NOT NULL PRIMARY KEY,
+  `sigla` VARCHAR(20) NOT NULL DEFAULT '',
+  `descricao` VARCHAR(100) NOT NULL DEFAULT ''
+);
+
+CREATE TABLE `alimentador` (
+  `id` BIGINT NOT NULL PRIMARY KEY,
+  `sigla` VARCHAR(20) NOT NULL DEFAULT '',
+  `descricao` VARCHAR(100) NOT NULL DEFAULT ''
+);
+
+CREATE TABLE `ponto_notavel` (
+  `id` BIGINT NOT NULL PRIMARY KEY,
+  `sigla` VARCHAR(50) NOT NULL DEFAULT '',
+  `descricao` VARCHAR(100) NOT NULL DEFAULT '',
+  `id_regiao` BIGINT NULL,
+  `dt_instalacao` DATETIME NULL
+);
+
+CREATE VIEW `vw_ponto_notavel` AS
+  SELECT p.*, r.`sigla` AS `sg_regiao`, r.`descricao` AS `ds_regiao`
+    FROM `ponto_notavel` p LEFT JOIN `regiao` r ON r.`id` = p.`id_regiao`;
+
+-- O De-Para troca os códigos em duas etapas (novo código + "#"), por isso `instalacao` é única.
+CREATE TABLE `un_transformador` (
+  `id` BIGINT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `instalacao` VARCHAR(50) NOT NULL UNIQUE,
+  `descricao` VARCHAR(100) NOT NULL DEFAULT '',
+  `ctrl_upd` INT NOT NULL DEFAULT 0
+);
+
+-- Chave que protege a unidade transformadora (`id_un_transformador`).
+CREATE TABLE `un_seccionador` (
+  `id` BIGINT NOT NULL PRIMARY KEY,
+  `instalacao` VARCHAR(50) NOT NULL DEFAULT '',
+  `descricao` VARCHAR(100) NOT NULL DEFAULT '',
+  `id_un_transformador` BIGINT NULL,
+  `in_un_transformador` VARCHAR(50) NULL,
+  `ctrl_upd` INT NOT NULL DEFAULT 0
+);
+
+CREATE TABLE `eq_transformador` (
+  `id` BIGINT NOT NULL PRIMARY KEY,
+  `id_un_transformador` BIGINT NULL,
+  `in_un_transformador` VARCHAR(50) NULL,
+  `ctrl_upd` INT NOT NULL DEFAULT 0
+);
+
+CREATE TABLE `eq_seccionador` (
+  `id` BIGINT NOT NULL PRIMARY KEY,
+  `id_un_transformador` BIGINT NULL,
+  `in_un_transformador` VARCHAR(50) NULL,
+  `ctrl_upd` INT NOT NULL DEFAULT 0
+);
+
+-- Cargas ligadas a um ponto notável, com o fluxo elétrico que as alimenta.
+CREATE TABLE `un_consumidor` (
+  `id` BIGINT NOT NULL PRIMARY KEY,
+  `descricao` VARCHAR(100) NOT NULL DEFAULT '',
+  `id_ponto_notavel` BIGINT NULL,
+  `id_subestacao` BIGINT NULL,
+  `id_alimentador` BIGINT NULL,
+  `id_un_seccionador` BIGINT NULL,
+  `id_un_transformador` BIGINT NULL
+);
+CREATE TABLE `ponto_iluminacao` LIKE `un_consumidor`;
+CREATE TABLE `ramal_ligacao` LIKE `un_consumidor`;
+CREATE TABLE `un_compensador_reativo` LIKE `un_consumidor`;
+
+-- *_dlo: código de instalação da unidade transformadora de cada registro (atualizado pelo De-Para).
+CREATE TABLE `un_consumidor_dlo` (
+  `id` BIGINT NOT NULL PRIMARY KEY,
+  `id_un_transformador` BIGINT NULL,
+  `in_un_transformador` VARCHAR(50) NULL,
+  `ctrl_upd_dlo` INT NOT NULL DEFAULT 0
+);
+CREATE TABLE `ponto_iluminacao_dlo` LIKE `un_consumidor_dlo`;
+CREATE TABLE `ramal_ligacao_dlo` LIKE `un_consumidor_dlo`;
+CREATE TABLE `un_compensador_reativo_dlo` LIKE `un_consumidor_dlo`;
+
+CREATE VIEW `vw_un_consumidor` AS SELECT * FROM `un_consumidor`;
+CREATE VIEW `vw_ponto_iluminacao` AS SELECT * FROM `ponto_iluminacao`;
+CREATE VIEW `vw_ramal_ligacao` AS SELECT * FROM `ramal_ligacao`;
+CREATE VIEW `vw_un_compensador_reativo` AS SELECT * FROM `un_compensador_reativo`;
+CREATE VIEW `vw_eq_transformador` AS SELECT * FROM `eq_transformador`;
+CREATE VIEW `vw_un_seccionador` AS SELECT * FROM `un_seccionador`;
+CREATE VIEW `vw_eq_seccionador` AS SELECT * FROM `eq_seccionador`;
+
+-- Segmentos de rede: ligam dois pontos notáveis (`id_ponto_notavel_1` -> `_2`) e levam o fluxo elétrico
+-- (subestação, alimentador, chave e, na baixa tensão, a unidade transformadora).
+CREATE TABLE `segmento_media_tensao` (
+  `id` BIGINT NOT NULL PRIMARY KEY,
+  `id_ponto_notavel_1` BIGINT NULL,
+  `id_ponto_notavel_2` BIGINT NULL,
+  `id_subestacao` BIGINT NULL,
+  `id_alimentador` BIGINT NULL,
+  `id_un_seccionador` BIGINT NULL,
+  `id_un_transformador` BIGINT NULL
+);
+CREATE TABLE `segmento_baixa_tensao` LIKE `segmento_media_tensao`;
+CREATE TABLE `segmento_baixa_tensao_dlo` LIKE `un_consumidor_dlo`;
+CREATE VIEW `vw_segmento_baixa_tensao` AS SELECT * FROM `segmento_baixa_tensao`;
+
 -- ===================== almox (BD_Almox) and linkcenter (BD_LinkCenter) =====================
 CREATE DATABASE `almox` DEFAULT CHARACTER SET utf8mb4;
 CREATE DATABASE `linkcenter` DEFAULT CHARACTER SET utf8mb4;

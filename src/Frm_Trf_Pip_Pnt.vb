@@ -183,7 +183,7 @@ Public Class Frm_Trf_Pip_Pnt
     End Sub
 #End Region
 #Region "Button Action"
-    Private Sub Btn_Localiza_Sub_Tabelas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Localiza_Ponto_Notavel_Old.Click, Btn_Localiza_Ponto_Notavel_New.Click
+    Public Sub Btn_Localiza_Sub_Tabelas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Localiza_Ponto_Notavel_Old.Click, Btn_Localiza_Ponto_Notavel_New.Click
         Dim Btn_Search_Sub_Table As Button = sender
         If sender.Name.ToString.ToLower.Contains(Falcon_Dic.Clas_Objetos.CO_Rule_GroupBox_New.ToLower) Then
             'Prepara para pequisa o grupo de destino
@@ -192,11 +192,12 @@ Public Class Frm_Trf_Pip_Pnt
             'Prepara para pequisa o grupo de origem
             istr_Control_Search = Falcon_Dic.Clas_Objetos.CO_Rule_GroupBox_Old
         End If
-        ' The Name is rewritten on the button itself, not on a copy. The search routine then
-        ' receives the name without the "_" and group suffix, and later clicks see the rewritten
-        ' name.
+        ' The search routine receives the name without the "_" and group suffix; the button gets
+        ' its own name back afterwards, so later clicks and F3 still see the group.
+        Dim str_Name As String = Btn_Search_Sub_Table.Name
         Btn_Search_Sub_Table.Name = Btn_Search_Sub_Table.Name.ToString.Replace("_" & istr_Control_Search, "")
         Falcon_Dic.Clas_Objetos.Search_Sub_Table_Click(Me, Btn_Search_Sub_Table, "", "", "", False)
+        Btn_Search_Sub_Table.Name = str_Name
     End Sub
     Private Sub Tsp_Lighting_Point_Select_Mode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tsp_Lighting_Point_Select_Mode.Click
         With Dwg_Ponto_Iluminacao

@@ -244,7 +244,7 @@ Public Class Frm_Trf_Unc_Pnt
     End Sub
 
 
-    Private Sub Btn_Localiza_Sub_Tabelas_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Btn_Localiza_Ponto_Notavel_Old.Click, _
+    Public Sub Btn_Localiza_Sub_Tabelas_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Btn_Localiza_Ponto_Notavel_Old.Click, _
                                                                                               Btn_Localiza_Ponto_Notavel_New.Click
 
         Dim lbtn_Sender As Button = CType(sender, Button)
@@ -258,9 +258,11 @@ Public Class Frm_Trf_Unc_Pnt
         End If
 
         ' The group suffix is cut from the button's own Name before the shared search routine gets
-        ' it, so that routine sees one base name for both buttons.
+        ' it, so that routine sees one base name for both buttons. The name is put back afterwards.
+        Dim lstr_Name As String = lbtn_Sender.Name
         lbtn_Sender.Name = lbtn_Sender.Name.ToString.Replace("_" & istr_Control_Search, "")
         Call Search_Sub_Table_Click(Me, lbtn_Sender, "", "", "", False)
+        lbtn_Sender.Name = lstr_Name
     End Sub
 
     Private Sub Tsp_Unit_Consumer_Select_Mode_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Tsp_Unit_Consumer_Select_Mode.Click
