@@ -60,7 +60,7 @@ Public Module Mod_Query
         Dim lbln_Found As Boolean = lrst_Point.RecordCount > 0
         Set_Text_Control(Form, "Txt_Id_Ponto_Notavel_" & Group, Id)
         For Each lstr_Field As String In New String() {"sigla", "descricao", "id_regiao", "sg_regiao", "ds_regiao"}
-            Set_Text_Control(Form, Get_Name_Control_Notable_Point(lstr_Field) & "_" & Group, IIf(lbln_Found, lrst_Point.Fields(lstr_Field).Value, ""))
+            Set_Text_Control(Form, Get_Name_Control_Notable_Point(lstr_Field) & "_" & Group, If(lbln_Found, lrst_Point.Fields(lstr_Field).Value, ""))
         Next
         For Each lctr_Date As Control In Form.Controls.Find("Dtp_Dt_Instalacao_" & Group, True)
             If lbln_Found AndAlso Not IsDBNull(lrst_Point.Fields("dt_instalacao").Value) Then CType(lctr_Date, DateTimePicker).Value = lrst_Point.Fields("dt_instalacao").Value
