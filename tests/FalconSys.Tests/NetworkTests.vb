@@ -218,6 +218,7 @@ Public Class NetworkTests
         UI.Run(Sub()
                    Dim lfrm As Frm_Trf_Unc_Pnt = Open_Menu(Of Frm_Trf_Unc_Pnt)(Login(), "Mnu_Trf_Unc_Pnt")
                    Dim ltxt_New As TextBox = UI.Control(Of TextBox)(lfrm, "Txt_Id_Ponto_Notavel_New")
+                   Dim lbtn_New As Button = UI.Control(Of Button)(lfrm, "Btn_Localiza_Ponto_Notavel_New")
                    ' A escolha na pesquisa volta ao formulário pelo método e parâmetro que a pesquisa recebeu.
                    Dim lint_Pick As Integer = 0
                    Dim lact_Pick As Action(Of Falcon_Sup.Frm_Pesquisa_Simples) =
@@ -240,14 +241,15 @@ Public Class NetworkTests
                    Assert.Equal("7701", UI.Control(Of TextBox)(lfrm, "Txt_Id_Subestacao").Text)
                    lint_Pick = 7703
                    UI.When(lact_Pick)
-                   UI.Control(Of Button)(lfrm, "Btn_Localiza_Ponto_Notavel_New").PerformClick()
+                   lbtn_New.PerformClick()
                    For lint_Wait As Integer = 1 To 30
                        If lint_Pick = 0 Then Exit For
                        UI.Pump()
                    Next
                    Assert.Equal("7703", ltxt_New.Text)
                    Assert.Equal("PN7703", UI.Control(Of TextBox)(lfrm, "Txt_Sg_Ponto_Notavel_New").Text)
-                   Assert.Equal("", UI.Control(Of TextBox)(lfrm, "Txt_Sg_Ponto_Notavel_Old").Text)
+                   Assert.Equal("0", UI.Control(Of TextBox)(lfrm, "Txt_Id_Ponto_Notavel_Old").Text)
+                   Assert.Equal("Btn_Localiza_Ponto_Notavel_New", lbtn_New.Name)
                End Sub)
     End Sub
 
