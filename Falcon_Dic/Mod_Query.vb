@@ -59,22 +59,15 @@ Public Module Mod_Query
         Dim lrst_Point As ADODB.Recordset = lcmd_Point.Execute()
         Dim lbln_Found As Boolean = lrst_Point.RecordCount > 0
         Set_Text_Control(Form, "Txt_Id_Ponto_Notavel_" & Group, Id)
-        For Each lstr_Field As String In New String() {"sigla", "descricao", "id_regiao", "sg_regiao", "ds_regiao"}
-            Set_Text_Control(Form, Get_Name_Control_Notable_Point(lstr_Field) & "_" & Group, If(lbln_Found, lrst_Point.Fields(lstr_Field).Value, ""))
+        ' Campo do ponto notável e o controle que o mostra.
+        Dim larr_Fields(,) As String = {{"sigla", "Txt_Sg_Ponto_Notavel"}, {"descricao", "Txt_Ds_Ponto_Notavel"}, {"id_regiao", "Txt_Id_Regiao"}, {"sg_regiao", "Txt_Sg_Regiao"}, {"ds_regiao", "Txt_Ds_Regiao"}}
+        For lint_Index As Integer = 0 To larr_Fields.GetUpperBound(0)
+            Set_Text_Control(Form, larr_Fields(lint_Index, 1) & "_" & Group, If(lbln_Found, lrst_Point.Fields(larr_Fields(lint_Index, 0)).Value, ""))
         Next
         For Each lctr_Date As Control In Form.Controls.Find("Dtp_Dt_Instalacao_" & Group, True)
             If lbln_Found AndAlso Not IsDBNull(lrst_Point.Fields("dt_instalacao").Value) Then CType(lctr_Date, DateTimePicker).Value = lrst_Point.Fields("dt_instalacao").Value
         Next
     End Sub
-
-    ''' <summary>Nome do controle de um campo do ponto notável (sigla -> Txt_Sg_Ponto_Notavel, id_regiao -> Txt_Id_Regiao).</summary>
-    Private Function Get_Name_Control_Notable_Point(ByVal Field As String) As String
-        Select Case Field
-            Case "sigla" : Return "Txt_Sg_Ponto_Notavel"
-            Case "descricao" : Return "Txt_Ds_Ponto_Notavel"
-            Case Else : Return "Txt_" & StrConv(Field.Replace("_", " "), VbStrConv.ProperCase).Replace(" ", "_")
-        End Select
-    End Function
 
     ''' <summary>Escreve o valor (nulo vira "") no Text dos controles com esse nome.</summary>
     Private Sub Set_Text_Control(ByVal Form As Form, ByVal Name As String, ByVal Value As Object)
