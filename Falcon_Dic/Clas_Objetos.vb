@@ -39,17 +39,63 @@ Public Class Clas_Objetos
     End Sub
     Public Shared Sub Set_Value_Field_Value_String(ByVal Form As Form, ByVal Field As String, ByVal Value As String)
     End Sub
+    ''' <summary>
+    ''' Escreve o valor no campo de mesmo nome do formulário, com as casas decimais da Tag do
+    ''' campo ("14;3" = 3 casas); sem Tag, o número vai como está.
+    ''' </summary>
     Public Shared Sub Set_Value_Field_Value_Decimal(ByVal Form As Form, ByVal Field As String, ByVal Value As Double)
+        Dim lctl As Control = Form.Controls.Find(Field, True).FirstOrDefault
+        If lctl Is Nothing Then Exit Sub
+        If lctl.Tag IsNot Nothing AndAlso lctl.Tag.ToString.Contains(";") Then
+            lctl.Text = Format(Value, "0." & New String("0"c, CInt(Split(lctl.Tag.ToString, ";")(1))))
+        Else
+            lctl.Text = Value.ToString
+        End If
     End Sub
+    ''' <summary>O texto do campo de mesmo nome do formulário; vazio quando o campo não existe.</summary>
     Public Shared Function Get_Value_Field(ByVal Form As Form, ByVal Field As String) As Object
-        Return Nothing
+        Dim lctl As Control = Form.Controls.Find(Field, True).FirstOrDefault
+        Return If(lctl Is Nothing, "", lctl.Text)
     End Function
+    ''' <summary>O código numérico do campo de mesmo nome do formulário; 0 quando não é número.</summary>
     Public Shared Function get_Value_Field_Id(ByVal Form As Form, ByVal Field As String) As Double
-        Return 0
+        Dim lobj_Value As Object = Get_Value_Field(Form, Field)
+        Return CDbl(IIf(IsNumeric(lobj_Value), lobj_Value, 0))
     End Function
+    ''' <summary>
+    ''' Os campos do formulário ligados à sub tabela: os que terminam com "_" e o nome da tabela
+    ''' (Txt_Id_Ponto_Notavel, Txt_Sg_Ponto_Notavel, Txt_Ds_Ponto_Notavel para ponto_notavel).
+    ''' </summary>
     Public Shared Function Get_Control_Fields_Sub_Tables(ByVal Form As Form, ByVal Table As String, ByVal F1 As Boolean, ByVal S1 As String, ByVal F2 As Boolean, ByVal F3 As Boolean, ByVal F4 As Boolean, ByVal F5 As Boolean, ByVal S2 As String) As Control()
-        Return Nothing
+        Dim llst_Fields As New List(Of Control)
+        Dim lqueue As New Queue(Of Control)(Form.Controls.Cast(Of Control))
+        While lqueue.Count > 0
+            Dim lctl As Control = lqueue.Dequeue
+            If lctl.Name.ToLower.EndsWith("_" & Table.Replace("`", "").ToLower) Then llst_Fields.Add(lctl)
+            For Each lctl_Child As Control In lctl.Controls
+                lqueue.Enqueue(lctl_Child)
+            Next
+        End While
+        Return llst_Fields.ToArray
     End Function
+    ''' <summary>
+    ''' Preenche os campos com o registro Id da sub tabela: Txt_Id_* recebe o código, Txt_Sg_* a
+    ''' sigla e Txt_Ds_* a descrição. Registro inexistente limpa sigla e descrição.
+    ''' </summary>
     Public Shared Sub Search_Sub_Table_Default(ByVal Id As Double, ByVal Table As String, ByVal Fields As Control(), ByVal S1 As String, ByVal Navigate As String, ByVal S2 As String, ByVal S3 As String, ByVal O As Object)
+        Dim lcmd As New ADODB.Command With {.ActiveConnection = Falcon_Sup.Clas_MySQL.Adodb_Connection,
+            .CommandText = "SELECT * FROM `" & Falcon_Sup.Clas_Main.Integracao.BD_Falcon & "`.`" & Table.Replace("`", "") & "` WHERE `id` = ?"}
+        lcmd.Parameters.Add(lcmd.CreateParameter("id", ADODB.DataTypeEnum.adDouble, , , Id))
+        Dim lrst As ADODB.Recordset = lcmd.Execute()
+        For Each lctl As Control In Fields
+            Select Case Left(lctl.Name.ToLower, 7)
+                Case "txt_id_"
+                    lctl.Text = Id
+                Case "txt_sg_"
+                    lctl.Text = If(lrst.RecordCount > 0, lrst.Fields("sigla").Value.ToString, "")
+                Case "txt_ds_"
+                    lctl.Text = If(lrst.RecordCount > 0, lrst.Fields("descricao").Value.ToString, "")
+            End Select
+        Next
     End Sub
 End Class

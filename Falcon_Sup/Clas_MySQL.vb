@@ -78,7 +78,39 @@ Public Module Clas_MySQL
         Return ""
     End Function
 
+    ''' <summary>
+    ''' Mostra o resultado do SELECT na grade (as colunas levam o nome das colunas do SELECT).
+    ''' O tipo de cada coluna vem do primeiro valor não nulo, assim um campo booleano vira caixa
+    ''' de marcação. Em caso de erro a grade fica vazia e Query_Consult avisa.
+    ''' </summary>
     Public Sub FillDataGrid(ByVal SQL As String, ByRef Grid As DataGridView)
+        Dim lrst As New ADODB.Recordset
+        Dim ldtt As New DataTable
+        Dim llst_Rows As New List(Of Object())
+
+        If Query_Consult(SQL, lrst, True, True) Then
+            If lrst.State = ADODB.ObjectStateEnum.adStateOpen Then
+                While Not lrst.EOF
+                    Dim lobj_Row(lrst.Fields.Count - 1) As Object
+                    For i As Integer = 0 To lrst.Fields.Count - 1
+                        lobj_Row(i) = lrst.Fields(i).Value
+                    Next
+                    llst_Rows.Add(lobj_Row)
+                    lrst.MoveNext()
+                End While
+                For i As Integer = 0 To lrst.Fields.Count - 1
+                    Dim lint_Column As Integer = i
+                    Dim lobj_Value As Object = llst_Rows.Select(Function(r) r(lint_Column)).FirstOrDefault(Function(v) Not IsDBNull(v))
+                    ldtt.Columns.Add(lrst.Fields(i).Name, If(lobj_Value Is Nothing, GetType(String), lobj_Value.GetType))
+                Next
+                For Each lobj_Row As Object() In llst_Rows
+                    ldtt.Rows.Add(lobj_Row)
+                Next
+                lrst.Close()
+            End If
+        End If
+
+        Grid.DataSource = ldtt
     End Sub
 
 End Module

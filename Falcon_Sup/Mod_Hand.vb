@@ -5,7 +5,13 @@ Public Module Mod_Hand
     ''' <summary>Código deste sistema (Get_Id_System(Tables_Prefix & "_")), guardado no login.</summary>
     Public Id_System As Integer
 
+    ''' <summary>Quantidade de registros da tabela que atendem ao critério (Schema vazio = banco da empresa).</summary>
     Public Function Get_Count_Registry_Table(ByVal Table As String, ByVal Criterion As String, ByVal Schema As String) As Long
+        Dim lrst As New ADODB.Recordset
+        If Schema.Replace("`", "").Trim.Length = 0 Then Schema = Integracao.BD_Falcon
+        If Query_Consult("SELECT COUNT(*) AS `qtde` FROM `" & Schema.Replace("`", "") & "`.`" & Table.Replace("`", "") & "`" & IIf(Criterion.Trim.Length > 0, " WHERE " & Criterion, ""), lrst, True, True) Then
+            Return CLng(lrst.Fields("qtde").Value)
+        End If
         Return 0
     End Function
 

@@ -12,11 +12,20 @@ Public Module Mod_Head
     End Sub
     Public Sub Format_Number_Tag(ByVal Field As TextBox)
     End Sub
+    ''' <summary>
+    ''' Nome da tabela a partir do nome de um controle ou formulário: tira o prefixo de três
+    ''' letras e o "_" e passa para minúsculas (Dwg_Ponto_Iluminacao -> ponto_iluminacao).
+    ''' </summary>
     Public Function Normalize_Table_Name(ByVal Name As String) As String
-        Return Name
+        Return Mid(Name, InStr(Name, "_") + 1).ToLower
     End Function
+    ''' <summary>
+    ''' Como Normalize_Table_Name, para o nome do formulário dono: tira também a palavra de
+    ''' cadastro ou de lista que venha logo após o prefixo (Frm_Cadastro_Segmento_Media_Tensao
+    ''' e Frm_Segmento_Media_Tensao -> segmento_media_tensao).
+    ''' </summary>
     Public Function Normalize_Table_Name_Special(ByVal Name As String) As String
-        Return Name
+        Return System.Text.RegularExpressions.Regex.Replace(Name, "^[A-Za-z]{3}_((Cadastro|List)_)?", "").ToLower
     End Function
     Public Sub Progress_Bars(ByVal Bar As ToolStripProgressBar, ByVal Percentage As ToolStripStatusLabel, ByVal Information As ToolStripStatusLabel, Optional ByVal Mode As Integer = 0, Optional ByVal Maximum As Integer = 0)
     End Sub
