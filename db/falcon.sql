@@ -79,6 +79,79 @@ CREATE TABLE `empresa` (
 );
 INSERT INTO `empresa` (`id`, `sigla`, `razao_social`) VALUES (1, 'DEMO', 'Distribuidora Demo de Energia');
 
+-- network segments and the technical-report check (issue 8): segment columns, lookups, views and *_dmv tables.
+-- The network base tables belong to the network (De-Para) block; IF NOT EXISTS lets its definitions stand.
+CREATE TABLE IF NOT EXISTS `ponto_notavel` (`id` BIGINT NOT NULL PRIMARY KEY, `sigla` VARCHAR(50), `descricao` VARCHAR(255));
+CREATE TABLE IF NOT EXISTS `segmento_media_tensao` (`id` BIGINT NOT NULL PRIMARY KEY, `id_un_transformador` BIGINT);
+CREATE TABLE IF NOT EXISTS `segmento_baixa_tensao` (`id` BIGINT NOT NULL PRIMARY KEY, `id_un_transformador` BIGINT);
+-- Lookups of a segment (also offered by Frm_Filters_Result: `ativo` is its "Sel." column).
+CREATE TABLE IF NOT EXISTS `tipo_fase_conexao` (`id` BIGINT NOT NULL PRIMARY KEY, `ativo` TINYINT(1) NOT NULL DEFAULT 0, `sigla` VARCHAR(20), `descricao` VARCHAR(255)) COMMENT 'Cadastro de Tipo de Fase de Conexão';
+CREATE TABLE IF NOT EXISTS `segmento_condutor` (`id` BIGINT NOT NULL PRIMARY KEY, `ativo` TINYINT(1) NOT NULL DEFAULT 0, `sigla` VARCHAR(20), `descricao` VARCHAR(255)) COMMENT 'Cadastro de Segmento Condutor';
+-- A segment runs from point 1 (fonte, f_ coordinates) to point 2 (carga, s_ coordinates).
+ALTER TABLE `segmento_media_tensao`
+  ADD COLUMN IF NOT EXISTS `id_ponto_notavel_1` BIGINT, ADD COLUMN IF NOT EXISTS `id_ponto_notavel_2` BIGINT,
+  ADD COLUMN IF NOT EXISTS `f_nox` DECIMAL(14,3), ADD COLUMN IF NOT EXISTS `f_noy` DECIMAL(14,3),
+  ADD COLUMN IF NOT EXISTS `s_nox` DECIMAL(14,3), ADD COLUMN IF NOT EXISTS `s_noy` DECIMAL(14,3),
+  ADD COLUMN IF NOT EXISTS `id_tipo_fase_conexao` BIGINT, ADD COLUMN IF NOT EXISTS `id_segmento_condutor` BIGINT,
+  ADD COLUMN IF NOT EXISTS `id_material_almox_fase` BIGINT, ADD COLUMN IF NOT EXISTS `id_material_almox_neutro` BIGINT,
+  ADD COLUMN IF NOT EXISTS `vl_comprimento` DECIMAL(14,3), ADD COLUMN IF NOT EXISTS `vl_total_comprimento` DECIMAL(14,3),
+  ADD COLUMN IF NOT EXISTS `vl_comprimento_extra` DECIMAL(14,3), ADD COLUMN IF NOT EXISTS `vl_total_kg_fase` DECIMAL(14,3),
+  ADD COLUMN IF NOT EXISTS `vl_total_kg_neutro` DECIMAL(14,3);
+ALTER TABLE `segmento_baixa_tensao`
+  ADD COLUMN IF NOT EXISTS `id_ponto_notavel_1` BIGINT, ADD COLUMN IF NOT EXISTS `id_ponto_notavel_2` BIGINT,
+  ADD COLUMN IF NOT EXISTS `f_nox` DECIMAL(14,3), ADD COLUMN IF NOT EXISTS `f_noy` DECIMAL(14,3),
+  ADD COLUMN IF NOT EXISTS `s_nox` DECIMAL(14,3), ADD COLUMN IF NOT EXISTS `s_noy` DECIMAL(14,3),
+  ADD COLUMN IF NOT EXISTS `id_tipo_fase_conexao` BIGINT, ADD COLUMN IF NOT EXISTS `id_segmento_condutor` BIGINT,
+  ADD COLUMN IF NOT EXISTS `id_material_almox_fase` BIGINT, ADD COLUMN IF NOT EXISTS `id_material_almox_neutro` BIGINT,
+  ADD COLUMN IF NOT EXISTS `vl_comprimento` DECIMAL(14,3), ADD COLUMN IF NOT EXISTS `vl_total_comprimento` DECIMAL(14,3),
+  ADD COLUMN IF NOT EXISTS `vl_comprimento_extra` DECIMAL(14,3), ADD COLUMN IF NOT EXISTS `vl_total_kg_fase` DECIMAL(14,3),
+  ADD COLUMN IF NOT EXISTS `vl_total_kg_neutro` DECIMAL(14,3);
+-- Segment views: the lookups' sigla/descricao as sg_/ds_ twins of their id_ columns. The almox schema is
+-- created after this one, so the material names are left empty here.
+CREATE OR REPLACE VIEW `vw_segmento_media_tensao` AS
+  SELECT s.*, f.`sigla` AS `sg_tipo_fase_conexao`, f.`descricao` AS `ds_tipo_fase_conexao`,
+         c.`sigla` AS `sg_segmento_condutor`, c.`descricao` AS `ds_segmento_condutor`,
+         CAST(NULL AS CHAR(255)) AS `ds_material_almox_fase`, CAST(NULL AS CHAR(255)) AS `ds_material_almox_neutro`
+    FROM `segmento_media_tensao` s LEFT JOIN `tipo_fase_conexao` f ON f.`id` = s.`id_tipo_fase_conexao`
+    LEFT JOIN `segmento_condutor` c ON c.`id` = s.`id_segmento_condutor`;
+CREATE OR REPLACE VIEW `vw_segmento_baixa_tensao` AS
+  SELECT s.*, f.`sigla` AS `sg_tipo_fase_conexao`, f.`descricao` AS `ds_tipo_fase_conexao`,
+         c.`sigla` AS `sg_segmento_condutor`, c.`descricao` AS `ds_segmento_condutor`,
+         CAST(NULL AS CHAR(255)) AS `ds_material_almox_fase`, CAST(NULL AS CHAR(255)) AS `ds_material_almox_neutro`
+    FROM `segmento_baixa_tensao` s LEFT JOIN `tipo_fase_conexao` f ON f.`id` = s.`id_tipo_fase_conexao`
+    LEFT JOIN `segmento_condutor` c ON c.`id` = s.`id_segmento_condutor`;
+-- Technical report (Frm_Valid_Technical_Opinion): each <B>_dmv holds movements of the records of <B>, whose
+-- comment "Cadastro de X" names it; id_<B>_dmv points at the record of <B>.
+CREATE TABLE `ponto_notavel_laudo` (`id` BIGINT NOT NULL PRIMARY KEY, `id_material_almox` BIGINT) COMMENT 'Cadastro de Laudo de Ponto Notável';
+CREATE TABLE `ponto_notavel_saida` (`id` BIGINT NOT NULL PRIMARY KEY, `id_material_almox` BIGINT) COMMENT 'Cadastro de Saída de Ponto Notável';
+CREATE TABLE `ramal_ligacao_laudo` (`id` BIGINT NOT NULL PRIMARY KEY, `id_material_almox` BIGINT) COMMENT 'Cadastro de Laudo de Ramal de Ligação';
+CREATE TABLE `ramal_ligacao_saida` (`id` BIGINT NOT NULL PRIMARY KEY, `id_material_almox` BIGINT) COMMENT 'Cadastro de Saída de Ramal de Ligação';
+CREATE TABLE `segmento_baixa_tensao_laudo` (`id` BIGINT NOT NULL PRIMARY KEY, `id_material_almox_fase` BIGINT, `id_material_almox_neutro` BIGINT,
+  `vl_total_comprimento` DECIMAL(14,3)) COMMENT 'Cadastro de Laudo de Segmento de Baixa Tensão';
+CREATE TABLE `segmento_baixa_tensao_saida` LIKE `segmento_baixa_tensao_laudo`;
+ALTER TABLE `segmento_baixa_tensao_saida` COMMENT 'Cadastro de Saída de Segmento de Baixa Tensão';
+CREATE TABLE `segmento_media_tensao_laudo` LIKE `segmento_baixa_tensao_laudo`;
+ALTER TABLE `segmento_media_tensao_laudo` COMMENT 'Cadastro de Laudo de Segmento de Média Tensão';
+CREATE TABLE `segmento_media_tensao_saida` LIKE `segmento_baixa_tensao_laudo`;
+ALTER TABLE `segmento_media_tensao_saida` COMMENT 'Cadastro de Saída de Segmento de Média Tensão';
+CREATE TABLE `ponto_notavel_laudo_dmv` (`id` BIGINT NOT NULL AUTO_INCREMENT PRIMARY KEY, `id_ponto_notavel_laudo_dmv` BIGINT,
+  `dt_movimento` DATETIME NOT NULL, `id_tipo_eq_movimento` INT NOT NULL DEFAULT 0, `id_tipo_situacao_dmv` INT NOT NULL DEFAULT 0,
+  `id_laudo` BIGINT NULL, `id_laudo_almox` BIGINT NULL, `ctrl_par` INT NOT NULL DEFAULT 0, `id_seq_fatd` BIGINT NULL, KEY (`dt_movimento`));
+CREATE TABLE `ponto_notavel_saida_dmv` LIKE `ponto_notavel_laudo_dmv`;
+ALTER TABLE `ponto_notavel_saida_dmv` CHANGE `id_ponto_notavel_laudo_dmv` `id_ponto_notavel_saida_dmv` BIGINT;
+CREATE TABLE `ramal_ligacao_laudo_dmv` LIKE `ponto_notavel_laudo_dmv`;
+ALTER TABLE `ramal_ligacao_laudo_dmv` CHANGE `id_ponto_notavel_laudo_dmv` `id_ramal_ligacao_laudo_dmv` BIGINT;
+CREATE TABLE `ramal_ligacao_saida_dmv` LIKE `ponto_notavel_laudo_dmv`;
+ALTER TABLE `ramal_ligacao_saida_dmv` CHANGE `id_ponto_notavel_laudo_dmv` `id_ramal_ligacao_saida_dmv` BIGINT;
+CREATE TABLE `segmento_baixa_tensao_laudo_dmv` LIKE `ponto_notavel_laudo_dmv`;
+ALTER TABLE `segmento_baixa_tensao_laudo_dmv` CHANGE `id_ponto_notavel_laudo_dmv` `id_segmento_baixa_tensao_laudo_dmv` BIGINT;
+CREATE TABLE `segmento_baixa_tensao_saida_dmv` LIKE `ponto_notavel_laudo_dmv`;
+ALTER TABLE `segmento_baixa_tensao_saida_dmv` CHANGE `id_ponto_notavel_laudo_dmv` `id_segmento_baixa_tensao_saida_dmv` BIGINT;
+CREATE TABLE `segmento_media_tensao_laudo_dmv` LIKE `ponto_notavel_laudo_dmv`;
+ALTER TABLE `segmento_media_tensao_laudo_dmv` CHANGE `id_ponto_notavel_laudo_dmv` `id_segmento_media_tensao_laudo_dmv` BIGINT;
+CREATE TABLE `segmento_media_tensao_saida_dmv` LIKE `ponto_notavel_laudo_dmv`;
+ALTER TABLE `segmento_media_tensao_saida_dmv` CHANGE `id_ponto_notavel_laudo_dmv` `id_segmento_media_tensao_saida_dmv` BIGINT;
+
 -- ===================== almox (BD_Almox) and linkcenter (BD_LinkCenter) =====================
 CREATE DATABASE `almox` DEFAULT CHARACTER SET utf8mb4;
 CREATE DATABASE `linkcenter` DEFAULT CHARACTER SET utf8mb4;
