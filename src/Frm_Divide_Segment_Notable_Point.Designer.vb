@@ -141,7 +141,6 @@ Partial Class Frm_Divide_Segment_Notable_Point
         '
         'Btn_Accept
         '
-        Me.Btn_Accept.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Btn_Accept.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me.Btn_Accept.Image = My.Resources.Resources.accept32x32
         Me.Btn_Accept.ImageAlign = System.Drawing.ContentAlignment.TopCenter

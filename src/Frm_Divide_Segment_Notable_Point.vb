@@ -117,8 +117,7 @@ Public Class Frm_Divide_Segment_Notable_Point
     End Sub
 
     ''' <summary>
-    ''' The button carries DialogResult.OK, so in a modal dialog the form closes once this handler
-    ''' returns, even after an Exit Sub.
+    ''' The form closes once a split was attempted; a refused or missing point leaves it open.
     ''' </summary>
     Private Sub Btn_Accept_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Btn_Accept.Click
 
@@ -178,6 +177,7 @@ Public Class Frm_Divide_Segment_Notable_Point
 
                             End If
                         End If
+                        Me.Close()
 
                     ' Answering No closes the whole dialog instead of returning to it.
                     Case Else

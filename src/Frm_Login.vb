@@ -95,11 +95,19 @@ Public Class Frm_Login
         Me.Hide()
         Dim lfrm_Company As New Frm_Seleciona_Regional
         Dim ldlg_Result As DialogResult
+        ' Mono guarda o contexto do laço modal na thread (Application.MWFThread.Context) e só o
+        ' devolve quando o laço termina normalmente.
+        Dim ltyp_Thread As Type = GetType(Application).GetNestedType("MWFThread", Reflection.BindingFlags.NonPublic)
+        Dim lobj_Thread As Object = If(ltyp_Thread Is Nothing, Nothing, ltyp_Thread.GetProperty("Current").GetValue(Nothing))
+        Dim lobj_Context As Object = If(lobj_Thread Is Nothing, Nothing, ltyp_Thread.GetProperty("Context").GetValue(lobj_Thread))
         Try
             ldlg_Result = lfrm_Company.ShowDialog(Ifrm_Main)
         Catch ex As ObjectDisposedException
-            ' Com uma única empresa a escolha é feita e o diálogo se fecha ainda no Load.
+            ' Com uma única empresa a escolha é feita e o diálogo se fecha ainda no Load. O laço
+            ' modal é interrompido e deixaria na thread o contexto do diálogo descartado, que os
+            ' menus e barras de ferramentas criados depois usam como dono (e falham).
             ldlg_Result = lfrm_Company.DialogResult
+            If lobj_Thread IsNot Nothing Then ltyp_Thread.GetProperty("Context").SetValue(lobj_Thread, lobj_Context)
         End Try
         If Ifrm_Main.Visible OrElse ldlg_Result = DialogResult.OK Then
             If Not Ifrm_Main.Visible Then Ifrm_Main.Show()

@@ -50,6 +50,8 @@ Partial Class Frm_Principal
         Me.Mnu_Trf_Unc_Pnt = New System.Windows.Forms.ToolStripMenuItem()
         Me.Mnu_Displacement_Notable_Point = New System.Windows.Forms.ToolStripMenuItem()
         Me.Mnu_Valid_Technical_Opinion = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Mnu_Segmento_Media_Tensao = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Mnu_Segmento_Baixa_Tensao = New System.Windows.Forms.ToolStripMenuItem()
         Me.Mns_Principal.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -182,7 +184,7 @@ Partial Class Frm_Principal
         '
         'Mnu_Rede
         '
-        Me.Mnu_Rede.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Mnu_DePara_Un_Transformador, Me.Mnu_Trf_Pip_Pnt, Me.Mnu_Trf_Unc_Pnt, Me.Mnu_Displacement_Notable_Point, Me.Mnu_Valid_Technical_Opinion})
+        Me.Mnu_Rede.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Mnu_DePara_Un_Transformador, Me.Mnu_Trf_Pip_Pnt, Me.Mnu_Trf_Unc_Pnt, Me.Mnu_Displacement_Notable_Point, Me.Mnu_Valid_Technical_Opinion, Me.Mnu_Segmento_Media_Tensao, Me.Mnu_Segmento_Baixa_Tensao})
         Me.Mnu_Rede.Name = "Mnu_Rede"
         Me.Mnu_Rede.Text = "&Rede"
         '
@@ -210,6 +212,16 @@ Partial Class Frm_Principal
         '
         Me.Mnu_Valid_Technical_Opinion.Name = "Mnu_Valid_Technical_Opinion"
         Me.Mnu_Valid_Technical_Opinion.Text = "&Validação do Laudo Técnico"
+        '
+        'Mnu_Segmento_Media_Tensao
+        '
+        Me.Mnu_Segmento_Media_Tensao.Name = "Mnu_Segmento_Media_Tensao"
+        Me.Mnu_Segmento_Media_Tensao.Text = "Segmento de &Média Tensão"
+        '
+        'Mnu_Segmento_Baixa_Tensao
+        '
+        Me.Mnu_Segmento_Baixa_Tensao.Name = "Mnu_Segmento_Baixa_Tensao"
+        Me.Mnu_Segmento_Baixa_Tensao.Text = "Segmento de &Baixa Tensão"
         '
         'Frm_Principal
         '
@@ -259,4 +271,6 @@ Partial Class Frm_Principal
     Friend WithEvents Mnu_Trf_Unc_Pnt As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Mnu_Displacement_Notable_Point As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Mnu_Valid_Technical_Opinion As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu_Segmento_Media_Tensao As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mnu_Segmento_Baixa_Tensao As System.Windows.Forms.ToolStripMenuItem
 End Class

@@ -130,7 +130,25 @@ Public Class Frm_Principal
     End Sub
 
     Private Sub Mnu_Valid_Technical_Opinion_Click(sender As Object, e As EventArgs) Handles Mnu_Valid_Technical_Opinion.Click
-        Open_Form(New Frm_Valid_Technical_Opinion(Method_Exclude_Form_List), True)
+        Dim lfrm As New Frm_Valid_Technical_Opinion(Method_Exclude_Form_List)
+
+        ' A tela não tem datas: o período é o padrão que as telas com datas pré-definem.
+        Using ldtp_Start As New DateTimePicker, ldtp_Finish As New DateTimePicker
+            ldtp_Start.Value = Get_Date_Hour_MySQL()
+            Get_Period_Between_DateTimePicker(ldtp_Start, ldtp_Finish, 0)
+            lfrm.Date_Start = ldtp_Start.Value
+            lfrm.Date_Finish = ldtp_Finish.Value
+        End Using
+
+        Open_Form(lfrm, True)
+    End Sub
+
+    Private Sub Mnu_Segmento_Media_Tensao_Click(sender As Object, e As EventArgs) Handles Mnu_Segmento_Media_Tensao.Click
+        Open_Form(New Frm_Segmento_Condutor(Falcon_Dic.Clas_Objetos.CO_Table_Segmento_Media_Tensao, "Segmento de Média Tensão"))
+    End Sub
+
+    Private Sub Mnu_Segmento_Baixa_Tensao_Click(sender As Object, e As EventArgs) Handles Mnu_Segmento_Baixa_Tensao.Click
+        Open_Form(New Frm_Segmento_Condutor(Falcon_Dic.Clas_Objetos.CO_Table_Segmento_Baixa_Tensao, "Segmento de Baixa Tensão"))
     End Sub
 
 #End Region

@@ -38,7 +38,8 @@ Public Class Frm_Valid_Technical_Opinion
     Private Img_Search As Image = My.Resources.search16x16
     Private Img_Process As Image = My.Resources.process16x16
 
-    Private Istr_Msg() As String = Split(New [String]("IEACPP"), ",")
+    ' One tooltip per Idx_TooTipText position, one letter each.
+    Private Istr_Msg() As String = Array.ConvertAll(New [String]("IEACPP").ToCharArray, Function(c) c.ToString)
 
     Private istr_Method_Exclude_Form_List As String = String.Empty
     Private ibln_control_search As Boolean = True
@@ -361,7 +362,13 @@ Public Class Frm_Valid_Technical_Opinion
         With Me.Dwg_Tables_Dmv
             If .RowCount > 0 Then
                 If .SelectedRows.Count > 0 Then
-
+                    ' Shows the chosen *_dmv table's records of the period; the grid is named after
+                    ' the table, which is how the rows and the headers are looked up.
+                    Dim ldwg_Table As New DataGridView With {.AllowUserToAddRows = False, .ReadOnly = True}
+                    ldwg_Table.Name = "Dwg_" & .SelectedRows(0).Cells("table_name").Value.ToString
+                    Load_DataGridView_Tables(ldwg_Table, Get_Filter())
+                    Dim lfrm_View As New Frm_View_Valid_Technical_Opinion(ldwg_Table)
+                    lfrm_View.Show(Me)
                 End If
             End If
         End With

@@ -17,8 +17,11 @@ Public Class Frm_View_Valid_Technical_Opinion
     Private Sub Frm_View_Valid_Technical_Opinion_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Me.Dwg_View.SuspendLayout()
-        ' From here Dwg_View and idwg_owner are one object, so later calls and Button1's refill
-        ' act on the caller's grid.
+        ' The caller's grid takes the designer grid's place on the form. From here Dwg_View and
+        ' idwg_owner are one object, so later calls and Button1's refill act on the caller's grid.
+        idwg_owner.Bounds = Me.Dwg_View.Bounds
+        Me.Controls.Remove(Me.Dwg_View)
+        Me.Controls.Add(idwg_owner)
         Me.Dwg_View = idwg_owner
         Debug.WriteLine(idwg_owner.Name)
         Debug.WriteLine(idwg_owner.RowCount)

@@ -24,9 +24,21 @@ Public Module Program
 
     ''' <summary>Clicks a menu item of the main form by its Name and returns the screen it opened.</summary>
     Public Function Open_Menu(Of T As Form)(ByVal Main As Frm_Principal, ByVal Item_Name As String) As T
-        CType(Main.MainMenuStrip.Items.Find(Item_Name, True).First, ToolStripMenuItem).PerformClick()
+        CType(Menu_Item(Main.MainMenuStrip.Items, Item_Name), ToolStripMenuItem).PerformClick()
         UI.Pump()
         Return UI.Find(Of T)()
+    End Function
+
+    ''' <summary>A menu item by Name at any depth (Mono's Items.Find(key, True) does not look into sub-menus).</summary>
+    Public Function Menu_Item(ByVal Items As ToolStripItemCollection, ByVal Item_Name As String) As ToolStripItem
+        For Each litem As ToolStripItem In Items
+            If litem.Name = Item_Name Then Return litem
+            If TypeOf litem Is ToolStripDropDownItem Then
+                Dim lobj_Found As ToolStripItem = Menu_Item(CType(litem, ToolStripDropDownItem).DropDownItems, Item_Name)
+                If lobj_Found IsNot Nothing Then Return lobj_Found
+            End If
+        Next
+        Return Nothing
     End Function
 
 End Module
