@@ -179,6 +179,15 @@ Public Class SegmentTests
     End Sub
 
     <Fact>
+    Public Sub Notable_Point_Displacement_Opens_From_The_Menu()
+        UI.Run(Sub()
+                   Dim lfrm As Frm_Displacement_Notable_Point = Program.Open_Menu(Of Frm_Displacement_Notable_Point)(Program.Login(), "Mnu_Displacement_Notable_Point")
+                   Assert.True(lfrm.Visible)
+                   Assert.Same(Application.OpenForms("Frm_Principal"), lfrm.Owner)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Technical_Report_Loads_Analyses_And_Shows_A_Table()
         Dim lstr_Insert As String = "INSERT INTO `falcon_demo`.`ramal_ligacao_laudo_dmv` (`id_ramal_ligacao_laudo_dmv`, `dt_movimento`, `id_tipo_eq_movimento`, `id_tipo_situacao_dmv`, `id_laudo`, `id_laudo_almox`, `ctrl_par`) VALUES "
         Db.Exec("INSERT INTO `falcon_demo`.`ramal_ligacao_laudo` (`id`, `id_material_almox`) VALUES (8601, 57)")
