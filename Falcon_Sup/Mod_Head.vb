@@ -40,8 +40,13 @@ Public Module Mod_Head
         If lstr_Name.Length > 4 AndAlso lstr_Name.IndexOf("_") = 3 Then lstr_Name = lstr_Name.Substring(4)
         Return lstr_Name.ToLower
     End Function
+    ''' <summary>
+    ''' Como Normalize_Table_Name, para o nome do formulário dono: tira também a palavra de
+    ''' cadastro ou de lista que venha logo após o prefixo (Frm_Cadastro_Segmento_Media_Tensao
+    ''' e Frm_Segmento_Media_Tensao -> segmento_media_tensao).
+    ''' </summary>
     Public Function Normalize_Table_Name_Special(ByVal Name As String) As String
-        Return Name
+        Return System.Text.RegularExpressions.Regex.Replace(Name, "^[A-Za-z]{3}_((Cadastro|List)_)?", "").ToLower
     End Function
     ''' <summary>
     ''' Barra de progresso da barra de status: Mode 0 recomeça do zero com o máximo informado;
