@@ -305,7 +305,7 @@ Public Class Frm_BD_Config
 
             If MessageBox.Show("Deseja excluir o perfil selecionado?", Clas_Main.Default_MessageBox_System, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Yes Then
 
-                Current_Key_Value = My.Computer.Registry.CurrentUser.OpenSubKey(istr_Key_Value & "conexoes\", True)
+                Current_Key_Value = My.Computer.Registry.CurrentUser.OpenSubKey(istr_Key_Value & "conexoes", True)
 
                 With Current_Key_Value
                     ' Each DeleteValue throws if the value is missing, so a partly stored profile
@@ -313,7 +313,7 @@ Public Class Frm_BD_Config
                     .DeleteValue(Cmb_Profile.SelectedItem)
                 End With
 
-                Current_Key_Value = My.Computer.Registry.CurrentUser.OpenSubKey(istr_Key_Value & "conexoes\detalhes\", True)
+                Current_Key_Value = My.Computer.Registry.CurrentUser.OpenSubKey(istr_Key_Value & "conexoes\detalhes", True)
 
                 With Current_Key_Value
                     .DeleteValue(Cmb_Profile.SelectedItem & ";Host")
@@ -480,12 +480,12 @@ Public Class Frm_BD_Config
 
         Dim Current_Key_Value As RegistryKey = Nothing
 
-        Current_Key_Value = My.Computer.Registry.CurrentUser.OpenSubKey(istr_Key_Value & "conexoes\", True)
+        Current_Key_Value = My.Computer.Registry.CurrentUser.OpenSubKey(istr_Key_Value & "conexoes", True)
         ' DeleteValue throws if the value is absent. A missing old entry stops the rename before
         ' anything new is written.
         Current_Key_Value.DeleteValue(Previous_Name)
 
-        Current_Key_Value = My.Computer.Registry.CurrentUser.OpenSubKey(istr_Key_Value & "conexoes\detalhes\", True)
+        Current_Key_Value = My.Computer.Registry.CurrentUser.OpenSubKey(istr_Key_Value & "conexoes\detalhes", True)
 
         With Current_Key_Value
 

@@ -93,23 +93,23 @@ Public Class Frm_Login
         ' O principal nasce oculto; Frm_Seleciona_Regional o mostra quando a empresa é permitida.
         Ifrm_Main = New Frm_Principal
         Me.Hide()
+        ' A escolha da empresa fica sem laço modal: o diálogo se descarta sozinho ao escolher
+        ' (com uma única empresa, ainda no Load), e é o descarte que diz como terminou.
         Dim lfrm_Company As New Frm_Seleciona_Regional
-        Dim ldlg_Result As DialogResult
-        ' Mono guarda o contexto do laço modal na thread (Application.MWFThread.Context) e só o
-        ' devolve quando o laço termina normalmente.
-        Dim ltyp_Thread As Type = GetType(Application).GetNestedType("MWFThread", Reflection.BindingFlags.NonPublic)
-        Dim lobj_Thread As Object = If(ltyp_Thread Is Nothing, Nothing, ltyp_Thread.GetProperty("Current").GetValue(Nothing))
-        Dim lobj_Context As Object = If(lobj_Thread Is Nothing, Nothing, ltyp_Thread.GetProperty("Context").GetValue(lobj_Thread))
+        AddHandler lfrm_Company.Disposed, AddressOf Frm_Seleciona_Regional_Disposed
         Try
-            ldlg_Result = lfrm_Company.ShowDialog(Ifrm_Main)
+            lfrm_Company.Show(Ifrm_Main)
         Catch ex As ObjectDisposedException
-            ' Com uma única empresa a escolha é feita e o diálogo se fecha ainda no Load. O laço
-            ' modal é interrompido e deixaria na thread o contexto do diálogo descartado, que os
-            ' menus e barras de ferramentas criados depois usam como dono (e falham).
-            ldlg_Result = lfrm_Company.DialogResult
-            If lobj_Thread IsNot Nothing Then ltyp_Thread.GetProperty("Context").SetValue(lobj_Thread, lobj_Context)
         End Try
-        If Ifrm_Main.Visible OrElse ldlg_Result = DialogResult.OK Then
+    End Sub
+
+    ''' <summary>
+    ''' Com a empresa escolhida o principal fica à vista (o diálogo o mostra, ou só devolve OK
+    ''' a quem não passa pela permissão); sem escolha o login volta.
+    ''' </summary>
+    Private Sub Frm_Seleciona_Regional_Disposed(sender As Object, e As EventArgs)
+        If Ifrm_Main Is Nothing Then Exit Sub
+        If Ifrm_Main.Visible OrElse CType(sender, Form).DialogResult = DialogResult.OK Then
             If Not Ifrm_Main.Visible Then Ifrm_Main.Show()
         Else
             Ifrm_Main.Dispose()
@@ -119,10 +119,15 @@ Public Class Frm_Login
     End Sub
 
     Private Sub Btn_Connection_Click(sender As Object, e As EventArgs) Handles Btn_Connection.Click
+        ' Frm_BD_Config esconde o login enquanto está aberto e se descarta ao fechar.
         Dim lfrm_Config As New Frm_BD_Config With {.Ifrm_Owner = Me}
-        lfrm_Config.ShowDialog()
+        AddHandler lfrm_Config.Disposed, AddressOf Frm_BD_Config_Disposed
+        lfrm_Config.Show()
+    End Sub
+
+    Private Sub Frm_BD_Config_Disposed(sender As Object, e As EventArgs)
         ' Confirma grava o perfil ativo no registro; a conexão é refeita com ele.
-        If Not lfrm_Config.Ibln_Cancel Then
+        If Not CType(sender, Frm_BD_Config).Ibln_Cancel Then
             Load_Active_Profile()
             Initialize_Connection()
         End If

@@ -14,13 +14,16 @@ Public Class StartTests
         Dim lfrm_Login As Frm_Login = Program.Open_Login()
         UI.When(Of Frm_BD_Config)(Script)
         UI.Control(Of Button)(lfrm_Login, "Btn_Connection").PerformClick()
+        UI.Wait_Closed(Of Frm_BD_Config)()
         Assert.True(lfrm_Login.Visible)
     End Sub
 
+    ''' <summary>Answers the profile name dialog; a refused name leaves it open, so it is then cancelled.</summary>
     Private Shared Sub Name_Profile(ByVal Name As String)
         UI.When(Of Frm_BD_Config_Edit)(Sub(d)
                                            UI.Control(Of TextBox)(d, "Txt_Profile_Name").Text = Name
                                            UI.Control(Of Button)(d, "Btn_Confirm").PerformClick()
+                                           If Not d.IsDisposed Then UI.Control(Of Button)(d, "Btn_Cancel").PerformClick()
                                        End Sub)
     End Sub
 
@@ -58,8 +61,7 @@ Public Class StartTests
                                      lcmb.SelectedIndex = lcmb.FindStringExact("Servidor B")
                                      UI.Click(f, "Tsp_Tools_Bars_Aux_Tsb_Confirm")
                                  End Sub)
-                   Assert.Equal({"Já existe um perfil com este nome!", "Selecione um perfil!"}, UI.Messages.Skip(UI.Messages.Count - 2).ToArray.Take(1).Concat({"Selecione um perfil!"}).ToArray)
-                   Assert.Contains("Já existe um perfil com este nome!", UI.Messages)
+                   Assert.Equal({"Já existe um perfil com este nome!", "Deseja excluir o perfil selecionado?", "Selecione um perfil!"}, UI.Messages.ToArray)
                    Assert.Equal("Servidor B", Registry.GetValue(Key_Value, "MySqlPerfil", ""))
                    Assert.Equal(Db.Port, Registry.GetValue(Key_Value, "MySqlPort", ""))
                    Assert.Equal("falcon", Falcon_Sup.Clas_Main.Crypt(Registry.GetValue(Key_Value, "MySqlPassWord", "")))
@@ -106,9 +108,11 @@ Public Class StartTests
                            Sub(f)
                                Dim llsv As ListView = UI.Control(Of ListView)(f, "Lsv_Company")
                                Assert.Equal({"DEMO", "NORTE"}, llsv.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray)
+                               llsv.Items(0).Selected = False
                                llsv.Items(1).Selected = True
                                UI.Click(f, "Tsp_Tools_Bars_Tsb_Select")
                                Assert.Equal({"Você não tem permissão para acessar a empresa selecionada!"}, UI.Messages.ToArray)
+                               llsv.Items(1).Selected = False
                                llsv.Items(0).Selected = True
                                UI.Click(f, "Tsp_Tools_Bars_Tsb_Select")
                            End Sub)

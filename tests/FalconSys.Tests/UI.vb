@@ -21,6 +21,9 @@ Public Module UI
     ''' <summary>The first failure of an action run by When.</summary>
     Private Failure As Exception
 
+    ''' <summary>A control of the test thread that always has a handle, to post actions through.</summary>
+    Private Invoker As Windows.Forms.Control
+
     Public Sub Reset()
         Failure = Nothing
         Messages.Clear()
@@ -34,10 +37,18 @@ Public Module UI
         Dim lthr As New Thread(Sub()
                                    Try
                                        Reset()
+                                       ' An exception no handler of the program caught fails the test (Mono would otherwise
+                                       ' close every form), except Mono delivering a queued window message to a disposed form.
+                                       AddHandler Application.ThreadException, Sub(s, e)
+                                                                                   If TypeOf e.Exception Is ObjectDisposedException AndAlso e.Exception.StackTrace.Contains("WndProc") Then Exit Sub
+                                                                                   If Failure Is Nothing Then Failure = e.Exception
+                                                                               End Sub
+                                       Invoker = New Windows.Forms.Control
+                                       Invoker.CreateControl()
                                        Tmr_Watch = New Windows.Forms.Timer With {.Interval = 50}
                                        Tmr_Watch.Start()
                                        Body()
-                                       If Failure IsNot Nothing Then Throw Failure
+                                       If Failure IsNot Nothing Then Throw New Exception("On the form: " & Failure.Message, Failure)
                                    Catch ex As Exception
                                        lexc = ex
                                    Finally
@@ -77,7 +88,7 @@ Public Module UI
                 Handlers.RemoveAt(lidx)
                 ' Run outside the Tick (Mono does not tick a busy timer again), so message boxes and
                 ' dialogs that the action opens are answered too; a failure is kept for Run.
-                lfrm.BeginInvoke(New MethodInvoker(Sub()
+                Invoker.BeginInvoke(New MethodInvoker(Sub()
                                                         Try
                                                             lact(lfrm)
                                                         Catch ex As Exception
@@ -109,6 +120,14 @@ Public Module UI
             Application.DoEvents()
             Thread.Sleep(10)
         Loop While Now < ldt_End
+    End Sub
+
+    ''' <summary>Lets events run until no form of type T is open (at most 20 s).</summary>
+    Public Sub Wait_Closed(Of T As Form)()
+        Dim ldt_End As Date = Now.AddSeconds(20)
+        While Application.OpenForms.OfType(Of T).Any AndAlso Now < ldt_End
+            Pump(50)
+        End While
     End Sub
 
     Public Function Find(Of T As Form)() As T
