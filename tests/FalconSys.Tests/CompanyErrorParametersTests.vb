@@ -6,39 +6,6 @@ Public Class CompanyErrorParametersTests
 
 #Region "Helpers"
 
-    ''' <summary>
-    ''' Program.Login, then the UI thread's Mono context is cleared: the company dialog closes
-    ''' itself in its Load, ShowDialog leaves by an exception and Mono keeps that disposed
-    ''' dialog as the thread's main form, which every drop-down created later asks for.
-    ''' </summary>
-    Private Shared Function Login() As Frm_Principal
-        Dim lfrm_Main As Frm_Principal = Program.Login()
-        Dim ltyp As Type = GetType(Application).GetNestedType("MWFThread", Reflection.BindingFlags.NonPublic)
-        If ltyp IsNot Nothing Then
-            Dim lobj_Thread As Object = ltyp.GetProperty("Current", Reflection.BindingFlags.Static Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).GetValue(Nothing)
-            ltyp.GetProperty("Context", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).SetValue(lobj_Thread, Nothing)
-        End If
-        Return lfrm_Main
-    End Function
-
-    ''' <summary>
-    ''' Program.Open_Menu for items inside a drop-down: Mono's Items.Find does not search the
-    ''' drop-downs, so the item is looked up through them here.
-    ''' </summary>
-    Private Shared Function Open_Menu(Of T As Form)(ByVal Main As Frm_Principal, ByVal Item_Name As String) As T
-        Dim lfnd As Func(Of ToolStripItemCollection, ToolStripItem) = Nothing
-        lfnd = Function(c) c.Cast(Of ToolStripItem).Select(Function(i) If(i.Name = Item_Name, i, If(TypeOf i Is ToolStripDropDownItem, lfnd(CType(i, ToolStripDropDownItem).DropDownItems), Nothing))).FirstOrDefault(Function(i) i IsNot Nothing)
-        lfnd(Main.MainMenuStrip.Items).PerformClick()
-        UI.Pump()
-        Return UI.Find(Of T)()
-    End Function
-
-    ''' <summary>Clicks a toolbar button of a form by the names of its ToolStrip and item.</summary>
-    Private Shared Sub Click(ByVal Form As Form, ByVal Bar As String, ByVal Item As String)
-        CType(UI.Control(Of ToolStrip)(Form, Bar).Items(Item), ToolStripItem).PerformClick()
-        UI.Pump()
-    End Sub
-
     ''' <summary>Clicks an item of a form's context menu (a Friend WithEvents member).</summary>
     Private Shared Sub Menu(ByVal Form As Form, ByVal Item As String)
         CType(UI.Field(Form, Item), ToolStripItem).PerformClick()
@@ -90,7 +57,7 @@ Public Class CompanyErrorParametersTests
         UI.When(Of Frm_Settings_Parameters_Edit)(Sub(f)
                                                       Fill(f)
                                                       f.BeginInvoke(New Action(Sub()
-                                                                                   Click(f, "Tsp_Barra_Opcoes", "Tsp_Barra_Opcoes_Tsb_Salvar")
+                                                                                   UI.Click(f, "Tsp_Barra_Opcoes_Tsb_Salvar")
                                                                                    f.DialogResult = DialogResult.Cancel
                                                                                End Sub))
                                                   End Sub)
@@ -106,8 +73,8 @@ Public Class CompanyErrorParametersTests
     <Fact>
     Public Sub Company_Record_With_Both_Logos_Is_Saved_Reopened_And_Saved_Again()
         UI.Run(Sub()
-                   Dim lfrm_Main As Frm_Principal = Login()
-                   Dim lfrm As Frm_Empresa = Open_Menu(Of Frm_Empresa)(lfrm_Main, "Mnu_Empresa")
+                   Dim lfrm_Main As Frm_Principal = Program.Login()
+                   Dim lfrm As Frm_Empresa = Program.Open_Menu(Of Frm_Empresa)(lfrm_Main, "Mnu_Empresa")
                    Assert.Equal("1", UI.Control(Of TextBox)(lfrm, "Txt_Id_Empresa").Text)
 
                    UI.Control(Of TextBox)(lfrm, "Txt_Sigla").Text = "DEMO4"
@@ -125,12 +92,12 @@ Public Class CompanyErrorParametersTests
                        lofd.Tag = lpic(0)
                        UI.Invoke(lfrm, "Ofd_Pictures_FileOk", lofd, New ComponentModel.CancelEventArgs)
                    Next
-                   Click(lfrm, "Tsp_Tools_Bars", "Tsp_Tools_Bars_Tsb_Saved")
-                   Click(lfrm, "Tsp_Tools_Bars", "Tsp_Tools_Bars_Tsb_Closed")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Saved")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Closed")
                    Assert.Empty(UI.Messages)
                    Assert.Equal(1L, CLng(Db.Scalar("SELECT COUNT(*) FROM `falcon_demo`.`empresa`")))
 
-                   lfrm = Open_Menu(Of Frm_Empresa)(lfrm_Main, "Mnu_Empresa")
+                   lfrm = Program.Open_Menu(Of Frm_Empresa)(lfrm_Main, "Mnu_Empresa")
                    Assert.Equal("DEMO4", UI.Control(Of TextBox)(lfrm, "Txt_Sigla").Text)
                    Assert.Equal("11.222.333/0001-81", UI.Control(Of TextBox)(lfrm, "Txt_Cnpj").Text)
                    Assert.Equal("30140-071", UI.Control(Of TextBox)(lfrm, "Txt_Cep").Text)
@@ -141,7 +108,7 @@ Public Class CompanyErrorParametersTests
                    Assert.Equal(Color.Blue.ToArgb, CType(UI.Control(Of PictureBox)(lfrm, "Pbx_Logotipo_Vertical").Image, Bitmap).GetPixel(1, 1).ToArgb)
 
                    UI.Control(Of TextBox)(lfrm, "Txt_Numero").Text = "400"
-                   Click(lfrm, "Tsp_Tools_Bars", "Tsp_Tools_Bars_Tsb_Saved")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Saved")
                    Assert.Empty(UI.Messages)
                    Assert.Equal("400", Db.Scalar("SELECT `numero` FROM `falcon_demo`.`empresa` WHERE `id_empresa` = 1"))
                    Assert.Equal(1L, CLng(Db.Scalar("SELECT COUNT(*) FROM `falcon_demo`.`empresa` WHERE `logotipo` IS NOT NULL AND `logotipo_vertical` IS NOT NULL")))
@@ -153,11 +120,11 @@ Public Class CompanyErrorParametersTests
         Dim lstr_Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "falcon4_xls_" & Guid.NewGuid.ToString("N"))
         IO.Directory.CreateDirectory(lstr_Folder)
         UI.Run(Sub()
-                   Dim lfrm_Main As Frm_Principal = Login()
+                   Dim lfrm_Main As Frm_Principal = Program.Login()
                    ' The company screen's own query fails while its table is missing.
                    Db.Exec("RENAME TABLE `falcon_demo`.`empresa` TO `falcon_demo`.`empresa_4`")
                    Try
-                       Open_Menu(Of Frm_Empresa)(lfrm_Main, "Mnu_Empresa").Close()
+                       Program.Open_Menu(Of Frm_Empresa)(lfrm_Main, "Mnu_Empresa").Close()
                    Finally
                        Db.Exec("RENAME TABLE `falcon_demo`.`empresa_4` TO `falcon_demo`.`empresa`")
                    End Try
@@ -165,8 +132,8 @@ Public Class CompanyErrorParametersTests
                    Assert.Equal("admin", Db.Scalar("SELECT `login_usuario` FROM `falcon_demo`.`erro` WHERE `form` = 'Frm_Empresa' AND `sql` = 'SELECT * FROM `empresa`' AND `cod_usuario` = 1 AND DATE(`data`) = CURDATE()"))
                    UI.Messages.Clear()
 
-                   Dim lfrm As Frm_Erros = Open_Menu(Of Frm_Erros)(lfrm_Main, "Mnu_Erros")
-                   Click(lfrm, "Tsp_Tools_Bars", "Tsp_Tools_Bars_Tsb_Search")
+                   Dim lfrm As Frm_Erros = Program.Open_Menu(Of Frm_Erros)(lfrm_Main, "Mnu_Erros")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Search")
                    Dim llvw As ListView = UI.Control(Of ListView)(lfrm, "Lvs_Erro")
                    Dim litm As ListViewItem = llvw.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(3).Text = "Frm_Empresa")
                    Assert.Equal("SELECT * FROM `empresa`", litm.SubItems(2).Text)
@@ -192,7 +159,7 @@ Public Class CompanyErrorParametersTests
                    lfrm_Det.Close()
 
                    Answer_Folder(UI.Field(lfrm, "fbd"), lstr_Folder)
-                   Click(lfrm, "Tsp_Tools_Bars", "Tsp_Tools_Bars_Tsb_Export")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Export")
                    Dim lstr_File As String = IO.Directory.GetFiles(lstr_Folder, "*.xls").Single
                    Assert.Equal({"Arquivo " & lstr_Folder & "\" & IO.Path.GetFileName(lstr_File) & " gerado com sucesso."}, UI.Messages.ToArray)
                    Using lstm As New IO.FileStream(lstr_File, IO.FileMode.Open, IO.FileAccess.Read)
@@ -208,7 +175,7 @@ Public Class CompanyErrorParametersTests
     <Fact>
     Public Sub Parameters_Are_Created_Edited_Restored_Deleted_Searched_And_Copied()
         UI.Run(Sub()
-                   Dim lfrm As Frm_Settings_Parameters = Open_Menu(Of Frm_Settings_Parameters)(Login(), "Mnu_Settings_Parameters")
+                   Dim lfrm As Frm_Settings_Parameters = Program.Open_Menu(Of Frm_Settings_Parameters)(Program.Login(), "Mnu_Settings_Parameters")
                    Dim ldwg As DataGridView = UI.Control(Of DataGridView)(lfrm, "Dwg_Configuracoes")
 
                    Edit(lfrm, "Cms_Action_Tsmi_New_Tsmi_String", Sub(f)
@@ -261,7 +228,7 @@ Public Class CompanyErrorParametersTests
 
                    ' Search by the criterion box, then copy the row found.
                    UI.Control(Of TextBox)(lfrm, "Txt_Criterion").Text = "p4_logi"
-                   Click(lfrm, "Tsp_Barra_Opcoes", "Tsp_Barra_Opcoes_Tsb_Localizar")
+                   UI.Click(lfrm, "Tsp_Barra_Opcoes_Tsb_Localizar")
                    Assert.Equal({"p4_logico"}, ldwg.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("nome").Value.ToString).ToArray)
                    Choose(ldwg, "p4_logico")
                    Menu(lfrm, "Cms_Action_Tsmi_Copy")
@@ -275,7 +242,7 @@ Public Class CompanyErrorParametersTests
         Db.Exec("INSERT INTO `falcon_demo`.`configuracoes` (`nome`, `tipo`, `valor`, `valor_padrao`, `descricao`, `acesso`) VALUES ('', 'String', '', '', 'p4 sem nome', 1)")
         Try
             UI.Run(Sub()
-                       Dim lfrm As Frm_Settings_Parameters = Open_Menu(Of Frm_Settings_Parameters)(Login(), "Mnu_Settings_Parameters")
+                       Dim lfrm As Frm_Settings_Parameters = Program.Open_Menu(Of Frm_Settings_Parameters)(Program.Login(), "Mnu_Settings_Parameters")
                        Choose(UI.Control(Of DataGridView)(lfrm, "Dwg_Configuracoes"), "")
                        Menu(lfrm, "Cms_Action_Tsmi_Delete")
                        Assert.Equal({"É necessário selecionar um parâmetro para poder exlcuir!"}, UI.Messages.ToArray)

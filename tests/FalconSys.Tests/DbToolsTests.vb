@@ -13,8 +13,8 @@ Public Class DbToolsTests
                    Db.Exec("INSERT INTO `falcon_demo`.`bk_full` VALUES (1, 'completo')")
                    Dim lstr_Dir As String = New_Folder("full")
                    Dim lfrm As Frm_BD_Backup_Completo = Open_Screen(Of Frm_BD_Backup_Completo)("Mnu_BD_Backup_Completo")
-                   Answer_Dialog(lstr_Dir) : Click(lfrm, "Tsp_Tools_Bars_Tsb_Explorer")
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_BackUp")
+                   Answer_Dialog(lstr_Dir) : UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Explorer")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_BackUp")
                    Assert.Equal({"Back-Up concluído com sucesso!"}, UI.Messages.ToArray)
                    Dim lstr_Dump As String = IO.File.ReadAllText(IO.Directory.GetFiles(lstr_Dir, "falcon_demo_*.sql").Single)
                    Assert.Contains("INSERT INTO `bk_full` VALUES", lstr_Dump)
@@ -30,8 +30,8 @@ Public Class DbToolsTests
                    Dim lstr_Dir As String = New_Folder("tables")
                    Dim lfrm As Frm_BD_Backup_Tables = Open_Screen(Of Frm_BD_Backup_Tables)("Mnu_BD_Backup_Tables")
                    Tick_Only(lfrm, "bk_tab_sim")
-                   Answer_Dialog(lstr_Dir) : Click(lfrm, "Tsp_Tools_Bars_Tsb_Explorer")
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_BackUp")
+                   Answer_Dialog(lstr_Dir) : UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Explorer")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_BackUp")
                    Assert.Equal({"Back-Up concluído com sucesso!"}, UI.Messages.ToArray)
                    Dim lstr_Dump As String = IO.File.ReadAllText(IO.Directory.GetFiles(lstr_Dir, "falcon_demo_*.sql").Single)
                    Assert.Contains("CREATE TABLE `bk_tab_sim`", lstr_Dump)
@@ -46,8 +46,8 @@ Public Class DbToolsTests
                    Dim lstr_Dir As String = New_Folder("none")
                    Dim lfrm As Frm_BD_Backup_Tables = Open_Screen(Of Frm_BD_Backup_Tables)("Mnu_BD_Backup_Tables")
                    Tick_Only(lfrm, Nothing)
-                   Answer_Dialog(lstr_Dir) : Click(lfrm, "Tsp_Tools_Bars_Tsb_Explorer")
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_BackUp")
+                   Answer_Dialog(lstr_Dir) : UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Explorer")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_BackUp")
                    Assert.Equal({"Você precisa selecionar pelo menos uma tabela!"}, UI.Messages.ToArray)
                    Assert.Empty(IO.Directory.GetFiles(lstr_Dir))
                End Sub)
@@ -57,9 +57,9 @@ Public Class DbToolsTests
     Public Sub Backup_To_A_Missing_Folder_Warns()
         UI.Run(Sub()
                    Dim lfrm As Frm_BD_Backup_Tables = Open_Screen(Of Frm_BD_Backup_Tables)("Mnu_BD_Backup_Tables")
-                   Answer_Dialog(New_Folder("missing")) : Click(lfrm, "Tsp_Tools_Bars_Tsb_Explorer")
+                   Answer_Dialog(New_Folder("missing")) : UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Explorer")
                    CType(UI.Field(lfrm, "Tsp_Tools_Bars_Tst_Path"), ToolStripTextBox).Text = IO.Path.Combine(IO.Path.GetTempPath, "falcon_dbtools_nao_existe")
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_BackUp")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_BackUp")
                    Assert.Equal({"O caminho selecionado para backup não existe!" & vbCrLf & vbCrLf & "Por favor, selecione um caminho válido."}, UI.Messages.ToArray)
                End Sub)
     End Sub
@@ -69,11 +69,11 @@ Public Class DbToolsTests
         UI.Run(Sub()
                    Dim lstr_Dir As String = New_Folder("nodump")
                    Dim lfrm As Frm_BD_Backup_Completo = Open_Screen(Of Frm_BD_Backup_Completo)("Mnu_BD_Backup_Completo")
-                   Answer_Dialog(lstr_Dir) : Click(lfrm, "Tsp_Tools_Bars_Tsb_Explorer")
+                   Answer_Dialog(lstr_Dir) : UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Explorer")
                    Dim lstr_Exe As String = IO.Path.Combine(Program_Folder(), "mysqldump.exe")
                    IO.File.Move(lstr_Exe, lstr_Exe & ".off")
                    Try
-                       Click(lfrm, "Tsp_Tools_Bars_Tsb_BackUp")
+                       UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_BackUp")
                    Finally
                        IO.File.Move(lstr_Exe & ".off", lstr_Exe)
                    End Try
@@ -95,15 +95,15 @@ Public Class DbToolsTests
                    Dim lstr_Dir As String = New_Folder("restore")
                    Dim lfrm_Backup As Frm_BD_Backup_Tables = Open_Screen(Of Frm_BD_Backup_Tables)("Mnu_BD_Backup_Tables")
                    Tick_Only(lfrm_Backup, "rs_item")
-                   Answer_Dialog(lstr_Dir) : Click(lfrm_Backup, "Tsp_Tools_Bars_Tsb_Explorer")
-                   Click(lfrm_Backup, "Tsp_Tools_Bars_Tsb_BackUp")
+                   Answer_Dialog(lstr_Dir) : UI.Click(lfrm_Backup, "Tsp_Tools_Bars_Tsb_Explorer")
+                   UI.Click(lfrm_Backup, "Tsp_Tools_Bars_Tsb_BackUp")
                    lfrm_Backup.Close()
                    Dim lstr_Dump As String = IO.Directory.GetFiles(lstr_Dir, "falcon_demo_*.sql").Single
 
                    Db.Exec("UPDATE `falcon_demo`.`rs_item` SET `nome` = 'alterado' WHERE `id` = 1")
-                   Dim lfrm As Frm_BD_Restore = Open_Menu(Of Frm_BD_Restore)(UI.Find(Of Frm_Principal)(), "Mnu_BD_Restore")
-                   Answer_Dialog(lstr_Dump) : Click(lfrm, "Tsp_Tools_Bars_Tsb_Explorer")
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_Restore")
+                   Dim lfrm As Frm_BD_Restore = Program.Open_Menu(Of Frm_BD_Restore)(UI.Find(Of Frm_Principal)(), "Mnu_BD_Restore")
+                   Answer_Dialog(lstr_Dump) : UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Explorer")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Restore")
                    Assert.Equal("Back-Up restaurado com sucesso!", UI.Messages.Last)
                    Assert.Equal("original", Db.Scalar("SELECT `nome` FROM `falcon_demo`.`rs_item` WHERE `id` = 1"))
                End Sub)
@@ -115,9 +115,9 @@ Public Class DbToolsTests
                    Dim lstr_File As String = IO.Path.Combine(New_Folder("nofile"), "existe.sql")
                    IO.File.WriteAllText(lstr_File, "")
                    Dim lfrm As Frm_BD_Restore = Open_Screen(Of Frm_BD_Restore)("Mnu_BD_Restore")
-                   Answer_Dialog(lstr_File) : Click(lfrm, "Tsp_Tools_Bars_Tsb_Explorer")
+                   Answer_Dialog(lstr_File) : UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Explorer")
                    CType(UI.Field(lfrm, "Tsp_Tools_Bars_Tst_Path"), ToolStripTextBox).Text = lstr_File.Replace("existe.sql", "nao_existe.sql")
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_Restore")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Restore")
                    Assert.Equal({"O arquivo selecionado para restauração não existe!" & vbCrLf & vbCrLf & "Por favor, selecione um arquivo válido."}, UI.Messages.ToArray)
                End Sub)
     End Sub
@@ -136,24 +136,24 @@ Public Class DbToolsTests
                    Dim llbx As ListBox = UI.Control(Of ListBox)(lfrm, "Lbx_Versions")
                    Dim ltxt As TextBox = UI.Control(Of TextBox)(lfrm, "Txt_Query")
                    lcbx.SelectedIndex = 1
-                   Answer_Dialog(lstr_File) : Click(lfrm, "Tsp_Tools_Bars_Tsb_Search_Load_Path_File")
+                   Answer_Dialog(lstr_File) : UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Search_Load_Path_File")
                    Assert.Equal({1}, llbx.Items.Cast(Of Object).Select(Function(i) CInt(i)).ToArray)
 
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_Add_Command")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Add_Command")
                    ltxt.Text = "UPDATE `upd_um` SET `id` = 2;" & vbCrLf & "DELETE FROM `upd_um`;"
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_Saved_Command")
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_Record_Path_File")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Saved_Command")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Record_Path_File")
                    Dim lstr_Plain As String = IO.File.ReadAllText(lstr_File)
                    Assert.Contains("--- BEG # 2", lstr_Plain)
                    Assert.Contains("DELETE FROM `upd_um`;", lstr_Plain)
 
                    lcbx.SelectedIndex = 0
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_Record_Path_File")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Record_Path_File")
                    Dim lstr_Crypt As String = IO.File.ReadAllText(lstr_File)
                    Assert.DoesNotContain("BEG", lstr_Crypt)
                    Assert.DoesNotContain("upd_um", lstr_Crypt)
 
-                   Answer_Dialog(lstr_File) : Click(lfrm, "Tsp_Tools_Bars_Tsb_Search_Load_Path_File")
+                   Answer_Dialog(lstr_File) : UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Search_Load_Path_File")
                    Assert.Equal({1, 2}, llbx.Items.Cast(Of Object).Select(Function(i) CInt(i)).ToArray)
                    llbx.SelectedIndex = 0
                    Assert.Equal("CREATE TABLE `upd_um` (`id` INT);", ltxt.Text.Trim)
@@ -213,7 +213,7 @@ Public Class DbToolsTests
                    Dim lstr_File As String = IO.Path.Combine(New_Folder("export"), "resultado.csv")
                    Dim lfrm As Frm_Sql_Commander = Open_Screen(Of Frm_Sql_Commander)("Mnu_Sql_Commander")
                    Run_Sql(lfrm, "SELECT `id`, `nome` FROM `cmd_exp` ORDER BY `id`")
-                   Answer_Dialog(lstr_File) : Click(lfrm, "Tsp_Tools_Bars_Tsb_Export")
+                   Answer_Dialog(lstr_File) : UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Export")
                    Assert.Equal({"id;nome", "1;um", "2;""dois; três"""}, IO.File.ReadAllLines(lstr_File))
                End Sub)
     End Sub
@@ -225,29 +225,7 @@ Public Class DbToolsTests
     ''' <summary>Logs in and opens a screen from its menu item, with the program's folder set.</summary>
     Private Shared Function Open_Screen(Of T As Form)(ByVal Item_Name As String) As T
         Program_Folder()
-        Return Open_Menu(Of T)(Login(), Item_Name)
-    End Function
-
-    ''' <summary>
-    ''' Program.Login. Under Mono the company dialog, which closes itself in its Load, ends ShowDialog
-    ''' by an exception that leaves its (disposed) form as the UI thread's main form; every toolstrip
-    ''' drop-down made afterwards then fails. The thread's context is put back as it was before.
-    ''' </summary>
-    Private Shared Function Login() As Frm_Principal
-        Dim lfrm_Main As Frm_Principal = Program.Login()
-        Dim ltyp As Type = GetType(Application).GetNestedType("MWFThread", BindingFlags.NonPublic)
-        Dim lobj As Object = ltyp.GetProperty("Current", BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(Nothing)
-        ltyp.GetProperty("Context", BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).SetValue(lobj, Nothing)
-        Return lfrm_Main
-    End Function
-
-    ''' <summary>Program.Open_Menu, finding the item in the submenus too (Mono's Items.Find does not).</summary>
-    Private Shared Function Open_Menu(Of T As Form)(ByVal Main As Frm_Principal, ByVal Item_Name As String) As T
-        Dim lfnc As Func(Of ToolStripItemCollection, ToolStripMenuItem) = Nothing
-        lfnc = Function(c) c.OfType(Of ToolStripMenuItem).Select(Function(i) If(i.Name = Item_Name, i, If(i.HasDropDownItems, lfnc(i.DropDownItems), Nothing))).FirstOrDefault(Function(i) i IsNot Nothing)
-        lfnc(Main.MainMenuStrip.Items).PerformClick()
-        UI.Pump()
-        Return UI.Find(Of T)()
+        Return Program.Open_Menu(Of T)(Program.Login(), Item_Name)
     End Function
 
     ''' <summary>
@@ -302,11 +280,6 @@ Public Class DbToolsTests
         Return ltyp.GetField(Name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Target)
     End Function
 
-    Private Shared Sub Click(ByVal Form As Form, ByVal Button_Name As String)
-        CType(UI.Field(Form, Button_Name), ToolStripItem).PerformClick()
-        UI.Pump()
-    End Sub
-
     ''' <summary>Unticks every table of the tables backup (its first row toggles all) and ticks one.</summary>
     Private Shared Sub Tick_Only(ByVal Form As Frm_BD_Backup_Tables, ByVal Table As String)
         Dim llsv As ListView = UI.Control(Of ListView)(Form, "Lst_Tables")
@@ -317,7 +290,7 @@ Public Class DbToolsTests
     ''' <summary>Types the SQL in the console's editor and presses Executar; returns the result grid.</summary>
     Private Shared Function Run_Sql(ByVal Form As Frm_Sql_Commander, ByVal Sql As String) As DataGridView
         UI.Control(Of RichTextBox)(Form, "Rtb_Query_Comands").Text = Sql
-        Click(Form, "Tsp_Tools_Bars_Tsb_Execute")
+        UI.Click(Form, "Tsp_Tools_Bars_Tsb_Execute")
         Return UI.Control(Of DataGridView)(Form, "Dwg_Result")
     End Function
 

@@ -5,42 +5,6 @@ Public Class NetworkTests
 
     Private Shared ReadOnly Dependents As String() = {"un_consumidor_dlo", "ponto_iluminacao_dlo", "ramal_ligacao_dlo", "segmento_baixa_tensao_dlo", "un_compensador_reativo_dlo", "eq_transformador", "un_seccionador", "eq_seccionador"}
 
-    ''' <summary>
-    ''' Program.Login. No Mono, o Frm_Seleciona_Regional que se fecha no próprio Load (empresa única)
-    ''' fica como formulário principal do contexto da thread, e o primeiro ToolStripDropDown criado
-    ''' depois pede o Handle dele (ObjectDisposedException); o contexto volta a ficar vazio aqui.
-    ''' </summary>
-    Private Shared Function Login() As Frm_Principal
-        Dim lfrm As Frm_Principal = Program.Login()
-        Dim ltyp As Type = GetType(Application).GetNestedType("MWFThread", Reflection.BindingFlags.NonPublic)
-        If ltyp IsNot Nothing Then
-            Dim lobj_Thread As Object = ltyp.GetProperty("Current", Reflection.BindingFlags.Static Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).GetValue(Nothing)
-            Dim lprp As Reflection.PropertyInfo = ltyp.GetProperty("Context", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic)
-            Dim lctx As ApplicationContext = lprp.GetValue(lobj_Thread)
-            If lctx IsNot Nothing AndAlso lctx.MainForm IsNot Nothing AndAlso lctx.MainForm.IsDisposed Then lprp.SetValue(lobj_Thread, Nothing)
-        End If
-        Return lfrm
-    End Function
-
-    ''' <summary>
-    ''' Program.Open_Menu, achando o item pelos submenus: no Mono, Items.Find(..., True) não desce
-    ''' aos DropDownItems.
-    ''' </summary>
-    Private Shared Function Open_Menu(Of T As Form)(ByVal Main As Frm_Principal, ByVal Item_Name As String) As T
-        For Each lmnu As ToolStripMenuItem In Main.MainMenuStrip.Items
-            For Each litm As ToolStripItem In lmnu.DropDownItems
-                If litm.Name = Item_Name Then litm.PerformClick()
-            Next
-        Next
-        UI.Pump()
-        Return UI.Find(Of T)()
-    End Function
-
-    Private Shared Sub Click(ByVal Form As Form, ByVal Strip As String, ByVal Item As String)
-        UI.Control(Of ToolStrip)(Form, Strip).Items(Item).PerformClick()
-        UI.Pump()
-    End Sub
-
     ''' <summary>Uma unidade transformadora com um registro em cada tabela e view dependente.</summary>
     Private Shared Sub Arrange_Unit(ByVal Id As Integer, ByVal Installation As String)
         Db.Exec("INSERT INTO falcon_demo.un_transformador (id, instalacao) VALUES (?, ?)", Id, Installation)
@@ -53,10 +17,10 @@ Public Class NetworkTests
     End Sub
 
     Private Shared Function Open_DePara(ByVal From_Codes As String, ByVal To_Codes As String) As Frm_DePara_Un_Transformador
-        Dim lfrm As Frm_DePara_Un_Transformador = Open_Menu(Of Frm_DePara_Un_Transformador)(Login(), "Mnu_DePara_Un_Transformador")
+        Dim lfrm As Frm_DePara_Un_Transformador = Program.Open_Menu(Of Frm_DePara_Un_Transformador)(Program.Login(), "Mnu_DePara_Un_Transformador")
         UI.Control(Of TextBox)(lfrm, "Txt_Filter_Cod_Installer").Text = From_Codes
         UI.Control(Of TextBox)(lfrm, "Txt_Filter_To_Cod_Installer").Text = To_Codes
-        Click(lfrm, "Tsp_Tools_Bars", "Tsp_Tools_Bars_Tsb_Charge")
+        UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Charge")
         Return lfrm
     End Function
 
@@ -68,7 +32,7 @@ Public Class NetworkTests
                    Dim lfrm As Frm_DePara_Un_Transformador = Open_DePara("T7101,T7102", "N7101,N7102")
                    Dim ldgv As DataGridView = UI.Control(Of DataGridView)(lfrm, "Dwg_From_To")
                    Assert.Equal(2, ldgv.Rows.Count)
-                   Click(lfrm, "Tsp_Tools_Bars", "Tsp_Tools_Bars_Tsb_Analyze")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Analyze")
                    Assert.Empty(UI.Messages)
                    For Each ldgr As DataGridViewRow In ldgv.Rows
                        Assert.Equal("Análise concluída com êxito.", ldgr.Cells("observacao").Value)
@@ -76,7 +40,7 @@ Public Class NetworkTests
                            Assert.Equal("1", ldgr.Cells(lstr_Col).Value)
                        Next
                    Next
-                   Click(lfrm, "Tsp_Tools_Bars", "Tsp_Tools_Bars_Tsb_Process")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Process")
                    Assert.Equal({"Procedimento DE PARA realizado com sucesso!"}, UI.Messages.Skip(1).ToArray)
                End Sub)
         For Each lint_Id As Integer In {7101, 7102}
@@ -93,7 +57,7 @@ Public Class NetworkTests
         Arrange_Unit(7201, "T7201")
         UI.Run(Sub()
                    Dim lfrm As Frm_DePara_Un_Transformador = Open_DePara("T7201", "T7201")
-                   Click(lfrm, "Tsp_Tools_Bars", "Tsp_Tools_Bars_Tsb_Analyze")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Analyze")
                    Assert.Equal("Instalação antiga igual a nova", UI.Control(Of DataGridView)(lfrm, "Dwg_From_To").Rows(0).Cells("observacao").Value)
                    Assert.Equal({"Análise concluída com erros, verifique!"}, UI.Messages.ToArray)
                    Assert.False(UI.Control(Of ToolStrip)(lfrm, "Tsp_Tools_Bars").Items("Tsp_Tools_Bars_Tsb_Process").Enabled)
@@ -109,10 +73,10 @@ Public Class NetworkTests
                    UI.Messages.Clear()
                    UI.Control(Of TextBox)(lfrm, "Txt_Filter_Cod_Installer").Text = "T7301"
                    UI.Control(Of TextBox)(lfrm, "Txt_Filter_To_Cod_Installer").Text = "N7301"
-                   Click(lfrm, "Tsp_Tools_Bars", "Tsp_Tools_Bars_Tsb_Charge")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Charge")
                    Dim ldgv As DataGridView = UI.Control(Of DataGridView)(lfrm, "Dwg_From_To")
                    UI.Invoke(lfrm, "Dwg_From_To_CellDoubleClick", ldgv, New DataGridViewCellEventArgs(0, 0))
-                   Click(lfrm, "Tsp_Tools_Bars", "Tsp_Tools_Bars_Tsb_Analyze")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Analyze")
                    Assert.Equal({"Você precisa carregar os dados!", "Análise concluída com erros, verifique!"}, UI.Messages.ToArray)
                End Sub)
         Assert.Equal("T7301", Db.Scalar("SELECT instalacao FROM falcon_demo.un_transformador WHERE id = 7301"))
@@ -150,7 +114,7 @@ Public Class NetworkTests
     ''' <summary>Transfere as cargas Id e Id + 1 (das três da origem Id) para o destino Id + 1.</summary>
     Private Shared Sub Transfer_Two_Of_Three(Of T As Form)(ByVal Id As Integer, ByVal Menu As String, ByVal Grid As String)
         UI.Run(Sub()
-                   Dim lfrm As T = Open_Menu(Of T)(Login(), Menu)
+                   Dim lfrm As T = Program.Open_Menu(Of T)(Program.Login(), Menu)
                    Type_Point(lfrm, "Old", Id)
                    Type_Point(lfrm, "New", Id + 1)
                    Assert.Equal("PN" & Id + 1, UI.Control(Of TextBox)(lfrm, "Txt_Sg_Ponto_Notavel_New").Text)
@@ -163,7 +127,7 @@ Public Class NetworkTests
                    For Each ldgr As DataGridViewRow In ldgv.Rows
                        ldgr.Selected = CLng(ldgr.Cells("id").Value) < Id + 2
                    Next
-                   Click(lfrm, "Tsp_Tools_Bars", "Tsp_Tools_Bars_Tsb_Process")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Process")
                    Assert.Equal({"Transferência realizada com sucesso!"}, UI.Messages.ToArray)
                    Assert.Equal(1, ldgv.Rows.Count)
                End Sub)
@@ -190,17 +154,17 @@ Public Class NetworkTests
         Arrange_Points(7601, "ponto_iluminacao")
         Arrange_Points(7611, "un_consumidor")
         UI.Run(Sub()
-                   Dim lfrm_Main As Frm_Principal = Login()
-                   Dim lfrm_Pip As Frm_Trf_Pip_Pnt = Open_Menu(Of Frm_Trf_Pip_Pnt)(lfrm_Main, "Mnu_Trf_Pip_Pnt")
-                   Dim lfrm_Unc As Frm_Trf_Unc_Pnt = Open_Menu(Of Frm_Trf_Unc_Pnt)(lfrm_Main, "Mnu_Trf_Unc_Pnt")
+                   Dim lfrm_Main As Frm_Principal = Program.Login()
+                   Dim lfrm_Pip As Frm_Trf_Pip_Pnt = Program.Open_Menu(Of Frm_Trf_Pip_Pnt)(lfrm_Main, "Mnu_Trf_Pip_Pnt")
+                   Dim lfrm_Unc As Frm_Trf_Unc_Pnt = Program.Open_Menu(Of Frm_Trf_Unc_Pnt)(lfrm_Main, "Mnu_Trf_Unc_Pnt")
                    For Each lfrm As Form In {lfrm_Pip, lfrm_Unc}
                        Dim lint_Id As Integer = IIf(lfrm Is lfrm_Pip, 7601, 7611)
-                       Click(lfrm, "Tsp_Tools_Bars", "Tsp_Tools_Bars_Tsb_Process")
+                       UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Process")
                        Type_Point(lfrm, "Old", lint_Id)
                        Type_Point(lfrm, "New", lint_Id)
-                       Click(lfrm, "Tsp_Tools_Bars", "Tsp_Tools_Bars_Tsb_Process")
+                       UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Process")
                        Type_Point(lfrm, "New", 7699)
-                       Click(lfrm, "Tsp_Tools_Bars", "Tsp_Tools_Bars_Tsb_Process")
+                       UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Process")
                    Next
                    Assert.Equal({"O ponto notável origem ou destinho não foram informados!",
                                  "O ponto notável origem é obrigatório ser diferente do ponto notável destino!",
@@ -216,7 +180,7 @@ Public Class NetworkTests
     Public Sub F3_And_A_Second_Destination_Search_Fill_The_Destination()
         Arrange_Points(7701, "un_consumidor")
         UI.Run(Sub()
-                   Dim lfrm As Frm_Trf_Unc_Pnt = Open_Menu(Of Frm_Trf_Unc_Pnt)(Login(), "Mnu_Trf_Unc_Pnt")
+                   Dim lfrm As Frm_Trf_Unc_Pnt = Program.Open_Menu(Of Frm_Trf_Unc_Pnt)(Program.Login(), "Mnu_Trf_Unc_Pnt")
                    Dim ltxt_New As TextBox = UI.Control(Of TextBox)(lfrm, "Txt_Id_Ponto_Notavel_New")
                    Dim lbtn_New As Button = UI.Control(Of Button)(lfrm, "Btn_Localiza_Ponto_Notavel_New")
                    ' A escolha na pesquisa volta ao formulário pelo método e parâmetro que a pesquisa recebeu.

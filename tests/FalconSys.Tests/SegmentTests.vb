@@ -32,11 +32,6 @@ Public Class SegmentTests
         Return lfrm
     End Function
 
-    Private Shared Sub Click(ByVal Form As Form, ByVal Button As String)
-        CType(UI.Control(Of ToolStrip)(Form, "Tsp_Tools_Bars").Items(Button), ToolStripButton).PerformClick()
-        UI.Pump()
-    End Sub
-
     ' Clicks the buttons once the When handler is done, so the message boxes they show get answered.
     Private Shared Sub Click_Later(ByVal Form As Form, ParamArray Buttons As String())
         Form.BeginInvoke(New Action(Sub()
@@ -61,11 +56,11 @@ Public Class SegmentTests
                                                             UI.Control(Of Button)(f, "Btn_Add").PerformClick()
                                                             UI.Control(Of Button)(f, "Btn_Add").PerformClick()
                                                             UI.Control(Of Button)(f, "Btn_Sub").PerformClick()
-                                                            Click(f, "Tsp_Tools_Bars_Tsb_Confirm")
+                                                            UI.Click(f, "Tsp_Tools_Bars_Tsb_Confirm")
                                                         End Sub)
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_Displacement")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Displacement")
                    Assert.Equal(1.05, CDbl(UI.Control(Of TextBox)(lfrm, "Txt_F_Nox").Text), 3)
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_Save")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Save")
                End Sub)
         Assert.Equal({1.05, 2.05, 11.05, 22.05}, {"f_nox", "f_noy", "s_nox", "s_noy"}.Select(Function(c) CDbl(Segment_Value("segmento_media_tensao", 8101, c))).ToArray)
     End Sub
@@ -80,7 +75,7 @@ Public Class SegmentTests
                                                                     UI.Control(Of TextBox)(f, "Txt_Id_Ponto_Notavel").Text = "8203"
                                                                     Click_Later(f, "Btn_Accept")
                                                                 End Sub)
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_Divide")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Divide")
                    Assert.Equal({"Confirma a divisão do segmento de rede?", "Divisão de segmento condutor realizada com sucesso."}, UI.Messages.ToArray)
                End Sub)
         ' The segment now ends at the point, and a new one runs from the point to the old end.
@@ -100,7 +95,7 @@ Public Class SegmentTests
                                                                         UI.Control(Of TextBox)(f, "Txt_Id_Ponto_Notavel").Text = lstr_Point
                                                                         Click_Later(f, "Btn_Accept", "Btn_Cancel")
                                                                     End Sub)
-                       Click(lfrm, "Tsp_Tools_Bars_Tsb_Divide")
+                       UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Divide")
                    Next
                    Assert.Equal({"Você precisa informar um ponto notável válido!", "Confirma a divisão do segmento de rede?", Falcon_Dic.Mod_Business_Rules.Message_Notable_Point_Not_Segment_Low_Voltage}, UI.Messages.ToArray)
                End Sub)
@@ -119,7 +114,7 @@ Public Class SegmentTests
                                                                   lstr_Total = UI.Control(Of TextBox)(f, "Txt_Vl_Comprimento").Text
                                                                   Click_Later(f, "Btn_Accept")
                                                               End Sub)
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_Join")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Join")
                    Assert.Equal({"União do segmento condutor realizado com sucesso!"}, UI.Messages.ToArray)
                End Sub)
         Assert.Equal(20.0, CDbl(lstr_Total))
@@ -145,7 +140,7 @@ Public Class SegmentTests
                                              UI.Control(Of Button)(lfrm_Join, "Btn_Cancel").PerformClick()
                                          End Sub
                    ltmr.Start()
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_Join")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Join")
                    Assert.Equal({"Existe uma incompatibilidade do faseamento!", "Existe uma incompatibilidade do tipo de condutor!"}, UI.Messages.ToArray)
                End Sub)
         Assert.Equal(2L, Db.Scalar("SELECT COUNT(*) FROM `falcon_demo`.`segmento_baixa_tensao` WHERE `id` IN (8401, 8402)"))
@@ -159,20 +154,20 @@ Public Class SegmentTests
         UI.Run(Sub()
                    Dim lfrm As Frm_Segmento_Condutor = Open_Segments("Mnu_Segmento_Media_Tensao")
                    UI.When(Of Frm_Filters_Result)(Sub(f)
-                                                      Click(f, "Tsp_Tools_Bars_Tsb_Cancel")
+                                                      UI.Click(f, "Tsp_Tools_Bars_Tsb_Cancel")
                                                   End Sub)
                    UI.When(Of Frm_Filters_Result)(Sub(f)
                                                       CType(UI.Control(Of ToolStrip)(f, "Tsp_Tools_Bars_Select").Items("Tsp_Tools_Bars_Select_Tsb_All_Unchecked"), ToolStripButton).PerformClick()
                                                       For Each ldgr As DataGridViewRow In UI.Control(Of DataGridView)(f, "Dwg_Filtres").Rows
                                                           If CInt(ldgr.Cells(1).Value) = 8501 Then ldgr.Cells(0).Value = True
                                                       Next
-                                                      Click(f, "Tsp_Tools_Bars_Tsb_Confirm")
+                                                      UI.Click(f, "Tsp_Tools_Bars_Tsb_Confirm")
                                                   End Sub)
                    Dim ldwg As DataGridView = UI.Control(Of DataGridView)(lfrm, "Dwg_Segmento")
                    ' Cancel leaves the list as it was; Confirma keeps only the ticked phasing.
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_Filter")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Filter")
                    Assert.Contains(ldwg.Rows.Cast(Of DataGridViewRow), Function(r) CInt(r.Cells("id").Value) = 8502)
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_Filter")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Filter")
                    Assert.Equal({8501}, ldwg.Rows.Cast(Of DataGridViewRow).Select(Function(r) CInt(r.Cells("id").Value)).ToArray)
                    Assert.Equal("1 Segmento(s)", CType(lfrm.Controls.Find("Sts_Status_Bars", True).First, StatusStrip).Items(0).Text)
                End Sub)
@@ -200,13 +195,13 @@ Public Class SegmentTests
                    Assert.Equal(CDate(Db.Scalar("SELECT CURDATE()")), lfrm.Date_Start.Date)
                    lfrm.Date_Start = #3/1/2025#
                    lfrm.Date_Finish = #3/5/2025#
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_Charge")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Charge")
                    Dim ldwg As DataGridView = UI.Control(Of DataGridView)(lfrm, "Dwg_Tables_Dmv")
                    Assert.Equal(8, ldwg.RowCount)
                    Dim ldgr As DataGridViewRow = ldwg.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("table_name").Value = "ramal_ligacao_laudo_dmv")
                    Assert.Equal({"Laudo de Ramal de Ligação", "3", "1", "1", "1"}, {"table_dmv", "qtde_registro", "qtde_laudados", "qtde_laudos_almox", "qtde_com_problema"}.Select(Function(c) ldgr.Cells(c).Value.ToString).ToArray)
 
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_Analyze")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Analyze")
                    Assert.Empty(UI.Messages)
                    Assert.All(ldwg.Rows.Cast(Of DataGridViewRow), Sub(r) Assert.Equal("A", r.Cells("S").ToolTipText))
                    Assert.True(UI.Control(Of ToolStrip)(lfrm, "Tsp_Tools_Bars").Items("Tsp_Tools_Bars_Tsb_Process").Enabled)

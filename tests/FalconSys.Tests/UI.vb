@@ -148,7 +148,9 @@ Public Module UI
                 Exit Sub
             End If
         Next
-        Control(Of Button)(Form, Name).PerformClick()
+        ' Not on a tool bar: a button, or an item of a context menu, by its member name.
+        Dim lobj As Object = Field(Form, Name)
+        If TypeOf lobj Is ToolStripItem Then CType(lobj, ToolStripItem).PerformClick() Else CType(lobj, Button).PerformClick()
         Pump()
     End Sub
 

@@ -5,11 +5,6 @@ Public Class UsersPermissionsTests
 
 #Region "Helpers"
 
-    Private Shared Sub Click(ByVal Form As Form, ByVal Item_Name As String)
-        UI.Control(Of ToolStrip)(Form, "Tsp_Tools_Bars").Items(Item_Name).PerformClick()
-        UI.Pump()
-    End Sub
-
     Private Shared Function Txt(ByVal Form As Form, ByVal Name As String) As TextBox
         Return UI.Control(Of TextBox)(Form, Name)
     End Function
@@ -79,10 +74,10 @@ Public Class UsersPermissionsTests
         UI.Run(Sub()
                    Dim lint_Profile As Integer = New_Profile("Perfil Criar Usuario")
                    Dim lfrm As Frm_Cadastro_Usuarios = Open_Users()
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_New")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_New")
                    Fill_User(lfrm, "Usuário Criado", "usr_criado", "s3nha", "s3nha", lint_Profile)
                    UI.Control(Of ListView)(lfrm, "lvEmpresas").Items.Cast(Of ListViewItem).First(Function(i) i.Text = "DEMO").Checked = True
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_Save")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Save")
 
                    Assert.Equal({"Os dados do usuário foram gravados com sucesso!"}, UI.Messages.ToArray)
                    Dim lint_Id As Integer = CInt(Db.Scalar("SELECT `id` FROM `selteza`.`usuarios` WHERE `login` = 'usr_criado' AND `perfil_menu` = ?", lint_Profile))
@@ -109,7 +104,7 @@ Public Class UsersPermissionsTests
                    Assert.True(UI.Control(Of ListView)(lfrm, "lvEmpresas").Items.Cast(Of ListViewItem).First(Function(i) i.Text = "DEMO").Checked)
 
                    Txt(lfrm, "txtNomeCompleto").Text = "Nome Alterado"
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_Save")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Save")
                    Assert.Equal({"Os dados do usuário foram alterados com sucesso!"}, UI.Messages.ToArray)
                    Assert.Equal("Nome Alterado", Db.Scalar("SELECT `nome` FROM `selteza`.`usuarios` WHERE `id` = ?", lint_Id))
                    Assert.Equal(1L, CLng(Db.Scalar("SELECT COUNT(*) FROM `selteza`.`rastreamento` WHERE `descricao` = 'Alterou o cadastro do usuário `usr_editar`.'")))
@@ -121,7 +116,7 @@ Public Class UsersPermissionsTests
         UI.Run(Sub()
                    Dim lint_Id As Integer = New_User("usr_pesquisado", 1)
                    Dim lfrm As Frm_Cadastro_Usuarios = Open_Users()
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_Search")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Search")
                    Pick_In_Search("usr_pesquisado")
                    Assert.Equal(Format(lint_Id, "00000"), Txt(lfrm, "txtCodigoPrincipal").Text)
                    Assert.Equal("usr_pesquisado", Txt(lfrm, "txtLogin").Text)
@@ -136,7 +131,7 @@ Public Class UsersPermissionsTests
                    Dim lfrm As Frm_Cadastro_Usuarios = Open_Users()
                    Txt(lfrm, "txtCodigo").Text = lint_Id.ToString
                    Press_Enter(lfrm, "txtCodigo_KeyDown", "txtCodigo")
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_Exclude")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Exclude")
                    Assert.Equal({"Tem certeza de que deseja excluir o usuário `usr_excluir`?"}, UI.Messages.ToArray)
                    Assert.Equal(0L, CLng(Db.Scalar("SELECT COUNT(*) FROM `selteza`.`usuarios` WHERE `id` = ?", lint_Id)))
                    Assert.Equal(1L, CLng(Db.Scalar("SELECT COUNT(*) FROM `selteza`.`rastreamento` WHERE `descricao` = 'Excluiu o usuário `usr_excluir`.'")))
@@ -150,11 +145,11 @@ Public Class UsersPermissionsTests
                    New_User("usr_existente", 1)
                    Dim lfrm As Frm_Cadastro_Usuarios = Open_Users()
                    Fill_User(lfrm, "", "usr_novo", "a", "a", 1)
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_Save")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Save")
                    Fill_User(lfrm, "Novo", "usr_novo", "a", "b", 1)
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_Save")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Save")
                    Fill_User(lfrm, "Novo", "usr_existente", "a", "a", 1)
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_Save")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Save")
                    Assert.Equal({"Por favor, digite o nome do usuário!",
                                  "A senha digitada é diferente da confirmação de senha." & vbNewLine & vbNewLine & "Por favor, tente novamente.",
                                  "O login digitado já existe." & vbNewLine & vbNewLine & "Por favor, selecione um login diferente."}, UI.Messages.ToArray)
@@ -171,12 +166,12 @@ Public Class UsersPermissionsTests
         UI.Run(Sub()
                    Dim lfrm_Main As Frm_Principal = Program.Login()
                    Dim lfrm As Frm_Cadastro_Permissao_Menu = Program.Open_Menu(Of Frm_Cadastro_Permissao_Menu)(lfrm_Main, "Mnu_Cadastro_Permissao_Menu")
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_New")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_New")
                    UI.Control(Of CheckBox)(lfrm, "chkSelecionarTodos").Checked = True
                    Node(lfrm, "Mnu_Empresa").Checked = False
                    Node(lfrm, "Mnu_Banco_Dados").Checked = False
                    Txt(lfrm, "txtDescricao").Text = "Perfil da Árvore"
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_Save")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Save")
 
                    Assert.Equal({"Perfil gravado com sucesso!"}, UI.Messages.ToArray)
                    Dim lint_Profile As Integer = CInt(Db.Scalar("SELECT `id_permissao` FROM `selteza`.`permissao_menu` WHERE `descricao` = 'Perfil da Árvore'"))
@@ -218,7 +213,7 @@ Public Class UsersPermissionsTests
 
                    Node(lfrm, "Mnu_Erros").Checked = True
                    Txt(lfrm, "txtDescricao").Text = "Perfil Carregado"
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_Save")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Save")
                    Assert.Equal({"Perfil gravado com sucesso!"}, UI.Messages.ToArray)
                    Assert.Equal("Perfil Carregado", Db.Scalar("SELECT `descricao` FROM `selteza`.`permissao_menu` WHERE `id_permissao` = ?", lint_Profile))
                    Assert.Equal(1L, CLng(Db.Scalar("SELECT `habilitado` FROM `selteza`.`permissao_menu_det` WHERE `id_permissao` = ? AND `name` = 'Mnu_Erros'", lint_Profile)))
@@ -233,7 +228,7 @@ Public Class UsersPermissionsTests
                    Dim lfrm As Frm_Cadastro_Permissao_Menu = Program.Open_Menu(Of Frm_Cadastro_Permissao_Menu)(Program.Login(), "Mnu_Cadastro_Permissao_Menu")
                    Txt(lfrm, "txtCodigo").Text = lint_Profile.ToString
                    Press_Enter(lfrm, "TxtCodigo_KeyDown", "txtCodigo")
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_Exclude")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Exclude")
                    Assert.Equal({"Perfil excluído com sucesso!"}, UI.Messages.ToArray)
                    Assert.Equal(0L, CLng(Db.Scalar("SELECT COUNT(*) FROM `selteza`.`permissao_menu` WHERE `id_permissao` = ?", lint_Profile)))
                    Assert.Equal(0L, CLng(Db.Scalar("SELECT COUNT(*) FROM `selteza`.`permissao_menu_det` WHERE `id_permissao` = ?", lint_Profile)))
@@ -248,9 +243,9 @@ Public Class UsersPermissionsTests
                    Dim lfrm As Frm_Cadastro_Permissao_Menu = Program.Open_Menu(Of Frm_Cadastro_Permissao_Menu)(Program.Login(), "Mnu_Cadastro_Permissao_Menu")
                    Txt(lfrm, "txtCodigo").Text = lint_Profile.ToString
                    Press_Enter(lfrm, "TxtCodigo_KeyDown", "txtCodigo")
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_Exclude")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Exclude")
                    Txt(lfrm, "txtDescricao").Text = "  "
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_Save")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Save")
                    Assert.Equal({"Não é possível excluir o perfil selecionado, pois existe um ou mais usuários vinculados a ele!",
                                  "Por favor, digite a descrição do perfil."}, UI.Messages.ToArray)
                    Assert.Equal("Perfil Vinculado", Db.Scalar("SELECT `descricao` FROM `selteza`.`permissao_menu` WHERE `id_permissao` = ?", lint_Profile))
@@ -277,10 +272,10 @@ Public Class UsersPermissionsTests
 
                    UI.Control(Of CheckBox)(lfrm, "Chk_Rule_Delete").Checked = False
                    UI.Control(Of CheckBox)(lfrm, "Chk_Rule_Mov_Remove").Checked = False
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_Saved")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Saved")
                    Assert.Equal({"Registro salvo com sucesso."}, UI.Messages.ToArray)
                    Assert.Equal("0,0,1,1", Db.Scalar("SELECT CONCAT_WS(',', `rule_delete`, `rule_mov_remove`, `rule_new`, `id_usuario`) FROM `falcon_demo`.`cnf_user_access_profile` WHERE `id_user` = ? AND `id_profile` = ? AND `dt_cadastro` IS NOT NULL", lint_Id, lint_Profile))
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_Closed")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Closed")
 
                    lfrm = Program.Open_Menu(Of Frm_Cadastro_Cnf_User_Access_Profile)(lfrm_Main, "Mnu_Cadastro_Cnf_User_Access_Profile")
                    UI.Control(Of Button)(lfrm, "Btn_Localiza_User").PerformClick()
@@ -289,7 +284,7 @@ Public Class UsersPermissionsTests
                    Assert.False(UI.Control(Of CheckBox)(lfrm, "Chk_Rule_Mov_Remove").Checked)
                    Assert.True(UI.Control(Of CheckBox)(lfrm, "Chk_Rule_Save").Checked)
                    UI.Control(Of CheckBox)(lfrm, "Chk_Rule_Save").Checked = False
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_Saved")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Saved")
                    Assert.Equal(0L, CLng(Db.Scalar("SELECT `rule_save` FROM `falcon_demo`.`cnf_user_access_profile` WHERE `id_user` = ?", lint_Id)))
                End Sub)
     End Sub
@@ -298,7 +293,7 @@ Public Class UsersPermissionsTests
     Public Sub Saving_Access_Rights_Without_A_User()
         UI.Run(Sub()
                    Dim lfrm As Frm_Cadastro_Cnf_User_Access_Profile = Program.Open_Menu(Of Frm_Cadastro_Cnf_User_Access_Profile)(Program.Login(), "Mnu_Cadastro_Cnf_User_Access_Profile")
-                   Click(lfrm, "Tsp_Tools_Bars_Tsb_Saved")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Saved")
                    Assert.Equal({"Você precisa informar um usuário!"}, UI.Messages.ToArray)
                End Sub)
     End Sub
