@@ -69,8 +69,6 @@ Public Class CommercialOrdersTests
         Db.Exec(Os_Insert, 62003, "FILTRO-Z6", New Date(2019, 4, 10), DBNull.Value, DBNull.Value)
         Db.Exec(Os_Insert, 62004, "FILTRO-W6", New Date(2019, 3, 12), DBNull.Value, DBNull.Value)
         UI.Run(Sub()
-                   ' The filter reads the dates it builds as dd/MM/yyyy: the program's culture.
-                   Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-BR")
                    Dim lfrm As Frm_Os_Comercial = Open_Os(Program.Login())
                    Dim ldwg = UI.Control(Of DataGridView)(lfrm, "Dwg_Os_Fatd")
 
