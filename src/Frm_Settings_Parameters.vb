@@ -437,6 +437,7 @@ Public Class Frm_Settings_Parameters
         ' at build time.
         Frm_Settings_Parameters_Edit = New Frm_Settings_Parameters_Edit("Add_Upd_Settings_Parameters", Parameter_Name, Parameter_Type, Parameter_Value, Parameter_Default, Parameter_Description, Parameter_Access_Level)
         Call Frm_Settings_Parameters_Edit.ShowDialog(Me)
+        Frm_Settings_Parameters_Edit.Dispose()
 
     End Sub
 

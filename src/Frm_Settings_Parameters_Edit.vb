@@ -72,8 +72,8 @@ Public Class Frm_Settings_Parameters_Edit
 
         If Me.Owner IsNot Nothing Then Owner.BringToFront()
 
-        ' The form disposes itself on close, so the caller must not use it afterwards.
-        Me.Dispose()
+        ' The caller disposes the form once ShowDialog returns: under Mono a dialog that disposes
+        ' itself here keeps ShowDialog waiting.
 
     End Sub
 

@@ -51,15 +51,10 @@ Public Class CompanyErrorParametersTests
 
     ''' <summary>Opens the parameter editor through the menu item and fills it with Fill, saves and closes it.</summary>
     Private Shared Sub Edit(ByVal Form As Frm_Settings_Parameters, ByVal Item As String, ByVal Fill As Action(Of Frm_Settings_Parameters_Edit))
-        ' Saving runs after the watcher's turn, so a message box it shows is still answered. The
-        ' dialog is closed as the watcher closes boxes: under Mono, Fechar's Close with the
-        ' Dispose in FormClosed leaves ShowDialog waiting.
         UI.When(Of Frm_Settings_Parameters_Edit)(Sub(f)
                                                       Fill(f)
-                                                      f.BeginInvoke(New Action(Sub()
-                                                                                   UI.Click(f, "Tsp_Barra_Opcoes_Tsb_Salvar")
-                                                                                   f.DialogResult = DialogResult.Cancel
-                                                                               End Sub))
+                                                      UI.Click(f, "Tsp_Barra_Opcoes_Tsb_Salvar")
+                                                      UI.Click(f, "Tsp_Barra_Opcoes_Tsb_Fechar")
                                                   End Sub)
         Menu(Form, Item)
     End Sub
