@@ -24,22 +24,6 @@ Public Class CompanyErrorParametersTests
         Return lstr_File
     End Function
 
-    ''' <summary>Answers the next folder dialog (a Windows Forms internal form) with Path and OK.</summary>
-    Private Shared Sub Answer_Folder(ByVal Dialog As FolderBrowserDialog, ByVal Path As String)
-        Dim ltmr As New Timer With {.Interval = 100}
-        AddHandler ltmr.Tick, Sub()
-                                  For Each lfrm As Form In Application.OpenForms.Cast(Of Form).ToList
-                                      If lfrm.Visible AndAlso lfrm.GetType.Assembly Is GetType(Form).Assembly AndAlso lfrm.GetType.Name <> "MessageBoxForm" Then
-                                          ltmr.Stop()
-                                          Dialog.SelectedPath = Path
-                                          lfrm.DialogResult = DialogResult.OK
-                                          Exit For
-                                      End If
-                                  Next
-                              End Sub
-        ltmr.Start()
-    End Sub
-
     Private Shared Function Row(ByVal Grid As DataGridView, ByVal Name As String) As DataGridViewRow
         Return Grid.Rows.Cast(Of DataGridViewRow).FirstOrDefault(Function(r) r.Cells("nome").Value.ToString = Name)
     End Function
@@ -153,7 +137,7 @@ Public Class CompanyErrorParametersTests
                    Assert.Equal("Frm_Empresa", ltxt.Text)
                    lfrm_Det.Close()
 
-                   Answer_Folder(UI.Field(lfrm, "fbd"), lstr_Folder)
+                   UI.Answer_File_Dialog(lstr_Folder)
                    UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Export")
                    Dim lstr_File As String = IO.Directory.GetFiles(lstr_Folder, "*.xls").Single
                    Assert.Equal({"Arquivo " & lstr_Folder & "\" & IO.Path.GetFileName(lstr_File) & " gerado com sucesso."}, UI.Messages.ToArray)

@@ -13,7 +13,7 @@ Public Class DbToolsTests
                    Db.Exec("INSERT INTO `falcon_demo`.`bk_full` VALUES (1, 'completo')")
                    Dim lstr_Dir As String = New_Folder("full")
                    Dim lfrm As Frm_BD_Backup_Completo = Open_Screen(Of Frm_BD_Backup_Completo)("Mnu_BD_Backup_Completo")
-                   Answer_Dialog(lstr_Dir) : UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Explorer")
+                   UI.Answer_File_Dialog(lstr_Dir) : UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Explorer")
                    UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_BackUp")
                    Assert.Equal({"Back-Up concluído com sucesso!"}, UI.Messages.ToArray)
                    Dim lstr_Dump As String = IO.File.ReadAllText(IO.Directory.GetFiles(lstr_Dir, "falcon_demo_*.sql").Single)
@@ -30,7 +30,7 @@ Public Class DbToolsTests
                    Dim lstr_Dir As String = New_Folder("tables")
                    Dim lfrm As Frm_BD_Backup_Tables = Open_Screen(Of Frm_BD_Backup_Tables)("Mnu_BD_Backup_Tables")
                    Tick_Only(lfrm, "bk_tab_sim")
-                   Answer_Dialog(lstr_Dir) : UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Explorer")
+                   UI.Answer_File_Dialog(lstr_Dir) : UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Explorer")
                    UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_BackUp")
                    Assert.Equal({"Back-Up concluído com sucesso!"}, UI.Messages.ToArray)
                    Dim lstr_Dump As String = IO.File.ReadAllText(IO.Directory.GetFiles(lstr_Dir, "falcon_demo_*.sql").Single)
@@ -46,7 +46,7 @@ Public Class DbToolsTests
                    Dim lstr_Dir As String = New_Folder("none")
                    Dim lfrm As Frm_BD_Backup_Tables = Open_Screen(Of Frm_BD_Backup_Tables)("Mnu_BD_Backup_Tables")
                    Tick_Only(lfrm, Nothing)
-                   Answer_Dialog(lstr_Dir) : UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Explorer")
+                   UI.Answer_File_Dialog(lstr_Dir) : UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Explorer")
                    UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_BackUp")
                    Assert.Equal({"Você precisa selecionar pelo menos uma tabela!"}, UI.Messages.ToArray)
                    Assert.Empty(IO.Directory.GetFiles(lstr_Dir))
@@ -57,7 +57,7 @@ Public Class DbToolsTests
     Public Sub Backup_To_A_Missing_Folder_Warns()
         UI.Run(Sub()
                    Dim lfrm As Frm_BD_Backup_Tables = Open_Screen(Of Frm_BD_Backup_Tables)("Mnu_BD_Backup_Tables")
-                   Answer_Dialog(New_Folder("missing")) : UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Explorer")
+                   UI.Answer_File_Dialog(New_Folder("missing")) : UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Explorer")
                    CType(UI.Field(lfrm, "Tsp_Tools_Bars_Tst_Path"), ToolStripTextBox).Text = IO.Path.Combine(IO.Path.GetTempPath, "falcon_dbtools_nao_existe")
                    UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_BackUp")
                    Assert.Equal({"O caminho selecionado para backup não existe!" & vbCrLf & vbCrLf & "Por favor, selecione um caminho válido."}, UI.Messages.ToArray)
@@ -69,7 +69,7 @@ Public Class DbToolsTests
         UI.Run(Sub()
                    Dim lstr_Dir As String = New_Folder("nodump")
                    Dim lfrm As Frm_BD_Backup_Completo = Open_Screen(Of Frm_BD_Backup_Completo)("Mnu_BD_Backup_Completo")
-                   Answer_Dialog(lstr_Dir) : UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Explorer")
+                   UI.Answer_File_Dialog(lstr_Dir) : UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Explorer")
                    Dim lstr_Exe As String = IO.Path.Combine(Program_Folder(), "mysqldump.exe")
                    IO.File.Move(lstr_Exe, lstr_Exe & ".off")
                    Try
@@ -95,14 +95,14 @@ Public Class DbToolsTests
                    Dim lstr_Dir As String = New_Folder("restore")
                    Dim lfrm_Backup As Frm_BD_Backup_Tables = Open_Screen(Of Frm_BD_Backup_Tables)("Mnu_BD_Backup_Tables")
                    Tick_Only(lfrm_Backup, "rs_item")
-                   Answer_Dialog(lstr_Dir) : UI.Click(lfrm_Backup, "Tsp_Tools_Bars_Tsb_Explorer")
+                   UI.Answer_File_Dialog(lstr_Dir) : UI.Click(lfrm_Backup, "Tsp_Tools_Bars_Tsb_Explorer")
                    UI.Click(lfrm_Backup, "Tsp_Tools_Bars_Tsb_BackUp")
                    lfrm_Backup.Close()
                    Dim lstr_Dump As String = IO.Directory.GetFiles(lstr_Dir, "falcon_demo_*.sql").Single
 
                    Db.Exec("UPDATE `falcon_demo`.`rs_item` SET `nome` = 'alterado' WHERE `id` = 1")
                    Dim lfrm As Frm_BD_Restore = Program.Open_Menu(Of Frm_BD_Restore)(UI.Find(Of Frm_Principal)(), "Mnu_BD_Restore")
-                   Answer_Dialog(lstr_Dump) : UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Explorer")
+                   UI.Answer_File_Dialog(lstr_Dump) : UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Explorer")
                    UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Restore")
                    Assert.Equal("Back-Up restaurado com sucesso!", UI.Messages.Last)
                    Assert.Equal("original", Db.Scalar("SELECT `nome` FROM `falcon_demo`.`rs_item` WHERE `id` = 1"))
@@ -115,7 +115,7 @@ Public Class DbToolsTests
                    Dim lstr_File As String = IO.Path.Combine(New_Folder("nofile"), "existe.sql")
                    IO.File.WriteAllText(lstr_File, "")
                    Dim lfrm As Frm_BD_Restore = Open_Screen(Of Frm_BD_Restore)("Mnu_BD_Restore")
-                   Answer_Dialog(lstr_File) : UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Explorer")
+                   UI.Answer_File_Dialog(lstr_File) : UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Explorer")
                    CType(UI.Field(lfrm, "Tsp_Tools_Bars_Tst_Path"), ToolStripTextBox).Text = lstr_File.Replace("existe.sql", "nao_existe.sql")
                    UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Restore")
                    Assert.Equal({"O arquivo selecionado para restauração não existe!" & vbCrLf & vbCrLf & "Por favor, selecione um arquivo válido."}, UI.Messages.ToArray)
@@ -136,7 +136,7 @@ Public Class DbToolsTests
                    Dim llbx As ListBox = UI.Control(Of ListBox)(lfrm, "Lbx_Versions")
                    Dim ltxt As TextBox = UI.Control(Of TextBox)(lfrm, "Txt_Query")
                    lcbx.SelectedIndex = 1
-                   Answer_Dialog(lstr_File) : UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Search_Load_Path_File")
+                   UI.Answer_File_Dialog(lstr_File) : UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Search_Load_Path_File")
                    Assert.Equal({1}, llbx.Items.Cast(Of Object).Select(Function(i) CInt(i)).ToArray)
 
                    UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Add_Command")
@@ -153,7 +153,7 @@ Public Class DbToolsTests
                    Assert.DoesNotContain("BEG", lstr_Crypt)
                    Assert.DoesNotContain("upd_um", lstr_Crypt)
 
-                   Answer_Dialog(lstr_File) : UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Search_Load_Path_File")
+                   UI.Answer_File_Dialog(lstr_File) : UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Search_Load_Path_File")
                    Assert.Equal({1, 2}, llbx.Items.Cast(Of Object).Select(Function(i) CInt(i)).ToArray)
                    llbx.SelectedIndex = 0
                    Assert.Equal("CREATE TABLE `upd_um` (`id` INT);", ltxt.Text.Trim)
@@ -213,7 +213,7 @@ Public Class DbToolsTests
                    Dim lstr_File As String = IO.Path.Combine(New_Folder("export"), "resultado.csv")
                    Dim lfrm As Frm_Sql_Commander = Open_Screen(Of Frm_Sql_Commander)("Mnu_Sql_Commander")
                    Run_Sql(lfrm, "SELECT `id`, `nome` FROM `cmd_exp` ORDER BY `id`")
-                   Answer_Dialog(lstr_File) : UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Export")
+                   UI.Answer_File_Dialog(lstr_File) : UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Export")
                    Assert.Equal({"id;nome", "1;um", "2;""dois; três"""}, IO.File.ReadAllLines(lstr_File))
                End Sub)
     End Sub
@@ -250,35 +250,7 @@ Public Class DbToolsTests
         End Property
     End Class
 
-    ''' <summary>
-    ''' Answers the next file or folder dialog as a user would: the folder picked and OK pressed, or
-    ''' the file name typed and Open/Save pressed.
-    ''' </summary>
-    Private Shared Sub Answer_Dialog(ByVal Path As String)
-        Dim ltmr As New Windows.Forms.Timer With {.Interval = 50}
-        AddHandler ltmr.Tick, Sub()
-                                  Dim lfrm As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.GetType.Name = "DialogForm")
-                                  If lfrm Is Nothing Then Exit Sub
-                                  ltmr.Stop()
-                                  Dim ldlg As Object = Private_Field(lfrm, "owner")
-                                  If TypeOf ldlg Is FolderBrowserDialog Then
-                                      CType(ldlg, FolderBrowserDialog).SelectedPath = Path
-                                      lfrm.DialogResult = DialogResult.OK
-                                  Else
-                                      CType(Private_Field(ldlg, "fileNameComboBox"), ComboBox).Text = Path
-                                      CType(Private_Field(ldlg, "openSaveButton"), Button).PerformClick()
-                                  End If
-                              End Sub
-        ltmr.Start()
-    End Sub
 
-    Private Shared Function Private_Field(ByVal Target As Object, ByVal Name As String) As Object
-        Dim ltyp As Type = Target.GetType
-        Do Until ltyp.GetField(Name, BindingFlags.Instance Or BindingFlags.NonPublic) IsNot Nothing
-            ltyp = ltyp.BaseType
-        Loop
-        Return ltyp.GetField(Name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Target)
-    End Function
 
     ''' <summary>Unticks every table of the tables backup (its first row toggles all) and ticks one.</summary>
     Private Shared Sub Tick_Only(ByVal Form As Frm_BD_Backup_Tables, ByVal Table As String)

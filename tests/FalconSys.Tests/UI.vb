@@ -174,4 +174,34 @@ Public Module UI
         Return Target.GetType.GetProperty(Name, BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.IgnoreCase).GetValue(Target)
     End Function
 
+    ''' <summary>
+    ''' Answers the next file or folder dialog as a user would: the folder picked and OK pressed, or
+    ''' the file name typed and Open/Save pressed.
+    ''' </summary>
+    Public Sub Answer_File_Dialog(ByVal Path As String)
+        Dim ltmr As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler ltmr.Tick, Sub()
+                                  Dim lfrm As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.GetType.Name = "DialogForm")
+                                  If lfrm Is Nothing Then Exit Sub
+                                  ltmr.Stop()
+                                  Dim ldlg As Object = Private_Field(lfrm, "owner")
+                                  If TypeOf ldlg Is FolderBrowserDialog Then
+                                      CType(ldlg, FolderBrowserDialog).SelectedPath = Path
+                                      lfrm.DialogResult = DialogResult.OK
+                                  Else
+                                      CType(Private_Field(ldlg, "fileNameComboBox"), ComboBox).Text = Path
+                                      CType(Private_Field(ldlg, "openSaveButton"), Button).PerformClick()
+                                  End If
+                              End Sub
+        ltmr.Start()
+    End Sub
+
+    Public Function Private_Field(ByVal Target As Object, ByVal Name As String) As Object
+        Dim ltyp As Type = Target.GetType
+        Do Until ltyp.GetField(Name, BindingFlags.Instance Or BindingFlags.NonPublic) IsNot Nothing
+            ltyp = ltyp.BaseType
+        Loop
+        Return ltyp.GetField(Name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Target)
+    End Function
+
 End Module
