@@ -1,4 +1,3 @@
-Imports Microsoft.Win32
 Imports Falcon_Sup
 
 ''' <summary>
