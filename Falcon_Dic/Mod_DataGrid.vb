@@ -47,54 +47,17 @@ Public Module Mod_DataGrid
             Dim lstr_SQL As String = "SELECT * FROM `" & lstr_Schema & "`.`" & lstr_Table & "`" &
                                      IIf(Criterion.Trim.Length > 0, " WHERE " & Criterion, "") &
                                      IIf(Order_By.Trim.Length > 0, " ORDER BY " & Order_By, "")
-            Dim lrst As New ADODB.Recordset
-            If Not Falcon_Sup.Clas_MySQL.Query_Consult(lstr_SQL, lrst, True, True) Then Continue For
-
-            ' O tipo de cada coluna vem do primeiro valor não nulo dela.
-            Dim ldtb As New DataTable(lstr_Table)
-            For i As Integer = 0 To lrst.Fields.Count - 1
-                Dim ltyp As Type = GetType(String)
-                lrst.MoveFirst()
-                While Not lrst.EOF
-                    If Not IsDBNull(lrst.Fields(i).Value) Then
-                        ltyp = lrst.Fields(i).Value.GetType
-                        Exit While
-                    End If
-                    lrst.MoveNext()
-                End While
-                ldtb.Columns.Add(lrst.Fields(i).Name, ltyp)
-            Next
-            lrst.MoveFirst()
-            While Not lrst.EOF
-                Dim lobj_Row(lrst.Fields.Count - 1) As Object
-                For i As Integer = 0 To lrst.Fields.Count - 1
-                    lobj_Row(i) = lrst.Fields(i).Value
-                Next
-                ldtb.Rows.Add(lobj_Row)
-                lrst.MoveNext()
-            End While
-            lrst.Close()
-
             ldwg.DataSource = Nothing
             ldwg.Columns.Clear()
             ldwg.AutoGenerateColumns = True
-            ldwg.DataSource = ldtb
+            Falcon_Sup.Clas_MySQL.FillDataGrid(lstr_SQL, ldwg)
 
             ' Cabeçalhos do dicionário: o comentário de cada campo.
-            Dim lcmd As New ADODB.Command With {.ActiveConnection = Falcon_Sup.Clas_MySQL.Adodb_Connection,
-                .CommandText = "SELECT `COLUMN_NAME`, `COLUMN_COMMENT` FROM `information_schema`.`COLUMNS` WHERE `TABLE_SCHEMA` = ? AND `TABLE_NAME` = ?"}
-            lcmd.Parameters.Add(lcmd.CreateParameter("schema", ADODB.DataTypeEnum.adVarChar, , , lstr_Schema))
-            lcmd.Parameters.Add(lcmd.CreateParameter("table", ADODB.DataTypeEnum.adVarChar, , , lstr_Table))
-            Dim lrst_Comments As ADODB.Recordset = lcmd.Execute()
-            While Not lrst_Comments.EOF
-                Dim lcol As DataGridViewColumn = ldwg.Columns(lrst_Comments.Fields("COLUMN_NAME").Value.ToString)
-                If lcol IsNot Nothing AndAlso lrst_Comments.Fields("COLUMN_COMMENT").Value.ToString.Trim.Length > 0 Then lcol.HeaderText = lrst_Comments.Fields("COLUMN_COMMENT").Value.ToString
-                lrst_Comments.MoveNext()
-            End While
+            Fill_DataGrigView_Replace_Headers(ldwg, Nothing, {lstr_Table}, {lstr_Schema}, Nothing)
 
             If Auto_Size Then ldwg.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
             If Clear_Selection Then ldwg.ClearSelection()
-            lint_Rows += ldtb.Rows.Count
+            lint_Rows += CType(ldwg.DataSource, DataTable).Rows.Count
         Next
 
         If Status IsNot Nothing Then

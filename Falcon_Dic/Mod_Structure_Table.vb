@@ -28,10 +28,7 @@ Public Module Mod_Structure_Table
     ''' nome pode vir com ou sem crases.
     ''' </summary>
     Public Function Valid_Table_Exists(ByVal Table As String, ByVal Schema As String) As Boolean
-        Dim lcmd_Table As New ADODB.Command With {.ActiveConnection = Falcon_Sup.Clas_MySQL.Adodb_Connection, .CommandText = "SELECT COUNT(*) AS `qtde` FROM `information_schema`.`TABLES` WHERE `TABLE_SCHEMA` = ? AND `TABLE_NAME` = ?"}
-        lcmd_Table.Parameters.Add(lcmd_Table.CreateParameter("schema", ADODB.DataTypeEnum.adVarChar, , , IIf(Schema.Trim.Length = 0, Falcon_Sup.Clas_Main.Integracao.BD_Falcon, Schema).Replace("`", "")))
-        lcmd_Table.Parameters.Add(lcmd_Table.CreateParameter("table", ADODB.DataTypeEnum.adVarChar, , , Table.Replace("`", "")))
-        Return CLng(lcmd_Table.Execute().Fields("qtde").Value) > 0
+        Return Get_Information_Schema("SELECT COUNT(*) AS `valor` FROM `information_schema`.`TABLES` WHERE `TABLE_SCHEMA` = ? AND `TABLE_NAME` = ?", Schema, Table) > 0
     End Function
     ''' <summary>Verdadeiro quando a tabela ou view tem a coluna.</summary>
     Public Function Valid_Column_Exists(ByVal Table As String, ByVal Column As String, ByVal Schema As String) As Boolean

@@ -38,11 +38,7 @@ Public Module Mod_Hand
     ''' chama decide assim entre UPDATE e INSERT). Field e Table chegam com ou sem crases.
     ''' </summary>
     Public Function Valid_Registry_Table(ByVal Field As String, ByVal Table As String, ByVal Criterion As String, ByVal Schema As String) As Boolean
-        Dim lrst As New ADODB.Recordset
-        Dim lstr_Sql As String = "SELECT `" & Field.Replace("`", "") & "` FROM `" & Schema.Replace("`", "") & "`.`" & Table.Replace("`", "") & "`"
-        If Criterion.Trim <> "" Then lstr_Sql &= " WHERE " & Criterion
-        If Query_Consult(lstr_Sql & " LIMIT 1", lrst, True, True) Then Return lrst.RecordCount > 0
-        Return False
+        Return Get_Count_Registry_Table(Table, Criterion, Schema) > 0
     End Function
 
     ''' <summary>
