@@ -118,8 +118,10 @@ Public Class Frm_Login
     End Sub
 
     Private Sub Btn_Connection_Click(sender As Object, e As EventArgs) Handles Btn_Connection.Click
-        ' Frm_BD_Config esconde o login enquanto está aberto e se descarta ao fechar.
-        Dim lfrm_Config As New Frm_BD_Config With {.Ifrm_Owner = Me}
+        ' Frm_BD_Config esconde o login enquanto está aberto e se descarta ao fechar. O ShowInTaskbar
+        ' que o Load dela liga vem ligado antes de mostrar: trocado com a janela à vista, o Mono a
+        ' recria e manda eventos à janela descartada.
+        Dim lfrm_Config As New Frm_BD_Config With {.Ifrm_Owner = Me, .ShowInTaskbar = True}
         AddHandler lfrm_Config.Disposed, AddressOf Frm_BD_Config_Disposed
         lfrm_Config.Show()
     End Sub

@@ -130,7 +130,7 @@ Partial Class Frm_Principal
         'Mnu_Sair
         '
         Me.Mnu_Sair.Name = "Mnu_Sair"
-        Me.Mnu_Sair.Text = "Sai&r"
+        Me.Mnu_Sair.Text = "S&air"
         '
         'Mnu_Banco_Dados
         '

@@ -9,12 +9,23 @@ Public Class StartTests
         Return Registry.GetValue(Key_Value & "conexoes\detalhes", Name, Nothing)
     End Function
 
-    ''' <summary>Opens Conexão on the login and runs Script on the profiles dialog.</summary>
+    ''' <summary>
+    ''' Opens Conexão on the login and runs Script on the profiles dialog; once it is closed the
+    ''' pointer moves over where it stood, so paint and mouse events reach what is left there.
+    ''' </summary>
     Private Shared Sub With_Profiles(ByVal Script As Action(Of Frm_BD_Config))
         Dim lfrm_Login As Frm_Login = Program.Open_Login()
-        UI.When(Of Frm_BD_Config)(Script)
+        Dim lrct As Rectangle
+        UI.When(Of Frm_BD_Config)(Sub(f)
+                                      lrct = f.Bounds
+                                      Script(f)
+                                  End Sub)
         UI.Control(Of Button)(lfrm_Login, "Btn_Connection").PerformClick()
         UI.Wait_Closed(Of Frm_BD_Config)()
+        For li As Integer = 0 To 10
+            Cursor.Position = New Point(lrct.Left + lrct.Width * li \ 10, lrct.Top + lrct.Height * li \ 10)
+            UI.Pump(50)
+        Next
         Assert.True(lfrm_Login.Visible)
     End Sub
 
@@ -69,7 +80,17 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub Connection_Profiles_Cancelled_Return_To_The_Login_As_It_Was()
+        UI.Run(Sub()
+                   With_Profiles(Sub(f) UI.Click(f, "Tsp_Tools_Bars_Aux_Tsb_Cancel"))
+                   Assert.Equal(Db.Port, Falcon_Sup.Clas_MySQL.MySql_Port_Number)
+                   Assert.Equal(1, Falcon_Sup.Clas_MySQL.Adodb_Connection.State)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Login_Opens_The_Company_And_The_Main_Form()
+
         UI.Run(Sub()
                    Dim lfrm_Main As Frm_Principal = Program.Login()
                    Assert.NotNull(lfrm_Main)

@@ -38,9 +38,8 @@ Public Module UI
                                    Try
                                        Reset()
                                        ' An exception no handler of the program caught fails the test (Mono would otherwise
-                                       ' close every form), except Mono delivering a queued window message to a disposed form.
+                                       ' close every form).
                                        AddHandler Application.ThreadException, Sub(s, e)
-                                                                                   If TypeOf e.Exception Is ObjectDisposedException AndAlso e.Exception.StackTrace.Contains("WndProc") Then Exit Sub
                                                                                    If Failure Is Nothing Then Failure = e.Exception
                                                                                End Sub
                                        Invoker = New Windows.Forms.Control
