@@ -281,9 +281,7 @@ Public Class Frm_Settings_Parameters_Edit
 
         If Pnl_Value_Integer.Visible Then
 
-            ' These labels differ from the type names accepted on input: Integer returns as
-            ' "Número Inteiro" and Decimal as "Número Real".
-            lstr_Data(1) = "Número Inteiro"
+            lstr_Data(1) = "Integer"
 
             lstr_Data(2) = Txt_Value_Integer.Text
 
@@ -291,7 +289,7 @@ Public Class Frm_Settings_Parameters_Edit
 
         ElseIf Pnl_Value_Decimal.Visible Then
 
-            lstr_Data(1) = "Número Real"
+            lstr_Data(1) = "Decimal"
 
             lstr_Data(2) = Clas_Main.Set_Double_MySql(CDbl(Txt_Value_Decimal.Text))
 
@@ -317,9 +315,10 @@ Public Class Frm_Settings_Parameters_Edit
 
             lstr_Data(1) = "String"
 
-            lstr_Data(2) = Clas_Main.Set_String_MySql(Txt_Value_String.Text, False)
+            lstr_Data(2) = Txt_Value_String.Text
 
-            lstr_Data(3) = Clas_Main.Set_String_MySql(Txt_Default_String.Text, False)
+            lstr_Data(3) = Txt_Default_String.Text
+
 
         End If
 

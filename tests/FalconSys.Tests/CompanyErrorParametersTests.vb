@@ -181,8 +181,8 @@ Public Class CompanyErrorParametersTests
                                                                  End Sub)
                    Assert.Empty(UI.Messages)
                    Assert.Equal({"abc", "padrao", "String", "1"}, {Param("p4_texto", "valor"), Param("p4_texto", "valor_padrao"), Param("p4_texto", "tipo"), Param("p4_texto", "acesso").ToString})
-                   Assert.Equal({"42", "Número Inteiro"}, {Param("p4_inteiro", "valor"), Param("p4_inteiro", "tipo")})
-                   Assert.Equal({"3.25", "Número Real"}, {Param("p4_real", "valor"), Param("p4_real", "tipo")})
+                   Assert.Equal({"42", "Integer"}, {Param("p4_inteiro", "valor"), Param("p4_inteiro", "tipo")})
+                   Assert.Equal({"3.25", "Decimal"}, {Param("p4_real", "valor"), Param("p4_real", "tipo")})
                    Assert.Equal({"2026-01-02 03:04:05", "Date"}, {Param("p4_data", "valor"), Param("p4_data", "tipo")})
                    Assert.Equal({"True", "False", "Boolean"}, {Param("p4_logico", "valor"), Param("p4_logico", "valor_padrao"), Param("p4_logico", "tipo")})
                    Assert.NotNull(Row(ldwg, "p4_logico"))
@@ -217,7 +217,35 @@ Public Class CompanyErrorParametersTests
     End Sub
 
     <Fact>
+    Public Sub Saved_Parameters_Reopen_In_Their_Own_Panel_And_Keep_Text_As_Typed()
+        UI.Run(Sub()
+                   Dim lfrm As Frm_Settings_Parameters = Program.Open_Menu(Of Frm_Settings_Parameters)(Program.Login(), "Mnu_Settings_Parameters")
+                   Dim ldwg As DataGridView = UI.Control(Of DataGridView)(lfrm, "Dwg_Configuracoes")
+                   Edit(lfrm, "Cms_Action_Tsmi_New_Tsmi_Integer", Sub(f)
+                                                                     UI.Control(Of TextBox)(f, "Txt_Parameter_Name").Text = "p12_inteiro"
+                                                                     UI.Control(Of TextBox)(f, "Txt_Value_Integer").Text = "7"
+                                                                 End Sub)
+                   Edit(lfrm, "Cms_Action_Tsmi_New_Tsmi_Decimal", Sub(f) UI.Control(Of TextBox)(f, "Txt_Parameter_Name").Text = "p12_real")
+                   Edit(lfrm, "Cms_Action_Tsmi_New_Tsmi_String", Sub(f)
+                                                                    UI.Control(Of TextBox)(f, "Txt_Parameter_Name").Text = "p12_texto"
+                                                                    UI.Control(Of TextBox)(f, "Txt_Value_String").Text = "D'Avila"
+                                                                    UI.Control(Of TextBox)(f, "Txt_Default_String").Text = "O'Neil"
+                                                                End Sub)
+                   For Each lpar In {({"p12_inteiro", "Pnl_Value_Integer", "Integer"}), ({"p12_real", "Pnl_Value_Decimal", "Decimal"})}
+                       Choose(ldwg, lpar(0))
+                       Edit(lfrm, "Cms_Action_Tsmi_Edit", Sub(f) Assert.True(UI.Control(Of Panel)(f, lpar(1)).Visible, lpar(1)))
+                       Assert.Equal(lpar(2), Param(lpar(0), "tipo"))
+                   Next
+                   Assert.Equal("7", Param("p12_inteiro", "valor"))
+                   Assert.Equal({"D'Avila", "O'Neil"}, {Param("p12_texto", "valor"), Param("p12_texto", "valor_padrao")})
+                   Assert.Equal("D'Avila", Row(ldwg, "p12_texto").Cells("valor").Value)
+                   Assert.Empty(UI.Messages)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Deleting_With_No_Parameter_Chosen_Shows_Its_Message()
+
         Db.Exec("INSERT INTO `falcon_demo`.`configuracoes` (`nome`, `tipo`, `valor`, `valor_padrao`, `descricao`, `acesso`) VALUES ('', 'String', '', '', 'p4 sem nome', 1)")
         Try
             UI.Run(Sub()
