@@ -138,8 +138,9 @@ Public Module Mod_Query
     End Sub
     ''' <summary>
     ''' Junta dois segmentos de média tensão: o segmento 2 passa a ir do ponto Id_Pnt_2_1 (fonte,
-    ''' coordenadas F_) ao ponto Id_Pnt_1_2 (carga, coordenadas S_) com os totais informados, e o
-    ''' segmento 1 é apagado. Verdadeiro quando tudo foi gravado.
+    ''' com as suas coordenadas F_) ao ponto Id_Pnt_1_2 (carga, com as coordenadas S_ do segmento 1)
+    ''' com os totais informados, e o segmento 1 é apagado. As coordenadas recebidas são as do ponto
+    ''' comum e não são gravadas. Verdadeiro quando tudo foi gravado.
     ''' </summary>
     Public Function Join_Segment_Medium_Voltage(ByVal Id_Segment_2 As Double, ByVal Id_Pnt_2_1 As Double, ByVal F_Nox_1_1 As Double, ByVal F_Noy_1_1 As Double, ByVal Id_Pnt_1_2 As Double, ByVal S_Nox_2_1 As Double, ByVal S_Noy_2_1 As Double, ByVal Id_Segment_1 As Double, ByVal Vl_Comprimento As Double, ByVal Vl_Total_Comprimento As Double, ByVal Vl_Comprimento_Extra As Double, ByVal Vl_Total_Kg_Fase As Double, ByVal Vl_Total_Kg_Neutro As Double) As Boolean
         Return Join_Segment(Falcon_Dic.Clas_Objetos.CO_Table_Segmento_Media_Tensao, Id_Segment_2, Id_Pnt_2_1, F_Nox_1_1, F_Noy_1_1, Id_Pnt_1_2, S_Nox_2_1, S_Noy_2_1, Id_Segment_1, Vl_Comprimento, Vl_Total_Comprimento, Vl_Comprimento_Extra, Vl_Total_Kg_Fase, Vl_Total_Kg_Neutro)
@@ -167,8 +168,8 @@ Public Module Mod_Query
         Dim lstr_Table As String = "`" & Falcon_Sup.Clas_Main.Integracao.BD_Falcon & "`.`" & Table & "`"
         Try
             Falcon_Sup.Clas_MySQL.Adodb_Connection.Execute("START TRANSACTION")
-            If Execute_Command("UPDATE " & lstr_Table & " SET `id_ponto_notavel_1` = ?, `f_nox` = ?, `f_noy` = ?, `id_ponto_notavel_2` = ?, `s_nox` = ?, `s_noy` = ?, `vl_comprimento` = ?, `vl_total_comprimento` = ?, `vl_comprimento_extra` = ?, `vl_total_kg_fase` = ?, `vl_total_kg_neutro` = ? WHERE `id` = ?",
-                               Id_Pnt_2_1, F_Nox_1_1, F_Noy_1_1, Id_Pnt_1_2, S_Nox_2_1, S_Noy_2_1, Vl_Comprimento, Vl_Total_Comprimento, Vl_Comprimento_Extra, Vl_Total_Kg_Fase, Vl_Total_Kg_Neutro, Id_Segment_2) = 1 AndAlso
+            If Execute_Command("UPDATE " & lstr_Table & " AS `s2` JOIN " & lstr_Table & " AS `s1` ON `s1`.`id` = ? SET `s2`.`id_ponto_notavel_1` = ?, `s2`.`id_ponto_notavel_2` = ?, `s2`.`s_nox` = `s1`.`s_nox`, `s2`.`s_noy` = `s1`.`s_noy`, `s2`.`vl_comprimento` = ?, `s2`.`vl_total_comprimento` = ?, `s2`.`vl_comprimento_extra` = ?, `s2`.`vl_total_kg_fase` = ?, `s2`.`vl_total_kg_neutro` = ? WHERE `s2`.`id` = ?",
+                               Id_Segment_1, Id_Pnt_2_1, Id_Pnt_1_2, Vl_Comprimento, Vl_Total_Comprimento, Vl_Comprimento_Extra, Vl_Total_Kg_Fase, Vl_Total_Kg_Neutro, Id_Segment_2) = 1 AndAlso
                Execute_Command("DELETE FROM " & lstr_Table & " WHERE `id` = ?", Id_Segment_1) = 1 Then
                 Falcon_Sup.Clas_MySQL.Adodb_Connection.Execute("COMMIT")
                 Return True

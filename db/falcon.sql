@@ -358,7 +358,7 @@ ALTER TABLE `segmento_media_tensao_laudo` COMMENT 'Cadastro de Laudo de Segmento
 CREATE TABLE `segmento_media_tensao_saida` LIKE `segmento_baixa_tensao_laudo`;
 ALTER TABLE `segmento_media_tensao_saida` COMMENT 'Cadastro de Saída de Segmento de Média Tensão';
 CREATE TABLE `ponto_notavel_laudo_dmv` (`id` BIGINT NOT NULL AUTO_INCREMENT PRIMARY KEY, `id_ponto_notavel_laudo_dmv` BIGINT,
-  `dt_movimento` DATETIME NOT NULL, `id_tipo_eq_movimento` INT NOT NULL DEFAULT 0, `id_tipo_situacao_dmv` INT NOT NULL DEFAULT 0,
+  `dt_movimento` DATE NOT NULL, `id_tipo_eq_movimento` INT NOT NULL DEFAULT 0, `id_tipo_situacao_dmv` INT NOT NULL DEFAULT 0,
   `id_laudo` BIGINT NULL, `id_laudo_almox` BIGINT NULL, `ctrl_par` INT NOT NULL DEFAULT 0, `id_seq_fatd` BIGINT NULL, KEY (`dt_movimento`));
 CREATE TABLE `ponto_notavel_saida_dmv` LIKE `ponto_notavel_laudo_dmv`;
 ALTER TABLE `ponto_notavel_saida_dmv` CHANGE `id_ponto_notavel_laudo_dmv` `id_ponto_notavel_saida_dmv` BIGINT;

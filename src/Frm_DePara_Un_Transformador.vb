@@ -514,11 +514,11 @@ Public Class Frm_DePara_Un_Transformador
     Private Function Get_Filter(Value_Text As String) As String
         Dim str_return As String = String.Empty,
             arr_value As String() = Nothing
-        ' Newlines become commas and blank pieces are dropped. For example, "A1", newline,
-        ' "B2,,C3" gives three items, each escaped and single-quoted, joined by commas. Pieces are
-        ' not trimmed before escaping. An all-blank input returns an empty string, which
-        ' Load_Un_Transformer reports as missing De input.
-        arr_value = Split(Value_Text.Replace(vbNewLine, ","), ",")
+        ' Line ends (vbNewLine or a bare line feed) become commas and blank pieces are dropped.
+        ' For example, "A1", newline, "B2,,C3" gives three items, each escaped and single-quoted,
+        ' joined by commas. Pieces are not trimmed before escaping. An all-blank input returns an
+        ' empty string, which Load_Un_Transformer reports as missing De input.
+        arr_value = Split(Value_Text.Replace(vbNewLine, ",").Replace(vbLf, ","), ",")
         For i As Integer = arr_value.GetLowerBound(0) To arr_value.GetUpperBound(0)
             If arr_value(i).Trim.Length > 0 Then
                 str_return &= IIf(str_return.Trim.Length > 0, ",", "") & "'" & Set_String_MySql(arr_value(i), True) & "'"
@@ -539,13 +539,13 @@ Public Class Frm_DePara_Un_Transformador
             ' De and Para are split the same way and keep blank entries, so entries pair up by
             ' position, including blank lines.
             If Txt_Filter_Cod_Installer.Text.Trim.Length > 0 Then
-                arr_from = Split(Txt_Filter_Cod_Installer.Text.Replace(vbNewLine, ","), ",")
+                arr_from = Split(Txt_Filter_Cod_Installer.Text.Replace(vbNewLine, ",").Replace(vbLf, ","), ",")
             Else
                 ReDim arr_from(0)
                 arr_from(0) = ""
             End If
             If Txt_Filter_To_Cod_Installer.Text.Trim.Length > 0 Then
-                arr_to = Split(Txt_Filter_To_Cod_Installer.Text.Replace(vbNewLine, ","), ",")
+                arr_to = Split(Txt_Filter_To_Cod_Installer.Text.Replace(vbNewLine, ",").Replace(vbLf, ","), ",")
             Else
                 ' With Para empty, the array holds Nothing at each De position, so every row
                 ' starts with no new code.

@@ -319,7 +319,6 @@ Public Class Frm_Settings_Parameters_Edit
 
             lstr_Data(3) = Txt_Default_String.Text
 
-
         End If
 
         lstr_Data(4) = Txt_Description.Text

@@ -375,9 +375,8 @@ Public Class Frm_Valid_Technical_Opinion
     End Sub
 
     Private Function Get_Filter() As String
-        ' Both bounds are forced to midnight and BETWEEN includes both ends. A start of 01/03 and
-        ' a finish of 05/03 therefore covers 01/03 00:00:00 through 05/03 00:00:00, so a movement
-        ' later on the finish day is not counted.
+        ' Both bounds are forced to midnight and BETWEEN includes both ends. dt_movimento is a
+        ' date, so a start of 01/03 and a finish of 05/03 covers every movement of those days.
         Get_Filter = "`dt_movimento` BETWEEN '" & Set_Date_MySql(CDate(Date_Start.Date & " 00:00:00"), False) & "' AND '" & Set_Date_MySql(CDate(Date_Finish.Date & " 00:00:00"), False) & "'"
     End Function
 

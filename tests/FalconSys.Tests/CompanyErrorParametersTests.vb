@@ -245,7 +245,6 @@ Public Class CompanyErrorParametersTests
 
     <Fact>
     Public Sub Deleting_With_No_Parameter_Chosen_Shows_Its_Message()
-
         Db.Exec("INSERT INTO `falcon_demo`.`configuracoes` (`nome`, `tipo`, `valor`, `valor_padrao`, `descricao`, `acesso`) VALUES ('', 'String', '', '', 'p4 sem nome', 1)")
         Try
             UI.Run(Sub()

@@ -102,14 +102,17 @@ Public Class SegmentTests
         Assert.Equal(1L, Db.Scalar("SELECT COUNT(*) FROM `falcon_demo`.`segmento_baixa_tensao` WHERE `id_ponto_notavel_1` IN (8211, 8212)"))
     End Sub
 
-    <Fact>
-    Public Sub Join_Two_Segments_That_Share_A_Point()
-        ' 8302 runs 8301 -> 8302 and 8301 runs 8302 -> 8303: the shared point is 8302.
-        Add_Segment("segmento_media_tensao", 8301, 8302, 8303, 12.5)
-        Add_Segment("segmento_media_tensao", 8302, 8301, 8302, 7.5)
+    <Theory>
+    <InlineData("segmento_media_tensao", "Mnu_Segmento_Media_Tensao")>
+    <InlineData("segmento_baixa_tensao", "Mnu_Segmento_Baixa_Tensao")>
+    Public Sub Join_Two_Segments_That_Share_A_Point(ByVal Table As String, ByVal Item As String)
+        ' 8302 runs 8301 -> 8302, (10,20)-(30,40), and 8301 runs 8302 -> 8303, (30,40)-(50,60): the shared point is 8302.
+        Add_Segment(Table, 8301, 8302, 8303, 12.5)
+        Add_Segment(Table, 8302, 8301, 8302, 7.5)
+        Db.Exec("UPDATE `falcon_demo`.`" & Table & "` SET `f_nox` = IF(`id` = 8302, 10, 30), `f_noy` = IF(`id` = 8302, 20, 40), `s_nox` = IF(`id` = 8302, 30, 50), `s_noy` = IF(`id` = 8302, 40, 60) WHERE `id` IN (8301, 8302)")
         Dim lstr_Total As String = ""
         UI.Run(Sub()
-                   Dim lfrm As Frm_Segmento_Condutor = Open_Segments("Mnu_Segmento_Media_Tensao", 8301, 8302)
+                   Dim lfrm As Frm_Segmento_Condutor = Open_Segments(Item, 8301, 8302)
                    UI.When(Of Frm_Join_Segment_Notable_Point)(Sub(f)
                                                                   lstr_Total = UI.Control(Of TextBox)(f, "Txt_Vl_Comprimento").Text
                                                                   Click_Later(f, "Btn_Accept")
@@ -118,8 +121,8 @@ Public Class SegmentTests
                    Assert.Equal({"União do segmento condutor realizado com sucesso!"}, UI.Messages.ToArray)
                End Sub)
         Assert.Equal(20.0, CDbl(lstr_Total))
-        Assert.Equal(1L, Db.Scalar("SELECT COUNT(*) FROM `falcon_demo`.`segmento_media_tensao` WHERE `id` IN (8301, 8302)"))
-        Assert.Equal("8301-8303-20.000", Db.Scalar("SELECT CONCAT(`id_ponto_notavel_1`, '-', `id_ponto_notavel_2`, '-', `vl_comprimento`) FROM `falcon_demo`.`segmento_media_tensao` WHERE `id` IN (8301, 8302)"))
+        Assert.Equal(1L, Db.Scalar("SELECT COUNT(*) FROM `falcon_demo`.`" & Table & "` WHERE `id` IN (8301, 8302)"))
+        Assert.Equal("8301-8303-20.000 (10.000,20.000)-(50.000,60.000)", Db.Scalar("SELECT CONCAT(`id_ponto_notavel_1`, '-', `id_ponto_notavel_2`, '-', `vl_comprimento`, ' (', `f_nox`, ',', `f_noy`, ')-(', `s_nox`, ',', `s_noy`, ')') FROM `falcon_demo`.`" & Table & "` WHERE `id` IN (8301, 8302)"))
     End Sub
 
     <Fact>
@@ -213,6 +216,22 @@ Public Class SegmentTests
                    Dim ldwg_View As DataGridView = UI.Control(Of DataGridView)(lfrm_View, "Dwg_ramal_ligacao_laudo_dmv")
                    Assert.True(ldwg_View.Visible)
                    Assert.Equal(5, ldwg_View.RowCount)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Technical_Report_Counts_And_Shows_A_Movement_Of_Today_After_Midnight()
+        Db.Exec("INSERT INTO `falcon_demo`.`ramal_ligacao_laudo_dmv` (`id_ramal_ligacao_laudo_dmv`, `dt_movimento`, `id_tipo_eq_movimento`, `id_tipo_situacao_dmv`) VALUES (8611, CONCAT(CURDATE(), ' 10:00:00'), 2, 1)")
+        UI.Run(Sub()
+                   Dim lfrm As Frm_Valid_Technical_Opinion = Program.Open_Menu(Of Frm_Valid_Technical_Opinion)(Program.Login(), "Mnu_Valid_Technical_Opinion")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Charge")
+                   Dim ldwg As DataGridView = UI.Control(Of DataGridView)(lfrm, "Dwg_Tables_Dmv")
+                   Dim ldgr As DataGridViewRow = ldwg.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("table_name").Value = "ramal_ligacao_laudo_dmv")
+                   Assert.Equal("1", ldgr.Cells("qtde_registro").Value.ToString)
+                   ldwg.CurrentCell = ldgr.Cells("table_name")
+                   UI.Invoke(lfrm, "Dwg_CP_CellDoubleClick", ldwg, New DataGridViewCellEventArgs(1, ldgr.Index))
+                   UI.Pump()
+                   Assert.Equal(1, UI.Control(Of DataGridView)(UI.Find(Of Frm_View_Valid_Technical_Opinion)(), "Dwg_ramal_ligacao_laudo_dmv").RowCount)
                End Sub)
     End Sub
 

@@ -90,7 +90,6 @@ Public Class StartTests
 
     <Fact>
     Public Sub Login_Opens_The_Company_And_The_Main_Form()
-
         UI.Run(Sub()
                    Dim lfrm_Main As Frm_Principal = Program.Login()
                    Assert.NotNull(lfrm_Main)
