@@ -177,11 +177,13 @@ Public Class SegmentTests
     End Sub
 
     <Fact>
-    Public Sub Notable_Point_Displacement_Opens_From_The_Menu()
+    Public Sub Notable_Point_Displacement_Opens_From_The_Menu_And_Closes_With_Fechar()
         UI.Run(Sub()
                    Dim lfrm As Frm_Displacement_Notable_Point = Program.Open_Menu(Of Frm_Displacement_Notable_Point)(Program.Login(), "Mnu_Displacement_Notable_Point")
                    Assert.True(lfrm.Visible)
                    Assert.Same(Application.OpenForms("Frm_Principal"), lfrm.Owner)
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Closed")
+                   Assert.True(lfrm.IsDisposed)
                End Sub)
     End Sub
 

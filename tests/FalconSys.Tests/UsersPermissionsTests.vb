@@ -299,12 +299,14 @@ Public Class UsersPermissionsTests
     End Sub
 
     <Fact>
-    Public Sub Open_The_Symbology_Screen()
+    Public Sub Symbology_Screen_Opens_From_The_Menu_And_Closes_With_Fechar()
         UI.Run(Sub()
                    Dim lfrm As Frm_Cadastro_Cnf_User_Obj = Program.Open_Menu(Of Frm_Cadastro_Cnf_User_Obj)(Program.Login(), "Mnu_Cadastro_Cnf_User_Obj")
                    Assert.NotNull(lfrm)
                    Assert.True(lfrm.Visible)
                    Assert.Empty(UI.Messages)
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Closed")
+                   Assert.True(lfrm.IsDisposed)
                End Sub)
     End Sub
 
