@@ -143,11 +143,11 @@ Public Module Mod_Query
     ''' comum e não são gravadas. Verdadeiro quando tudo foi gravado.
     ''' </summary>
     Public Function Join_Segment_Medium_Voltage(ByVal Id_Segment_2 As Double, ByVal Id_Pnt_2_1 As Double, ByVal F_Nox_1_1 As Double, ByVal F_Noy_1_1 As Double, ByVal Id_Pnt_1_2 As Double, ByVal S_Nox_2_1 As Double, ByVal S_Noy_2_1 As Double, ByVal Id_Segment_1 As Double, ByVal Vl_Comprimento As Double, ByVal Vl_Total_Comprimento As Double, ByVal Vl_Comprimento_Extra As Double, ByVal Vl_Total_Kg_Fase As Double, ByVal Vl_Total_Kg_Neutro As Double) As Boolean
-        Return Join_Segment(Falcon_Dic.Clas_Objetos.CO_Table_Segmento_Media_Tensao, Id_Segment_2, Id_Pnt_2_1, F_Nox_1_1, F_Noy_1_1, Id_Pnt_1_2, S_Nox_2_1, S_Noy_2_1, Id_Segment_1, Vl_Comprimento, Vl_Total_Comprimento, Vl_Comprimento_Extra, Vl_Total_Kg_Fase, Vl_Total_Kg_Neutro)
+        Return Join_Segment(Falcon_Dic.Clas_Objetos.CO_Table_Segmento_Media_Tensao, Id_Segment_2, Id_Pnt_2_1, Id_Pnt_1_2, Id_Segment_1, Vl_Comprimento, Vl_Total_Comprimento, Vl_Comprimento_Extra, Vl_Total_Kg_Fase, Vl_Total_Kg_Neutro)
     End Function
     ''' <summary>O mesmo que Join_Segment_Medium_Voltage, para os segmentos de baixa tensão.</summary>
     Public Function Join_Segment_Lower_Voltage(ByVal Id_Segment_2 As Double, ByVal Id_Pnt_2_1 As Double, ByVal F_Nox_1_1 As Double, ByVal F_Noy_1_1 As Double, ByVal Id_Pnt_1_2 As Double, ByVal S_Nox_2_1 As Double, ByVal S_Noy_2_1 As Double, ByVal Id_Segment_1 As Double, ByVal Vl_Comprimento As Double, ByVal Vl_Total_Comprimento As Double, ByVal Vl_Comprimento_Extra As Double, ByVal Vl_Total_Kg_Fase As Double, ByVal Vl_Total_Kg_Neutro As Double) As Boolean
-        Return Join_Segment(Falcon_Dic.Clas_Objetos.CO_Table_Segmento_Baixa_Tensao, Id_Segment_2, Id_Pnt_2_1, F_Nox_1_1, F_Noy_1_1, Id_Pnt_1_2, S_Nox_2_1, S_Noy_2_1, Id_Segment_1, Vl_Comprimento, Vl_Total_Comprimento, Vl_Comprimento_Extra, Vl_Total_Kg_Fase, Vl_Total_Kg_Neutro)
+        Return Join_Segment(Falcon_Dic.Clas_Objetos.CO_Table_Segmento_Baixa_Tensao, Id_Segment_2, Id_Pnt_2_1, Id_Pnt_1_2, Id_Segment_1, Vl_Comprimento, Vl_Total_Comprimento, Vl_Comprimento_Extra, Vl_Total_Kg_Fase, Vl_Total_Kg_Neutro)
     End Function
     ''' <summary>
     ''' Divide o segmento de média tensão no ponto notável: o segmento passa a terminar no ponto e
@@ -164,7 +164,7 @@ Public Module Mod_Query
 
 #Region "Segmentos condutores"
 
-    Private Function Join_Segment(ByVal Table As String, ByVal Id_Segment_2 As Double, ByVal Id_Pnt_2_1 As Double, ByVal F_Nox_1_1 As Double, ByVal F_Noy_1_1 As Double, ByVal Id_Pnt_1_2 As Double, ByVal S_Nox_2_1 As Double, ByVal S_Noy_2_1 As Double, ByVal Id_Segment_1 As Double, ByVal Vl_Comprimento As Double, ByVal Vl_Total_Comprimento As Double, ByVal Vl_Comprimento_Extra As Double, ByVal Vl_Total_Kg_Fase As Double, ByVal Vl_Total_Kg_Neutro As Double) As Boolean
+    Private Function Join_Segment(ByVal Table As String, ByVal Id_Segment_2 As Double, ByVal Id_Pnt_2_1 As Double, ByVal Id_Pnt_1_2 As Double, ByVal Id_Segment_1 As Double, ByVal Vl_Comprimento As Double, ByVal Vl_Total_Comprimento As Double, ByVal Vl_Comprimento_Extra As Double, ByVal Vl_Total_Kg_Fase As Double, ByVal Vl_Total_Kg_Neutro As Double) As Boolean
         Dim lstr_Table As String = "`" & Falcon_Sup.Clas_Main.Integracao.BD_Falcon & "`.`" & Table & "`"
         Try
             Falcon_Sup.Clas_MySQL.Adodb_Connection.Execute("START TRANSACTION")

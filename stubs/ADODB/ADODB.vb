@@ -169,10 +169,6 @@ Public Class Recordset
         iint_State = ObjectStateEnum.adStateOpen
     End Sub
 
-    Public Sub MoveFirst()
-        iint_Position = 0
-    End Sub
-
     Public Sub MoveNext()
         If iint_Position < ilst_Rows.Count Then iint_Position += 1
     End Sub
