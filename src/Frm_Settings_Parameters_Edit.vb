@@ -234,9 +234,9 @@ Public Class Frm_Settings_Parameters_Edit
 
         ElseIf Pnl_Value_Decimal.Visible Then
 
-            Txt_Value_Decimal.Text = CDbl(IIf(IsNumeric(istr_Parameter_Value), istr_Parameter_Value, 0))
+            Txt_Value_Decimal.Text = Val(IIf(IsNumeric(istr_Parameter_Value), istr_Parameter_Value, 0))
 
-            Txt_Default_Decimal.Text = CDbl(IIf(IsNumeric(istr_Parameter_Default), istr_Parameter_Default, 0))
+            Txt_Default_Decimal.Text = Val(IIf(IsNumeric(istr_Parameter_Default), istr_Parameter_Default, 0))
 
         ElseIf Pnl_Value_Date.Visible Then
 

@@ -187,6 +187,11 @@ Public Class CompanyErrorParametersTests
                    Assert.Equal({"True", "False", "Boolean"}, {Param("p4_logico", "valor"), Param("p4_logico", "valor_padrao"), Param("p4_logico", "tipo")})
                    Assert.NotNull(Row(ldwg, "p4_logico"))
 
+                   ' A decimal opened and saved unchanged keeps its stored value.
+                   Choose(ldwg, "p4_real")
+                   Edit(lfrm, "Cms_Action_Tsmi_Edit", Sub(f) Return)
+                   Assert.Equal("3.25", Param("p4_real", "valor"))
+
                    ' Edit one, then restore its default.
                    Choose(ldwg, "p4_texto")
                    Edit(lfrm, "Cms_Action_Tsmi_Edit", Sub(f)
