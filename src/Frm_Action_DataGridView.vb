@@ -14,6 +14,7 @@ Public Class Frm_Action_DataGridView
     Private Sub Frm_Action_DataGridView_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         'Relocate Window
         Me.Location = ipnt_owner_mousePosition
+        Me.KeyPreview = True
     End Sub
 
     Private Sub Frm_Action_DataGridView_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
