@@ -421,3 +421,17 @@ CREATE TABLE `os` (
   `dt_encerramento` DATETIME NULL COMMENT 'Encerramento',
   `id_un_consumidor` BIGINT NULL COMMENT 'U.C.'
 );
+
+-- ===================== the other databases the full backup dumps =====================
+-- Frm_BD_Backup_Completo dumps each of these (Integracao and "falcon_audit" beside the company);
+-- nothing else here uses them, so they stay empty.
+CREATE DATABASE IF NOT EXISTS `arquivamento_eletronico`;
+CREATE DATABASE IF NOT EXISTS `nss`;
+CREATE DATABASE IF NOT EXISTS `nss_cep`;
+CREATE DATABASE IF NOT EXISTS `nss_cbo`;
+CREATE DATABASE IF NOT EXISTS `nss_cnae`;
+CREATE DATABASE IF NOT EXISTS `nss_dda`;
+CREATE DATABASE IF NOT EXISTS `nss_mcpse`;
+CREATE DATABASE IF NOT EXISTS `medicao`;
+CREATE DATABASE IF NOT EXISTS `bdgd`;
+CREATE DATABASE IF NOT EXISTS `falcon_audit`;

@@ -1,4 +1,5 @@
 Imports Falcon_Sup
+Imports System.Diagnostics
 ''' <summary>
 ''' Dumps each listed MySQL database through mysqldump into the chosen folder, one file per database
 ''' named database_date_time.sql, and shows each one's progress as an icon row.
@@ -212,11 +213,9 @@ Public Class Frm_BD_Backup_Completo
         ' -----------------------------------------------------
         ' INICIA A STRING COM O COMANDO VARIÁVEL PARA MÁQUINA
         ' -----------------------------------------------------
-        Dim str_Comand As String = "mysqldump.exe" &
-                                   " --host=" & Clas_MySQL.MySql_Host_Name &
+        Dim str_Comand As String = " --host=" & Clas_MySQL.MySql_Host_Name &
                                    " --port=" & Clas_MySQL.MySql_Port_Number &
                                    " --user=" & Clas_MySQL.MySql_User_Name &
-                                   " --password=" & Clas_MySQL.MySql_PassWord &
                                      " --routines --skip-lock-tables "
 
 
@@ -291,20 +290,38 @@ Public Class Frm_BD_Backup_Completo
                         iint_Status(i) = 1
                         ' The loop runs on the UI thread, so no Paint event can run until it ends.
                         ' Refresh forces an immediate repaint so the arrow shows before the
-                        ' blocking Shell call.
+                        ' blocking dump call.
                         Me.Refresh()
 
                         ' -------------------------
                         ' EXECUTA O AQUIVO
                         ' -------------------------
-                        Call Shell(str_Comand & istr_DB(i) & " --result-file=""" & Tsp_Tools_Bars_Tst_Path.Text & "\" & istr_DB(i) & "_" & int_Date & "_" & int_Hour & ".sql""", AppWinStyle.Hide, True)
+                        Dim psi_Dump As New ProcessStartInfo("mysqldump.exe", str_Comand & istr_DB(i) & " --result-file=""" & Tsp_Tools_Bars_Tst_Path.Text & "\" & istr_DB(i) & "_" & int_Date & "_" & int_Hour & ".sql""")
+                        psi_Dump.UseShellExecute = False
+                        psi_Dump.CreateNoWindow = True
+                        ' The password reaches mysqldump through its environment, not its command line.
+                        psi_Dump.EnvironmentVariables("MYSQL_PWD") = Clas_MySQL.MySql_PassWord
+                        Dim int_Exit As Integer
+                        Using prc_Dump As Process = Process.Start(psi_Dump)
+                            prc_Dump.WaitForExit()
+                            int_Exit = prc_Dump.ExitCode
+                        End Using
+
+                        If int_Exit <> 0 Then
+                            iint_Status(i) = 0
+                            Me.Refresh()
+                            D.Close()
+                            MessageBox.Show("Falha ao realizar o back-up do banco de dados """ & istr_DataBases(i) & """!", Clas_Main.Default_MessageBox_System, _
+                                            MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            Exit Sub
+                        End If
 
                         ' -------------------------
                         ' SETA STATUS
                         ' -------------------------
                         iint_Status(i) = 2
-                        ' Set as soon as the waited Shell call returns, after which the next
-                        ' database starts. Dumps therefore run one at a time, in array order.
+                        ' Set as soon as the waited dump process ends successfully, after which the
+                        ' next database starts. Dumps therefore run one at a time, in array order.
                         Me.Refresh()
 
                     Next
