@@ -1,6 +1,7 @@
 Imports Falcon_Sup.Clas_MySQL
 Imports Falcon_Sup.Clas_Main
 Imports ADODB
+Imports System.Diagnostics
 
 Public Class Frm_BD_Backup_Tables
 
@@ -213,11 +214,9 @@ Public Class Frm_BD_Backup_Tables
                     '/* --routines - Exporta as procedures também
                     '/* Clas_MySQL.MySql_Schema_Name - Contém o banco de dados
                     '/******************************************************************************************************************
-                    sObject = "mysqldump.exe " &
-                              "--host=" & MySql_Host_Name & " " &
+                    sObject = "--host=" & MySql_Host_Name & " " &
                               "--port=" & MySql_Port_Number & " " &
                               "--user=" & MySql_User_Name & " " &
-                              "--password=" & MySql_PassWord & " " &
                               "--routines " &
                               "--skip-lock-tables " &
                                MySql_Schema_Name
@@ -235,15 +234,29 @@ Public Class Frm_BD_Backup_Tables
                         If Lst_Tables.CheckedItems(i).Index > 0 Then sTables &= IIf(sTables.Trim <> "", " ", "") & """" & Lst_Tables.CheckedItems(i).Text & """"
                     Next
 
-                    ' Wait is True, so the UI thread blocks until mysqldump exits and the wait
-                    ' window stays up for the whole dump.
-                    Shell(sObject & " " & sTables & sResultFile, AppWinStyle.Hide, True)
+                    ' The UI thread blocks until mysqldump exits and the wait window stays up
+                    ' for the whole dump. The password is given to mysqldump through its
+                    ' environment.
+                    Dim oDump As New Process
+                    oDump.StartInfo.FileName = My.Application.Info.DirectoryPath & "\mysqldump.exe"
+                    oDump.StartInfo.Arguments = sObject & " " & sTables & sResultFile
+                    oDump.StartInfo.UseShellExecute = False
+                    oDump.StartInfo.CreateNoWindow = True
+                    oDump.StartInfo.EnvironmentVariables("MYSQL_PWD") = MySql_PassWord
+                    oDump.Start()
+                    oDump.WaitForExit()
+                    Dim nExitCode As Integer = oDump.ExitCode
+                    oDump.Dispose()
 
                     'Fecha janela de aguarde
                     Frm_Aguarde.Close()
 
-                    'Mensagem indicativa para o usuário que o processo foi executado com sucesso!
-                    MessageBox.Show("Back-Up concluído com sucesso!", Default_MessageBox_System, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    If nExitCode = 0 Then
+                        'Mensagem indicativa para o usuário que o processo foi executado com sucesso!
+                        MessageBox.Show("Back-Up concluído com sucesso!", Default_MessageBox_System, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    Else
+                        MessageBox.Show("Não foi possível concluir o back-up! Código de saída: " & nExitCode, Default_MessageBox_System, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    End If
                 Else
 
                     MessageBox.Show("O arquivo ""mysqldump.exe"" não foi encontrado na pasta do sistema!" & vbCrLf & vbCrLf &
