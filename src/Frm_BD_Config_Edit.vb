@@ -102,11 +102,12 @@ Public Class Frm_BD_Config_Edit
         _key = Registry.CurrentUser.OpenSubKey(Me.istr_Key_Value & "conexoes", False)
         If _key IsNot Nothing Then
             For Each lRegistro In _key.GetValueNames
-                If lRegistro = Me.Txt_Profile_Name.Text Then
+                If lRegistro = pPerfil.Trim Then
                     bln_Result = True
                     Exit For
                 End If
             Next lRegistro
+            _key.Close()
         End If
         Profile_Exists = bln_Result
     End Function
