@@ -242,7 +242,7 @@ Public Class Frm_Cadastro_Cnf_User_Access_Profile
         If ibln_control_search Then
             ' A zero or non-numeric id runs no lookup. An empty box is reset to "0".
             If (IIf(IsNumeric(sender.Text), sender.Text, 0)) > 0 Then
-                If idbl_Ctrl_Ids <> Convert.ToDouble(sender.text) Then Search_User(Convert.ToDouble(sender.Text))
+                If idbl_Ctrl_Ids <> Convert.ToDouble(sender.text) Then Search(Convert.ToDouble(sender.Text))
             Else
                 If sender.Text.ToString.Trim.Length = 0 Then sender.Text = "0"
             End If
@@ -360,13 +360,16 @@ Public Class Frm_Cadastro_Cnf_User_Access_Profile
             If Query_Consult(lstr_Sql, lobj, True, True) Then
                 With lobj
                     If .State = 1 Then
-                        ' When no user matches, the name and profile boxes keep what they held
-                        ' before.
+                        ' When no user matches, the name and profile boxes are cleared.
                         If .RecordCount > 0 Then
                             Txt_Ds_User.Text = IIf(IsDBNull(.Fields("nome").Value), "", .Fields("nome").Value)
 
                             Txt_Id_Profile.Text = IIf(IsDBNull(.Fields("perfil_menu").Value), "0", .Fields("perfil_menu").Value)
                             Txt_Ds_Profile.Text = IIf(IsDBNull(.Fields("descricao_perfil").Value), "", .Fields("descricao_perfil").Value)
+                        Else
+                            Txt_Ds_User.Text = ""
+                            Txt_Id_Profile.Text = "0"
+                            Txt_Ds_Profile.Text = ""
                         End If
                         .Close()
                     End If
