@@ -5,6 +5,7 @@ Imports System.Drawing.Drawing2D
 Public Class Frm_Cadastro_Permissao_Menu
     Dim contTag As Integer = 1
     Dim mMenuStrip As New MenuStrip
+    Dim mFalhaGravacao As Boolean = False
 
     Public Sub New(ByVal pMenuPrincipal As MenuStrip)
         InitializeComponent()
@@ -113,14 +114,21 @@ Public Class Frm_Cadastro_Permissao_Menu
             vSQL &= "WHERE `id_sistema` = " & Id_System & " "
             vSQL &= "AND `id_permissao` = " & Val(Me.txtCodigo.Text) & " "
 
-            Execute(vSQL, True, True, 0)
-
-            SaveTree(Me.tvPermissoes.Nodes)
+            If Execute(vSQL, True, True, 0) = True Then
+                mFalhaGravacao = False
+                SaveTree(Me.tvPermissoes.Nodes)
+            Else
+                mFalhaGravacao = True
+            End If
 
             ' The wait form is closed on both branches before any message box opens.
             frmAguarde.Close()
 
-            MsgBox("Perfil gravado com sucesso!", MsgBoxStyle.Information)
+            If mFalhaGravacao Then
+                MsgBox("Houve um problema na gravação!" & vbCrLf & vbCrLf & "As permissões do perfil não foram salvas corretamente!", MsgBoxStyle.Critical)
+            Else
+                MsgBox("Perfil gravado com sucesso!", MsgBoxStyle.Information)
+            End If
         Else
             frmAguarde.Close()
 
@@ -442,7 +450,9 @@ Public Class Frm_Cadastro_Permissao_Menu
         ' The Boolean is written as True or False, which MySQL reads as 1 or 0.
         vSQL &= "`habilitado` = " & pHabilitado & " "
 
-        Execute(vSQL, True, True, 0)
+        If Execute(vSQL, True, True, 0) = False Then
+            mFalhaGravacao = True
+        End If
     End Sub
 
 End Class
