@@ -187,7 +187,7 @@ Partial Class Frm_Cadastro_Usuarios
         Me.txtConfirmacaoSenha.MaxLength = 100
         Me.txtConfirmacaoSenha.Name = "txtConfirmacaoSenha"
         Me.txtConfirmacaoSenha.Size = New System.Drawing.Size(200, 23)
-        Me.txtConfirmacaoSenha.TabIndex = 3
+        Me.txtConfirmacaoSenha.TabIndex = 10
         Me.txtConfirmacaoSenha.UseSystemPasswordChar = True
         '
         'txtNomeCompleto
