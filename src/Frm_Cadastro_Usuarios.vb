@@ -115,6 +115,7 @@ Public Class Frm_Cadastro_Usuarios
 
             If Clas_MySQL.Query_Consult(Cmd, rst, True, True) = True Then
                 If rst.RecordCount > 0 Then
+                    FecharRecordset(rst)
                     MsgBox("O login digitado já existe." & vbNewLine & vbNewLine & _
                            "Por favor, selecione um login diferente.", MsgBoxStyle.Exclamation)
                     txtLogin.Select()
@@ -140,12 +141,12 @@ Public Class Frm_Cadastro_Usuarios
                     MsgBox("Os dados do usuário foram gravados com sucesso!", MsgBoxStyle.Information)
                 End If
             End If
+            FecharRecordset(rst)
         Else 'UPDATE
             Cmd = "UPDATE `" & Clas_Main.Integracao.BD_Dominio.Replace("`", "") & "`.`usuarios` SET "
             Cmd &= "`nome` = '" & Clas_Main.Set_String_MySql(txtNomeCompleto.Text.Trim, False) & "', "
             Cmd &= "`senha` = '" & Clas_Main.Crypt(txtSenha.Text) & "', "
-            Cmd &= "`perfil_menu` = " & Strings.Left(cbPerfilMenu.Text, 2) & ", "
-            Cmd &= "`administrador` = TRUE "
+            Cmd &= "`perfil_menu` = " & Strings.Left(cbPerfilMenu.Text, 2) & " "
             Cmd &= "WHERE `id` = " & txtCodigoPrincipal.Text & " "
 
             If Clas_MySQL.Execute(Cmd, True, True, 0) = True Then
@@ -235,6 +236,9 @@ Public Class Frm_Cadastro_Usuarios
             LimparCampos()
         End If
 
+        FecharRecordset(rst2)
+        FecharRecordset(rst)
+
         txtCodigo.Select()
         txtCodigo.SelectAll()
     End Sub
@@ -261,6 +265,8 @@ Public Class Frm_Cadastro_Usuarios
                 End While
             End If
         End If
+
+        FecharRecordset(rst)
     End Sub
 
     Private Sub GravarPermissoes(id_usuario As Integer)
@@ -374,6 +380,14 @@ Public Class Frm_Cadastro_Usuarios
 
                 rst.MoveNext()
             End While
+        End If
+
+        FecharRecordset(rst)
+    End Sub
+
+    Private Sub FecharRecordset(rst As Recordset)
+        If rst IsNot Nothing AndAlso rst.State <> ObjectStateEnum.adStateClosed Then
+            rst.Close()
         End If
     End Sub
 
