@@ -62,6 +62,7 @@ Public Class Frm_DB_Update
         ' loaded again.
         Search_Path_File()
         Db_Update.Clear()
+        iint_Major_Version = 0
         Lbx_Versions.Items.Clear()
         With Txt_Path_File
             .Enabled = False : .BackColor = SystemColors.Control
@@ -77,8 +78,7 @@ Public Class Frm_DB_Update
             Else
                 With Fbd_Aux
                     .SelectedPath = My.Application.Info.DirectoryPath
-                    .ShowDialog()
-                    If .SelectedPath.Trim() <> "" Then Saved_File(.SelectedPath.Trim() & IIf(Strings.Right(.SelectedPath.Trim(), 1) <> "\", "\", "") & Txt_Path_File.Text & IIf(Strings.Right(Txt_Path_File.Text.Trim(), 4) <> ".txt", ".txt", ""))
+                    If .ShowDialog() = Windows.Forms.DialogResult.OK AndAlso .SelectedPath.Trim() <> "" Then Saved_File(.SelectedPath.Trim() & IIf(Strings.Right(.SelectedPath.Trim(), 1) <> "\", "\", "") & Txt_Path_File.Text & IIf(Strings.Right(Txt_Path_File.Text.Trim(), 4) <> ".txt", ".txt", ""))
                 End With
             End If
         Else
@@ -129,7 +129,7 @@ Public Class Frm_DB_Update
             Tsp_Tools_Bars_Tsb_Record_Path_File.Enabled = True
             Tsp_Tools_Bars_Tsb_Closed.Enabled = True
         Else
-            If Lbx_Versions.Enabled = True Then
+            If Lbx_Versions.Enabled = True AndAlso Lbx_Versions.SelectedIndex >= 0 Then
                 ' This branch runs after a version is picked, and it overwrites that version's
                 ' query with the text box contents.
                 Set_Query_Command(Lbx_Versions.Items(Lbx_Versions.SelectedIndex))
@@ -206,38 +206,41 @@ Public Class Frm_DB_Update
 
         If IO.File.Exists(File) = True Then
             Arc_Txt = New StreamReader(File, Encoding.Default)
-            ' CurrentEncoding is read before any Peek or ReadLine, so it holds the
-            ' Encoding.Default passed in, not one detected from a byte order mark. Saved_File
-            ' writes the file back in this same encoding.
-            itxt_Encoder = Arc_Txt.CurrentEncoding
-            While Not Arc_Txt.Peek() < 0
-                Row_Data = Arc_Txt.ReadLine()
-                ' In encrypted mode each line goes through Clas_Main.Crypt on its own, markers
-                ' included. The combo must therefore be set to the mode the file was saved in
-                ' before loading.
-                If Strings.Left(Tsp_Tools_Bars_Tscbx_Option.Text.Trim.ToUpper, 1) = "C" Then Row_Data = Clas_Main.Crypt(Row_Data)
-                If Row_Data.Trim().Length > 0 Then
-                    ' Version lines look like "--- BEG # 5". Mid starts just past the marker, at
-                    ' the 10th character, so " 5" trims to 5. A non-numeric tail makes CInt throw.
-                    If Strings.Left(Row_Data.Trim, istr_Begin.Trim.Length).ToUpper = istr_Begin.ToUpper Then
-                        int_Version = CInt(Mid(Row_Data, istr_Begin.Length + 1).Trim)
-                        ' The highest version seen is kept so that the next new command gets the
-                        ' following number.
-                        If iint_Major_Version < int_Version Then iint_Major_Version = int_Version
-                    ElseIf Strings.Left(Row_Data.Trim, istr_End.Trim.Length).ToUpper = istr_End.ToUpper Then
-                        ' A block is committed only when its END line is read. Body lines after
-                        ' the last END are never added.
-                        Db_Update.Add(New Clas_Db_Update(int_Version, Buff_Query))
-                        Lbx_Versions.Items.Add(int_Version)
-                        Buff_Query = ""
-                    Else
-                        ' Each body line is trimmed, so indentation is lost. Blank lines were
-                        ' already skipped above.
-                        Buff_Query &= Row_Data.Trim & ControlChars.NewLine
+            Try
+                ' CurrentEncoding is read before any Peek or ReadLine, so it holds the
+                ' Encoding.Default passed in, not one detected from a byte order mark. Saved_File
+                ' writes the file back in this same encoding.
+                itxt_Encoder = Arc_Txt.CurrentEncoding
+                While Not Arc_Txt.Peek() < 0
+                    Row_Data = Arc_Txt.ReadLine()
+                    ' In encrypted mode each line goes through Clas_Main.Crypt on its own, markers
+                    ' included. The combo must therefore be set to the mode the file was saved in
+                    ' before loading.
+                    If Strings.Left(Tsp_Tools_Bars_Tscbx_Option.Text.Trim.ToUpper, 1) = "C" Then Row_Data = Clas_Main.Crypt(Row_Data)
+                    If Row_Data.Trim().Length > 0 Then
+                        ' Version lines look like "--- BEG # 5". Mid starts just past the marker, at
+                        ' the 10th character, so " 5" trims to 5. A non-numeric tail makes CInt throw.
+                        If Strings.Left(Row_Data.Trim, istr_Begin.Trim.Length).ToUpper = istr_Begin.ToUpper Then
+                            int_Version = CInt(Mid(Row_Data, istr_Begin.Length + 1).Trim)
+                            ' The highest version seen is kept so that the next new command gets the
+                            ' following number.
+                            If iint_Major_Version < int_Version Then iint_Major_Version = int_Version
+                        ElseIf Strings.Left(Row_Data.Trim, istr_End.Trim.Length).ToUpper = istr_End.ToUpper Then
+                            ' A block is committed only when its END line is read. Body lines after
+                            ' the last END are never added.
+                            Db_Update.Add(New Clas_Db_Update(int_Version, Buff_Query))
+                            Lbx_Versions.Items.Add(int_Version)
+                            Buff_Query = ""
+                        Else
+                            ' Each body line is trimmed, so indentation is lost. Blank lines were
+                            ' already skipped above.
+                            Buff_Query &= Row_Data.Trim & ControlChars.NewLine
+                        End If
                     End If
-                End If
-            End While
-            Arc_Txt.Close()
+                End While
+            Finally
+                Arc_Txt.Close()
+            End Try
         Else
             MessageBox.Show("Caminho ou arquivo inválido, tente novamente", Default_MessageBox_System, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
