@@ -193,66 +193,84 @@ Public Class Frm_DePara_Un_Transformador
                                        Me.Sts_Status_Bars_Tssl_Information,
                                        0,
                                        .Rows.Count - 1)
-                        '#####################################################################
-                        'Processo 1 - Atualizar as instalações para #
-                        '#####################################################################
-                        For int_index = 0 To .Rows.Count - 1
-                            dbl_idunTransformer = .Rows.Item(int_index).Cells("id").Value
-                            str_inInstallOld = .Rows.Item(int_index).Cells("instalacao").Value
-                            str_inInstallNew = .Rows.Item(int_index).Cells("para").Value
-                            Call Me.Upd_Picture_Row_DataGridView(int_index, 5)
-                            Call Me.Upd_Obs_Row_DataGridView(int_index, "observacao", "Etapa 1 - De Para temporário, aguarde...")
-                            ' Stage 1 gives every unit its new code plus "#" and sets ctrl_upd =
-                            ' 1. Stage 2 writes the final codes only after all rows have passed
-                            ' stage 1. While codes are handed over, no two loaded units end up
-                            ' with the same code. For example, swapping A→B and B→A passes through
-                            ' B# and A# instead of two rows holding B. If the run stops between
-                            ' stages, units keep the "#" code with ctrl_upd = 1.
-                            str_query = String.Concat("UPDATE `", Integracao.BD_Falcon.Replace("`", ""), "`.`", CO_Table_Un_Transformador.Replace("`", ""), "` ",
-                                            vbNewLine, "SET `ctrl_upd` = 1",
-                                            vbNewLine, ", `instalacao` = '", Set_String_MySql(str_inInstallNew & "#", True), "' ",
-                                            vbNewLine, "WHERE `id` = ", dbl_idunTransformer)
+                        Adodb_Connection.Execute("START TRANSACTION")
+                        Try
+                            '#####################################################################
+                            'Processo 1 - Atualizar as instalações para #
+                            '#####################################################################
+                            For int_index = 0 To .Rows.Count - 1
+                                dbl_idunTransformer = .Rows.Item(int_index).Cells("id").Value
+                                str_inInstallOld = .Rows.Item(int_index).Cells("instalacao").Value
+                                str_inInstallNew = .Rows.Item(int_index).Cells("para").Value
+                                Call Me.Upd_Picture_Row_DataGridView(int_index, 5)
+                                Call Me.Upd_Obs_Row_DataGridView(int_index, "observacao", "Etapa 1 - De Para temporário, aguarde...")
+                                ' Stage 1 gives every unit its new code plus "#" and sets ctrl_upd =
+                                ' 1. Stage 2 writes the final codes only after all rows have passed
+                                ' stage 1. While codes are handed over, no two loaded units end up
+                                ' with the same code. For example, swapping A→B and B→A passes through
+                                ' B# and A# instead of two rows holding B. If the run stops between
+                                ' stages, the transaction is rolled back and units keep their old codes.
+                                str_query = String.Concat("UPDATE `", Integracao.BD_Falcon.Replace("`", ""), "`.`", CO_Table_Un_Transformador.Replace("`", ""), "` ",
+                                                vbNewLine, "SET `ctrl_upd` = 1",
+                                                vbNewLine, ", `instalacao` = '", Set_String_MySql(str_inInstallNew & "#", True), "' ",
+                                                vbNewLine, "WHERE `id` = ", dbl_idunTransformer)
 
-                            ' Each UPDATE runs on its own through Adodb_Connection. Nothing in
-                            ' this method wraps them in a transaction.
-                            Adodb_Connection.Execute(str_query)
-                            Call Me.Upd_Obs_Row_DataGridView(int_index, "observacao", "Etapa 1 - De Para temporário, Concluído.")
+                                ' Each UPDATE runs through Adodb_Connection. The UPDATEs of stages 1
+                                ' and 2 share one transaction.
+                                Adodb_Connection.Execute(str_query)
+                                Call Me.Upd_Obs_Row_DataGridView(int_index, "observacao", "Etapa 1 - De Para temporário, Concluído.")
 
+                                Call Progress_Bars(Me.Sts_Status_Bars_Tssp_Progress_Bars,
+                                                                                   Me.Sts_Status_Bars_Tssl_Percentage,
+                                                                                   Me.Sts_Status_Bars_Tssl_Information,
+                                                                                   1,
+                                                                                   0)
+                            Next
+                            '#####################################################################
+                            'Processo 2 - Atualizar as instalações para o código definitivo
+                            '#####################################################################
                             Call Progress_Bars(Me.Sts_Status_Bars_Tssp_Progress_Bars,
-                                                                               Me.Sts_Status_Bars_Tssl_Percentage,
-                                                                               Me.Sts_Status_Bars_Tssl_Information,
-                                                                               1,
-                                                                               0)
-                        Next
-                        '#####################################################################
-                        'Processo 2 - Atualizar as instalações para o código definitivo
-                        '#####################################################################
-                        Call Progress_Bars(Me.Sts_Status_Bars_Tssp_Progress_Bars,
-                                           Me.Sts_Status_Bars_Tssl_Percentage,
-                                           Me.Sts_Status_Bars_Tssl_Information,
-                                           0,
-                                           .Rows.Count - 1)
-                        For int_index = 0 To .Rows.Count - 1
-                            dbl_idunTransformer = .Rows.Item(int_index).Cells("id").Value
-                            str_inInstallOld = .Rows.Item(int_index).Cells("instalacao").Value
-                            str_inInstallNew = .Rows.Item(int_index).Cells("para").Value
-                            Call Me.Upd_Obs_Row_DataGridView(int_index, "observacao", "Etapa 2 - De Para definitivo, aguarde...")
-                            ' Stage 2 writes the final code and clears ctrl_upd. It relies on
-                            ' stage 1 having finished for every row.
-                            str_query = String.Concat("UPDATE `", Integracao.BD_Falcon.Replace("`", ""), "`.`", CO_Table_Un_Transformador.Replace("`", ""), "` ",
-                                            vbNewLine, "SET `ctrl_upd` = 0",
-                                            vbNewLine, ", `instalacao` = '", Set_String_MySql(str_inInstallNew, True), "' ",
-                                            vbNewLine, "WHERE `id` = ", dbl_idunTransformer)
+                                               Me.Sts_Status_Bars_Tssl_Percentage,
+                                               Me.Sts_Status_Bars_Tssl_Information,
+                                               0,
+                                               .Rows.Count - 1)
+                            For int_index = 0 To .Rows.Count - 1
+                                dbl_idunTransformer = .Rows.Item(int_index).Cells("id").Value
+                                str_inInstallOld = .Rows.Item(int_index).Cells("instalacao").Value
+                                str_inInstallNew = .Rows.Item(int_index).Cells("para").Value
+                                Call Me.Upd_Obs_Row_DataGridView(int_index, "observacao", "Etapa 2 - De Para definitivo, aguarde...")
+                                ' Stage 2 writes the final code and clears ctrl_upd. It relies on
+                                ' stage 1 having finished for every row.
+                                str_query = String.Concat("UPDATE `", Integracao.BD_Falcon.Replace("`", ""), "`.`", CO_Table_Un_Transformador.Replace("`", ""), "` ",
+                                                vbNewLine, "SET `ctrl_upd` = 0",
+                                                vbNewLine, ", `instalacao` = '", Set_String_MySql(str_inInstallNew, True), "' ",
+                                                vbNewLine, "WHERE `id` = ", dbl_idunTransformer)
 
-                            Adodb_Connection.Execute(str_query)
-                            Call Me.Upd_Obs_Row_DataGridView(int_index, "observacao", "Etapa 2 - De Para definitivo, Concluído.")
+                                Adodb_Connection.Execute(str_query)
+                                Call Me.Upd_Obs_Row_DataGridView(int_index, "observacao", "Etapa 2 - De Para definitivo, Concluído.")
 
-                            Call Progress_Bars(Me.Sts_Status_Bars_Tssp_Progress_Bars,
-                                                                               Me.Sts_Status_Bars_Tssl_Percentage,
-                                                                               Me.Sts_Status_Bars_Tssl_Information,
-                                                                               1,
-                                                                               0)
-                        Next
+                                Call Progress_Bars(Me.Sts_Status_Bars_Tssp_Progress_Bars,
+                                                                                   Me.Sts_Status_Bars_Tssl_Percentage,
+                                                                                   Me.Sts_Status_Bars_Tssl_Information,
+                                                                                   1,
+                                                                                   0)
+                            Next
+                            Adodb_Connection.Execute("COMMIT")
+                        Catch ex As Exception
+                            Try
+                                Adodb_Connection.Execute("ROLLBACK")
+                            Catch
+                            End Try
+                            Call MessageBox.Show(String.Concat("Erro: ", ex.Message),
+                                                 Falcon_Sup.Clas_Main.Default_MessageBox_System,
+                                                 MessageBoxButtons.OK,
+                                                 MessageBoxIcon.Error)
+                            Me.Tsp_Tools_Bars.SuspendLayout()
+                            Me.Tsp_Tools_Bars.Enabled = True
+                            Me.Tsp_Tools_Bars.ResumeLayout()
+                            Me.Tsp_Tools_Bars.Refresh()
+                            Exit Sub
+                        End Try
                         '#####################################################################
                         'Processo 3 - Realizar demais atualizações #
                         '#####################################################################
@@ -327,6 +345,13 @@ Public Class Frm_DePara_Un_Transformador
             ' A header double-click has RowIndex -1. Removing a row neither reruns analysis nor
             ' changes whether Process is enabled.
             Call Me.Dwg_From_To.Rows.RemoveAt(e.RowIndex)
+        End If
+    End Sub
+
+    Private Sub Dwg_From_To_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles Dwg_From_To.CellValueChanged
+        ' A changed Para needs a new analysis before processing.
+        If e.RowIndex > -1 AndAlso e.ColumnIndex > -1 AndAlso Me.Dwg_From_To.Columns(e.ColumnIndex).Name = "para" Then
+            Me.Tsp_Tools_Bars_Tsb_Process.Enabled = False
         End If
     End Sub
 
@@ -607,6 +632,7 @@ Public Class Frm_DePara_Un_Transformador
                 End If
             End With
         Finally
+            If obj_rcdst_unt IsNot Nothing AndAlso obj_rcdst_unt.State = ADODB.ObjectStateEnum.adStateOpen Then obj_rcdst_unt.Close()
             obj_rcdst_unt = Nothing
         End Try
 
@@ -617,13 +643,13 @@ Public Class Frm_DePara_Un_Transformador
                                     Value_To As String()) As String
 
         Dim int_Where As Integer = 0
-        ' FindIndex needs an exact match, without trimming. A match at position 0 and no match
-        ' (-1) both read Value_To(0), so an unlisted code takes the first Para entry.
-        int_Where = Array.FindIndex(Value_From, Function(s) s = Installation)
+        ' FindIndex matches ignoring case and outer spaces. An unlisted code (-1) gets an empty
+        ' Para.
+        int_Where = Array.FindIndex(Value_From, Function(s) String.Equals(s.Trim, Installation.Trim, StringComparison.OrdinalIgnoreCase))
         ' Value_To must reach the matched position, or the lookup throws and Load_Un_Transformer's
         ' Catch reports it. For example, De "A,B,C" with Para "X,Y" throws for C, which matches at
         ' position 2.
-        Get_Value_From = Value_To(IIf(int_Where > 0, int_Where, 0))
+        Get_Value_From = If(int_Where > -1, Value_To(int_Where), "")
 
     End Function
 
