@@ -69,6 +69,12 @@ Public Class Frm_Empresa
 
             Clas_MySQL.Adodb_Connection.Execute(Str_SQL)
 
+            ' After the first insert the row exists, so later saves update it by this id.
+            If Me.idbl_Id_Empresa = 0 Then
+                Me.idbl_Id_Empresa = Convert.ToDouble(Me.Txt_Id_Empresa.Text)
+                Me.Txt_Id_Empresa.Enabled = False
+            End If
+
             ' The logos are written after the row statement, so on insert the row exists first.
             ' They are keyed by the text code, not the loaded id.
             Save_Image_Picture_Box(Me.Txt_Id_Empresa.Text, Me.Pbx_Logotipo, "logotipo", "empresa")
@@ -180,11 +186,11 @@ Public Class Frm_Empresa
             ' so a Contains test would send the vertical logo to the wrong box.
             If .Tag.ToString().ToLower() = "pbx_logotipo" Then
 
-                Me.Pbx_Logotipo.Image = Image.FromFile(.FileName)
+                Set_Picture_Box_Image(Me.Pbx_Logotipo, .FileName)
 
             ElseIf .Tag.ToString().ToLower().Contains("pbx_logotipo_vertical") Then
 
-                Me.Pbx_Logotipo_Vertical.Image = Image.FromFile(.FileName)
+                Set_Picture_Box_Image(Me.Pbx_Logotipo_Vertical, .FileName)
 
             End If
 
@@ -192,6 +198,19 @@ Public Class Frm_Empresa
             .Tag = ""
 
         End With
+
+    End Sub
+
+    ''' <summary>
+    ''' Loads the file into memory so it is not kept open, and disposes the image it replaces.
+    ''' </summary>
+    Private Sub Set_Picture_Box_Image(ByVal Pbx As PictureBox, ByVal Str_File As String)
+
+        Dim Img_Old As Image = Pbx.Image
+
+        Pbx.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(Str_File)))
+
+        If Img_Old IsNot Nothing Then Img_Old.Dispose()
 
     End Sub
 
