@@ -281,7 +281,7 @@ Public Class Frm_Erros
 
         If sender.SelectedIndex > 0 Then
             Call Search(sender.Text)
-        Else
+        ElseIf sender.SelectedIndex = 0 Then
             Call Search()
         End If
 
@@ -355,11 +355,10 @@ Public Class Frm_Erros
 
                                 .MoveNext()
                             End While
-
-                            ' The count is written only when rows were returned. With no rows the
-                            ' label keeps the previous text.
-                            Me.Sts_Status_Bars_Tssl_Status.Text = .RecordCount & " Objeto(s)"
                         End If
+
+                        ' The count is written after every search, including when no rows were returned.
+                        Me.Sts_Status_Bars_Tssl_Status.Text = .RecordCount & " Objeto(s)"
 
                         ' The recordset is closed before Load_Form reloads the filter. Load_Form
                         ' runs only when the query opened a recordset.
@@ -372,8 +371,9 @@ Public Class Frm_Erros
                 End With
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, vbCritical, "Erro")
         Finally
+            If rst_Erros IsNot Nothing AndAlso rst_Erros.State <> ADODB.ObjectStateEnum.adStateClosed Then rst_Erros.Close()
             rst_Erros = Nothing
 
         End Try
@@ -416,7 +416,7 @@ Public Class Frm_Erros
                 End With
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, vbCritical, "Erro")
         Finally
             rst_Erros = Nothing
 
