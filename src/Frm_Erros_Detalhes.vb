@@ -1,8 +1,5 @@
 Public Class Frm_Erros_Detalhes
-    ''' <summary>
-    ''' Shared, so every open instance reads the id of the last one created.
-    ''' </summary>
-    Public Shared id_erro As Double
+    Public id_erro As Double
 
     Sub New(pID_Erro As Double)
 
