@@ -106,6 +106,8 @@ Public Class Frm_Filters_DataGridView
                         End If
                     Next
 
+                    If str_filter.Length = 0 Then str_filter = "NULL"
+
                     'Aqui nós colocamos o nome da coluna + o IN:
                     str_filter = "`" & idwg_owner.Columns(iint_col_idx).Name.Replace("`", "") & "` IN(" & str_filter & ")"
                 Else
@@ -220,10 +222,8 @@ Public Class Frm_Filters_DataGridView
                 e.SuppressKeyPress = True
 
                 ' Everything is unchecked first, so after the search only matches stay checked.
-                If ibln_checked Then
-                    Check_Uncheck_All_Node_TreeView(Me.Tvw_Tables, False)
-                    ibln_checked = False
-                End If
+                Check_Uncheck_All_Node_TreeView(Me.Tvw_Tables, False)
+                ibln_checked = False
                 ibln_get_node = False
                 For Each nod As TreeNode In Me.Tvw_Tables.Nodes
                     ' The match is a case-sensitive prefix on the node text. The first top-level
