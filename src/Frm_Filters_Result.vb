@@ -59,7 +59,7 @@ Public Class Frm_Filters_Result
             End If
         Next
 
-        istr_return = "id_" & istr_table_name.Replace("`", "") & " IN(" & istr_return & ")"
+        istr_return = "id_" & istr_table_name.Replace("`", "") & " IN(" & IIf(istr_return.Trim.Length > 0, istr_return, "NULL") & ")"
         ' The owner is called late-bound, so it must expose a public Apply_Filter method taking
         ' one string. For example, table "setor" with codes 3 and 7 ticked gives "id_setor
         ' IN(3,7)".
@@ -76,11 +76,11 @@ Public Class Frm_Filters_Result
     ''' </summary>
     Private Sub Dwg_Filtres_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles Dwg_Filtres.CellClick
         With Dwg_Filtres
-            If .SelectedRows.Count > 0 Then
-                If CBool(.SelectedRows(0).Cells(0).Value) Then
-                    .SelectedRows(0).Cells(0).Value = False
+            If e.RowIndex >= 0 Then
+                If CBool(.Rows(e.RowIndex).Cells(0).Value) Then
+                    .Rows(e.RowIndex).Cells(0).Value = False
                 Else
-                    .SelectedRows(0).Cells(0).Value = True
+                    .Rows(e.RowIndex).Cells(0).Value = True
                 End If
             End If
         End With
