@@ -78,6 +78,10 @@ Public Class Frm_Seleciona_Regional
         Dim sql_Execute As String = ""
         Dim rs_Permission As New ADODB.Recordset
 
+        If Lsv_Company.SelectedIndices.Count = 0 Then
+            Exit Sub
+        End If
+
         ' Needs exactly one selected item. Item text is the schema suffix in upper case, so
         ' lower-casing rebuilds the schema name: prefix "abc" and item "LOJA" give "abc_loja".
         MySql_Schema_Name = Tables_Prefix & "_" & LCase(Lsv_Company.Items(Lsv_Company.SelectedIndices(0)).Text)
@@ -114,11 +118,10 @@ Public Class Frm_Seleciona_Regional
                 If Not Owner Is Nothing Then
                     Owner.Show()
                     Owner.BringToFront()
-
-                    Me.DialogResult = Windows.Forms.DialogResult.OK
-                    Me.Dispose()
-
                 End If
+
+                Me.DialogResult = Windows.Forms.DialogResult.OK
+                Me.Dispose()
             Else
                 MessageBox.Show("Você não tem permissão para acessar a empresa selecionada!", Default_MessageBox_System, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 ' Stays disabled until the selection changes again and
