@@ -95,7 +95,7 @@ Public Class Frm_Settings_Parameters
                     e.SuppressKeyPress = True
                     ' Enter moves to the next control in tab order, wrapping at the end, instead
                     ' of being typed into it.
-                    Me.SelectNextControl(Me.ActiveControl, True, True, True, False)
+                    Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
             End Select
 
         End If
@@ -169,7 +169,7 @@ Public Class Frm_Settings_Parameters
 
             If .Rows.Count > 0 Then
                 If .SelectedRows.Count > 0 Then
-                    Clipboard.SetText("('" & .SelectedRows(0).Cells("nome").Value.ToString)
+                    Clipboard.SetText(.SelectedRows(0).Cells("nome").Value.ToString)
                 End If
             End If
 
@@ -183,7 +183,7 @@ Public Class Frm_Settings_Parameters
 
             If .Rows.Count > 0 Then
                 If .SelectedRows.Count > 0 Then
-                    Clipboard.SetText("('" & .SelectedRows(0).Cells("valor").Value.ToString)
+                    Clipboard.SetText(.SelectedRows(0).Cells("valor").Value.ToString)
                 End If
             End If
 
