@@ -144,12 +144,13 @@ Public Class Frm_Sql_Commander
         If Me.Dwg_Result.Focused Then
             ' The copy includes column headers (EnableAlwaysIncludeHeaderText). True keeps the
             ' data on the clipboard after the application exits.
-            Clipboard.SetDataObject(Me.Dwg_Result.GetClipboardContent, True)
+            Dim Grid_Content As DataObject = Me.Dwg_Result.GetClipboardContent
+            If Grid_Content IsNot Nothing Then Clipboard.SetDataObject(Grid_Content, True)
         ElseIf Me.Rtb_Query_Comands.Focused Then
             If Me.Rtb_Query_Comands.CanSelect Then Me.Rtb_Query_Comands.Copy()
         ElseIf Me.Txt_Log.Focused Then
             ' The whole log text is copied, not just the selection.
-            Clipboard.SetText(Me.Txt_Log.Text)
+            If Me.Txt_Log.Text.Length > 0 Then Clipboard.SetText(Me.Txt_Log.Text)
         End If
     End Sub
 
@@ -256,7 +257,7 @@ Public Class Frm_Sql_Commander
         Try
             SQL_Commands_List = Split(Comand_Value, ";")
 
-            Set_Log("# " & Format(Now, "dd/MM/yyyy hh:mm:ss"))
+            Set_Log("# " & Format(Now, "dd/MM/yyyy HH:mm:ss"))
 
             ' Only SQL_Commands_List(0), the text up to the first ';', is sent to the server.
             Message_Result = Clas_MySQL.FillDataGridView_Result_Message(SQL_Commands_List(0), Me.Dwg_Result)
