@@ -833,6 +833,7 @@ Partial Class Frm_Trf_Pip_Pnt
         Me.Controls.Add(Me.Tsp_Tools_Bars)
         Me.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.MaximizeBox = False
+        Me.KeyPreview = True
         Me.MinimizeBox = False
         Me.MinimumSize = New System.Drawing.Size(942, 707)
         Me.Name = "Frm_Trf_Pip_Pnt"
