@@ -19,6 +19,16 @@ Public Class DbToolsTests
                    Dim lstr_Dump As String = IO.File.ReadAllText(IO.Directory.GetFiles(lstr_Dir, "falcon_demo_*.sql").Single)
                    Assert.Contains("INSERT INTO `bk_full` VALUES", lstr_Dump)
                    Assert.Contains("(1,'completo')", lstr_Dump)
+
+                   ' A database the dump cannot reach ends the backup with its name, not with success.
+                   UI.Messages.Clear()
+                   Db.Exec("DROP DATABASE `nss_dda`")
+                   Try
+                       UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_BackUp")
+                   Finally
+                       Db.Exec("CREATE DATABASE `nss_dda`")
+                   End Try
+                   Assert.Equal({"Falha ao realizar o back-up do banco de dados ""D.D.A.""!"}, UI.Messages.ToArray)
                End Sub)
     End Sub
 
@@ -37,6 +47,12 @@ Public Class DbToolsTests
                    Assert.Contains("CREATE TABLE `bk_tab_sim`", lstr_Dump)
                    Assert.DoesNotContain("bk_tab_nao", lstr_Dump)
                    Assert.DoesNotContain("`empresa`", lstr_Dump)
+
+                   ' A ticked table that is gone by then makes mysqldump fail, and the user is told so.
+                   UI.Messages.Clear()
+                   Db.Exec("DROP TABLE `falcon_demo`.`bk_tab_sim`")
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_BackUp")
+                   Assert.StartsWith("Não foi possível concluir o back-up! Código de saída: ", UI.Messages.Single)
                End Sub)
     End Sub
 

@@ -29,8 +29,9 @@ Public Class NetworkTests
         Arrange_Unit(7101, "T7101")
         Arrange_Unit(7102, "T7102")
         UI.Run(Sub()
-                   ' One code a line, as typed under Mono: the lines end in a bare line feed.
-                   Dim lfrm As Frm_DePara_Un_Transformador = Open_DePara("T7101" & vbLf & "T7102", "N7101" & vbLf & "N7102")
+                   ' One code a line, as typed under Mono: the lines end in a bare line feed. The database
+                   ' finds the second code typed in lower case too, and it keeps its own Para.
+                   Dim lfrm As Frm_DePara_Un_Transformador = Open_DePara("T7101" & vbLf & "t7102", "N7101" & vbLf & "N7102")
                    Dim ldgv As DataGridView = UI.Control(Of DataGridView)(lfrm, "Dwg_From_To")
                    Assert.Equal(2, ldgv.Rows.Count)
                    UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Analyze")

@@ -107,6 +107,8 @@ Public Class UsersPermissionsTests
                    UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Save")
                    Assert.Equal({"Os dados do usuário foram alterados com sucesso!"}, UI.Messages.ToArray)
                    Assert.Equal("Nome Alterado", Db.Scalar("SELECT `nome` FROM `selteza`.`usuarios` WHERE `id` = ?", lint_Id))
+                   ' An ordinary user stays one when edited.
+                   Assert.Equal(0L, CLng(Db.Scalar("SELECT `administrador` FROM `selteza`.`usuarios` WHERE `id` = ?", lint_Id)))
                    Assert.Equal(1L, CLng(Db.Scalar("SELECT COUNT(*) FROM `selteza`.`rastreamento` WHERE `descricao` = 'Alterou o cadastro do usuário `usr_editar`.'")))
                End Sub)
     End Sub
@@ -286,6 +288,19 @@ Public Class UsersPermissionsTests
                    UI.Control(Of CheckBox)(lfrm, "Chk_Rule_Save").Checked = False
                    UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Saved")
                    Assert.Equal(0L, CLng(Db.Scalar("SELECT `rule_save` FROM `falcon_demo`.`cnf_user_access_profile` WHERE `id_user` = ?", lint_Id)))
+
+                   ' Another id typed in the box brings that user's own rights; an unknown id leaves no user to save.
+                   Dim lint_Other As Integer = New_User("usr_outro", lint_Profile)
+                   Txt(lfrm, "Txt_Id_User").Text = lint_Other.ToString
+                   UI.Invoke(lfrm, "Txt_Id_User_LostFocus", Txt(lfrm, "Txt_Id_User"), EventArgs.Empty)
+                   Assert.Equal("Nome usr_outro", Txt(lfrm, "Txt_Ds_User").Text)
+                   Assert.True(UI.Control(Of CheckBox)(lfrm, "Chk_Rule_Delete").Checked)
+                   Txt(lfrm, "Txt_Id_User").Text = "99999"
+                   UI.Invoke(lfrm, "Txt_Id_User_LostFocus", Txt(lfrm, "Txt_Id_User"), EventArgs.Empty)
+                   Assert.Equal("", Txt(lfrm, "Txt_Ds_User").Text)
+                   UI.Messages.Clear()
+                   UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Saved")
+                   Assert.Equal({"Você precisa informar um usuário!"}, UI.Messages.ToArray)
                End Sub)
     End Sub
 
