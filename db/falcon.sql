@@ -302,7 +302,7 @@ CREATE TABLE `segmento_baixa_tensao` LIKE `segmento_media_tensao`;
 CREATE TABLE `segmento_baixa_tensao_dlo` LIKE `un_consumidor_dlo`;
 CREATE VIEW `vw_segmento_baixa_tensao` AS SELECT * FROM `segmento_baixa_tensao`;
 
--- network segments and the technical-report check (issue 8): segment columns, lookups, views and *_dmv tables.
+-- network segments and the technical-report check: segment columns, lookups, views and *_dmv tables.
 -- The network base tables belong to the network (De-Para) block; IF NOT EXISTS lets its definitions stand.
 CREATE TABLE IF NOT EXISTS `ponto_notavel` (`id` BIGINT NOT NULL PRIMARY KEY, `sigla` VARCHAR(50), `descricao` VARCHAR(255));
 CREATE TABLE IF NOT EXISTS `segmento_media_tensao` (`id` BIGINT NOT NULL PRIMARY KEY, `id_un_transformador` BIGINT);

@@ -1,7 +1,7 @@
 Imports Falcon_Sys
 Imports NPOI.HSSF.UserModel
 
-''' <summary>Issue 4: company record (Frm_Empresa), error log (Frm_Erros) and system parameters (Frm_Settings_Parameters).</summary>
+''' <summary>Company record (Frm_Empresa), error log (Frm_Erros) and system parameters (Frm_Settings_Parameters).</summary>
 Public Class CompanyErrorParametersTests
 
 #Region "Helpers"

@@ -1,6 +1,6 @@
 Imports Falcon_Sys
 
-''' <summary>Issue 8: conductor segments (displace, divide, join, filter) and the technical-report check.</summary>
+''' <summary>Conductor segments (displace, divide, join, filter) and the technical-report check.</summary>
 Public Class SegmentTests
 
     ''' <summary>A segment of the table running from point P1 to point P2.</summary>
