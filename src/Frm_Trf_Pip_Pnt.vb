@@ -248,13 +248,12 @@ Public Class Frm_Trf_Pip_Pnt
         End If
         'Valida controle de pesquisa
         If ibln_control_search Then
-            'Task 0005534: Validação do foco do campo Id do Ponto notável
+            'Validação do foco do campo Id do Ponto notável
             If IIf(IsNumeric(sender.Text), sender.Text, 0) > 0 Then
                 'Indica que tem que pesquisar 
                 If Not (idbl_Ctrl_Ids = Convert.ToDouble(sender.text)) Then
                     'Procura as sub-tabelas
                     Localizar_Sub_Tabelas(sender.Text, Falcon_Dic.Clas_Objetos.CO_Table_Ponto_Notavel)
-                    'end Task 0005534
                 End If
             ElseIf sender.Text.ToString.Trim.Length = 0 Then
                 ' An emptied field goes back to "0", so later IsNumeric checks pass and the point
@@ -266,12 +265,11 @@ Public Class Frm_Trf_Pip_Pnt
     Private Sub Txt_Id_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Txt_Id_Ponto_Notavel_New.GotFocus, Txt_Id_Ponto_Notavel_Old.GotFocus
         'Valida controle de pesquisa
         If ibln_control_search Then
-            'Task 0005534: Validação do foco do campo Id do Ponto notável
+            'Validação do foco do campo Id do Ponto notável
             sender.SelectAll()
             ' The value at focus time is kept so LostFocus can skip the search when the id was not
             ' changed.
             idbl_Ctrl_Ids = Convert.ToDouble(IIf(IsNumeric(sender.Text), sender.Text, 0))
-            'end Task 0005534
         End If
     End Sub
 #End Region
@@ -300,13 +298,11 @@ Public Class Frm_Trf_Pip_Pnt
         Dim Frm_Wait As New Falcon_Sup.Frm_Aguarde("Carregando os pontos de iluminação")
         Frm_Wait.Show(Me)
         Dim Str_Message As String = "" 'Usada para gerar a mensagem da validação do campo Alimentador
-        '#Task 0005533: Revisão de valores padrão para os campos de pesquisa e valida campo Subestação
+        'Revisão de valores padrão para os campos de pesquisa e valida campo Subestação
         If IsNumeric(Txt_Id_Ponto_Notavel_Old.Text) Then
             'Verifica se o Identificador de origem foi selecionado
             If CDbl(Txt_Id_Ponto_Notavel_Old.Text) > 0 Then
-                '#Task 0006038: Localizações dos pontos de iluminação extra mal realizada
                 Falcon_Dic.Mod_DataGrid.Load_Sub_Tables_DataGridView(Falcon_Sup.Mod_Head.Normalize_Table_Name(Dwg_Ponto_Iluminacao.Name.ToString), New DataGridView() {Dwg_Ponto_Iluminacao}, Falcon_Dic.Mod_Business_Rules.Get_Criterion_Id_Un_Consumer_Id_Notable_Point(Txt_Id_Ponto_Notavel_Old.Text), "", True, Sts_Status_Bars, "", False, -1, False)
-                '#end Task 0006038
             End If
         End If
         If Not Frm_Wait Is Nothing Then Frm_Wait.Close()
