@@ -323,9 +323,9 @@ Public Class Frm_Filters_DataGridView
     Private Sub Load_TreeView(ByVal Value As String())
         Dim str_mesar As String() = {"Janeiro", "Fevereiro", "Março", "Abril", "Maio", "Junho", "Julho", "Agosto", "Setembro", "Outubro", "Novembro", "Dezembro"}
         Dim str_regex As String = String.Empty
-        Dim int_nnork As Integer = 0
-        Dim int_mesnt As Integer = 0
-        Dim int_dianw As Integer = 0
+        Dim int_ano As Integer = 0
+        Dim int_mes As Integer = 0
+        Dim int_dia As Integer = 0
         Dim str_vinew(2) As String
 
         Dim prnodes(0) As TreeNode
@@ -341,37 +341,37 @@ Public Class Frm_Filters_DataGridView
         For Each str_value As String In Value
             If itpe_value Is GetType(DateTime) Then
                 If IsDate(str_value) Then
-                    int_nnork = CDate(str_value).Year
-                    int_mesnt = CDate(str_value).Month
-                    int_dianw = CDate(str_value).Day
+                    int_ano = CDate(str_value).Year
+                    int_mes = CDate(str_value).Month
+                    int_dia = CDate(str_value).Day
 
                     ' A new year or month node is made only when the value differs from the
                     ' previous one. This relies on Prepare_Values having sorted the dates;
                     ' unsorted input would repeat year nodes.
-                    If str_vinew(0).ToString <> int_nnork.ToString Then
+                    If str_vinew(0).ToString <> int_ano.ToString Then
                         ' The key is the value's index in the list. The values are distinct, so
                         ' IndexOf finds the right entry.
-                        prnodes(0) = Me.Tvw_Tables.Nodes.Add(Array.IndexOf(Value, str_value), int_nnork)
-                        str_vinew(0) = int_nnork.ToString
+                        prnodes(0) = Me.Tvw_Tables.Nodes.Add(Array.IndexOf(Value, str_value), int_ano)
+                        str_vinew(0) = int_ano.ToString
                         str_vinew(1) = ""
                         str_vinew(2) = ""
                     End If
 
-                    If str_vinew(0).ToString = int_nnork.ToString Then
-                        If str_vinew(1).ToString <> int_mesnt.ToString Then
+                    If str_vinew(0).ToString = int_ano.ToString Then
+                        If str_vinew(1).ToString <> int_mes.ToString Then
                             ' The month number is stored as the node key, which Btn_Ok_Click reads
                             ' back through Name.
-                            prnodes(1) = prnodes(0).Nodes.Add(int_mesnt, str_mesar(int_mesnt - 1))
-                            str_vinew(1) = int_mesnt.ToString
+                            prnodes(1) = prnodes(0).Nodes.Add(int_mes, str_mesar(int_mes - 1))
+                            str_vinew(1) = int_mes.ToString
                             str_vinew(2) = ""
                         End If
                     End If
 
-                    If str_vinew(0).ToString = int_nnork.ToString Then
-                        If str_vinew(1).ToString = int_mesnt.ToString Then
-                            If str_vinew(2).ToString <> int_dianw.ToString Then
-                                prnodes(2) = prnodes(1).Nodes.Add(Array.IndexOf(Value, str_value), Format(int_dianw, "00"))
-                                str_vinew(2) = int_dianw.ToString
+                    If str_vinew(0).ToString = int_ano.ToString Then
+                        If str_vinew(1).ToString = int_mes.ToString Then
+                            If str_vinew(2).ToString <> int_dia.ToString Then
+                                prnodes(2) = prnodes(1).Nodes.Add(Array.IndexOf(Value, str_value), Format(int_dia, "00"))
+                                str_vinew(2) = int_dia.ToString
                             End If
                         End If
                     End If
@@ -396,10 +396,10 @@ Public Class Frm_Filters_DataGridView
         Me.Tvw_Tables.Nodes.Item(0).EnsureVisible()
     End Sub
 
-    Private Sub Select_Tree_Node(ByVal Parent_Noe As TreeNode, ByVal Node_Find As String)
+    Private Sub Select_Tree_Node(ByVal Parent_Node As TreeNode, ByVal Node_Find As String)
         Dim bln_flag As Boolean = False
         If Not ibln_get_node Then
-            For Each nod As TreeNode In Parent_Noe.Nodes
+            For Each nod As TreeNode In Parent_Node.Nodes
                 ' The flag is local to each call, so a later match at a deeper level can replace
                 ' the selected node.
                 If nod.Text IsNot Nothing AndAlso nod.Text.ToString.Length >= Node_Find.Length AndAlso nod.Text.ToString.Substring(0, Node_Find.Length) = Node_Find Then
