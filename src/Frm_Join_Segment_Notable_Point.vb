@@ -17,13 +17,13 @@ Public Class Frm_Join_Segment_Notable_Point
         Me.InitializeComponent()
         icls_table_id_join = Cls_Id_Table
 
-        For Each bck In icls_table_id_join
+        For Each cls_Point In icls_table_id_join
             ' The table name is overwritten on each item, so the last point decides the table.
             ' Every point in the list is expected to come from the same table.
-            istr_table_name = bck.table
+            istr_table_name = cls_Point.table
             ' Builds a comma list of ids, which the next line wraps. Ids 10 and 11 give "`id`
             ' IN(10,11)". With an empty list the criterion stays empty and no IN clause is added.
-            istr_criterion &= IIf(istr_criterion.Trim.Length > 0, ",", "") & bck.id
+            istr_criterion &= IIf(istr_criterion.Trim.Length > 0, ",", "") & cls_Point.id
         Next
         istr_criterion = IIf(istr_criterion.Trim.Length > 0, "`id` IN(", "") & istr_criterion & IIf(istr_criterion.Trim.Length > 0, ")", "")
 

@@ -56,7 +56,7 @@ Public Class Frm_Os_Comercial
         ibln_control_search = True
     End Sub
 
-    Private Sub Frm_Movimento_Controle_Dmv_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Frm_Os_Comercial_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         'Excluindo a tabela temporária.
         Clas_MySQL.Adodb_Connection.Execute("DROP TEMPORARY TABLE IF EXISTS `tmp_" & istr_table_name_tmp_user & "`;")
 
@@ -74,9 +74,9 @@ Public Class Frm_Os_Comercial
     End Sub
 
     Private Sub Tsp_Tools_Bars_Tsb_Search_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tsp_Tools_Bars_Tsb_Search.Click
-        Dim Obj_up As Frm_Aguarde = New Frm_Aguarde("Carregando os dados, aguarde....") : Obj_up.Show(Me)
+        Dim Obj_Aguarde As Frm_Aguarde = New Frm_Aguarde("Carregando os dados, aguarde....") : Obj_Aguarde.Show(Me)
         Search(Dwg_Os_Fatd, istr_criterion_filter_default)
-        If Obj_up IsNot Nothing Then Obj_up.Close()
+        If Obj_Aguarde IsNot Nothing Then Obj_Aguarde.Close()
     End Sub
 
     Private Sub Tsp_Tools_Bars_Tsb_Material_Requisition_Click(sender As Object, e As EventArgs) Handles Tsp_Tools_Bars_Tsb_Material_Requisition.Click

@@ -238,7 +238,7 @@ Public Class Frm_Trf_Pip_Pnt
     ''' <summary>
     ''' Shared by both id fields; the group is chosen from the sender's name.
     ''' </summary>
-    Private Sub Txt_Id_Ponto_Notavel_Old_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Txt_Id_Ponto_Notavel_New.LostFocus, Txt_Id_Ponto_Notavel_Old.LostFocus
+    Private Sub Txt_Id_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Txt_Id_Ponto_Notavel_New.LostFocus, Txt_Id_Ponto_Notavel_Old.LostFocus
         If sender.Name.ToString.ToLower.Contains(Falcon_Dic.Clas_Objetos.CO_Rule_GroupBox_New.ToLower) Then
             'Prepara para pequisa o grupo de destino
             istr_Control_Search = Falcon_Dic.Clas_Objetos.CO_Rule_GroupBox_New

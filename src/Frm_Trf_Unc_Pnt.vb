@@ -104,7 +104,7 @@ Public Class Frm_Trf_Unc_Pnt
         End If
     End Sub
 
-    Private Sub Frm_Trf_Unc_Pnt_Ponto_Notavel_Dmv_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub Frm_Trf_Unc_Pnt_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
         If e.Control Then
             Select Case e.KeyCode
@@ -309,7 +309,7 @@ Public Class Frm_Trf_Unc_Pnt
         Integer_Only(e.KeyChar)
     End Sub
 
-    Private Sub Txt_Id_Ponto_Notavel_Old_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Txt_Id_Ponto_Notavel_Old.LostFocus, _
+    Private Sub Txt_Id_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Txt_Id_Ponto_Notavel_Old.LostFocus, _
                                                                                                                 Txt_Id_Ponto_Notavel_New.LostFocus
         If sender.Name.ToString.ToLower.Contains(CO_Rule_GroupBox_New.ToLower) Then
             istr_Control_Search = CO_Rule_GroupBox_New

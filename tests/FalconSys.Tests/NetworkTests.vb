@@ -109,7 +109,7 @@ Public Class NetworkTests
         Dim ltxt As TextBox = UI.Control(Of TextBox)(Form, "Txt_Id_Ponto_Notavel_" & Group)
         UI.Invoke(Form, "Txt_Id_GotFocus", ltxt, EventArgs.Empty)
         ltxt.Text = Id
-        UI.Invoke(Form, "Txt_Id_Ponto_Notavel_Old_LostFocus", ltxt, EventArgs.Empty)
+        UI.Invoke(Form, "Txt_Id_LostFocus", ltxt, EventArgs.Empty)
         UI.Pump()
     End Sub
 

@@ -212,7 +212,7 @@ Public Class SegmentTests
                    Assert.True(UI.Control(Of ToolStrip)(lfrm, "Tsp_Tools_Bars").Items("Tsp_Tools_Bars_Tsb_Process").Enabled)
 
                    ldwg.CurrentCell = ldgr.Cells("table_name")
-                   UI.Invoke(lfrm, "Dwg_CP_CellDoubleClick", ldwg, New DataGridViewCellEventArgs(1, ldgr.Index))
+                   UI.Invoke(lfrm, "Dwg_Tables_Dmv_CellDoubleClick", ldwg, New DataGridViewCellEventArgs(1, ldgr.Index))
                    UI.Pump()
                    Dim lfrm_View As Frm_View_Valid_Technical_Opinion = UI.Find(Of Frm_View_Valid_Technical_Opinion)()
                    Dim ldwg_View As DataGridView = UI.Control(Of DataGridView)(lfrm_View, "Dwg_ramal_ligacao_laudo_dmv")
@@ -231,7 +231,7 @@ Public Class SegmentTests
                    Dim ldgr As DataGridViewRow = ldwg.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("table_name").Value = "ramal_ligacao_laudo_dmv")
                    Assert.Equal("1", ldgr.Cells("qtde_registro").Value.ToString)
                    ldwg.CurrentCell = ldgr.Cells("table_name")
-                   UI.Invoke(lfrm, "Dwg_CP_CellDoubleClick", ldwg, New DataGridViewCellEventArgs(1, ldgr.Index))
+                   UI.Invoke(lfrm, "Dwg_Tables_Dmv_CellDoubleClick", ldwg, New DataGridViewCellEventArgs(1, ldgr.Index))
                    UI.Pump()
                    Assert.Equal(1, UI.Control(Of DataGridView)(UI.Find(Of Frm_View_Valid_Technical_Opinion)(), "Dwg_ramal_ligacao_laudo_dmv").RowCount)
                End Sub)
