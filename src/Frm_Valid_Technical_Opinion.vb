@@ -200,17 +200,17 @@ Public Class Frm_Valid_Technical_Opinion
             ' Idx_TooTipText.
             Select Case Index_Msg
                 Case Idx_TooTipText.Idx_Alerta
-                    .Rows(Index).Cells("S").ToolTipText = Istr_Msg(0)
+                    .Rows(Index).Cells("S").ToolTipText = Istr_Msg(Idx_TooTipText.Idx_Alerta)
                 Case Idx_TooTipText.Idx_Analisado
-                    .Rows(Index).Cells("S").ToolTipText = Istr_Msg(2)
+                    .Rows(Index).Cells("S").ToolTipText = Istr_Msg(Idx_TooTipText.Idx_Analisado)
                 Case Idx_TooTipText.Idx_Analise
-                    .Rows(Index).Cells("S").ToolTipText = Istr_Msg(1)
+                    .Rows(Index).Cells("S").ToolTipText = Istr_Msg(Idx_TooTipText.Idx_Analise)
                 Case Idx_TooTipText.Idx_Confirmado
-                    .Rows(Index).Cells("S").ToolTipText = Istr_Msg(3)
+                    .Rows(Index).Cells("S").ToolTipText = Istr_Msg(Idx_TooTipText.Idx_Confirmado)
                 Case Idx_TooTipText.Idx_Processando
-                    .Rows(Index).Cells("S").ToolTipText = Istr_Msg(4)
+                    .Rows(Index).Cells("S").ToolTipText = Istr_Msg(Idx_TooTipText.Idx_Processando)
                 Case Else
-                    .Rows(Index).Cells("S").ToolTipText = Istr_Msg(5)
+                    .Rows(Index).Cells("S").ToolTipText = Istr_Msg(Idx_TooTipText.Idx_Pendente)
             End Select
 
             ' The grid is repainted at once because the analysis loop runs on the UI thread and
@@ -227,7 +227,7 @@ Public Class Frm_Valid_Technical_Opinion
             For Each row As DataGridViewRow In .Rows
                 ' Rows whose tooltip already equals the pending message are left untouched. All
                 ' others are reset to the search icon.
-                If Not row.Cells("S").ToolTipText = Istr_Msg(5) Then
+                If Not row.Cells("S").ToolTipText = Istr_Msg(Idx_TooTipText.Idx_Pendente) Then
                     Upd_Picture_Row_DataGridView(row.Index, Idx_img.Idx_Search, Idx_TooTipText.Idx_Pendente)
                 End If
             Next
@@ -252,8 +252,7 @@ Public Class Frm_Valid_Technical_Opinion
         If Not Me.Owner Is Nothing Then
             Owner.BringToFront()
         End If
-        ' Disposal happens here because a form shown with ShowDialog is not disposed by closing.
-        ' The instance cannot be shown again afterwards.
+        ' The form disposes itself on close, so the instance cannot be shown again afterwards.
         Me.Dispose()
     End Sub
 
@@ -358,7 +357,7 @@ Public Class Frm_Valid_Technical_Opinion
 
     End Sub
 
-    Private Sub Dwg_CP_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Dwg_Tables_Dmv.CellDoubleClick
+    Private Sub Dwg_Tables_Dmv_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Dwg_Tables_Dmv.CellDoubleClick
         With Me.Dwg_Tables_Dmv
             If .RowCount > 0 Then
                 If .SelectedRows.Count > 0 Then
@@ -487,11 +486,11 @@ Public Class Frm_Valid_Technical_Opinion
     End Function
 
     Private Sub Analyze_Tables(ByVal Table_Name As String, ByVal Criterion As String)
-        Dim along_amount As Double = CDbl(0)
-        Dim adbl_id As Double = CDbl(0)
-        Dim adbl_id_laudo As Double = CDbl(0)
-        Dim adbl_id_laudo_almox As Double = CDbl(0)
-        Dim adbl_id_seq_fatd As Double = CDbl(0)
+        Dim adbl_amount As Double = 0
+        Dim adbl_id As Double = 0
+        Dim adbl_id_laudo As Double = 0
+        Dim adbl_id_laudo_almox As Double = 0
+        Dim adbl_id_seq_fatd As Double = 0
         Dim abln_column_fase As Boolean = True
         Dim astr_table_name As String = String.Empty
         Dim astr_criterion As String = String.Empty
@@ -530,7 +529,7 @@ Public Class Frm_Valid_Technical_Opinion
                         If .RecordCount > 0 Then
                             While Not .EOF
 
-                                along_amount = IIf(IsDBNull(.Fields("id").Value), 0, .Fields("id").Value)
+                                adbl_amount = IIf(IsDBNull(.Fields("id").Value), 0, .Fields("id").Value)
 
                                 ' The key column is "id_" plus the table name in lower case, so
                                 ' ramal_ligacao_laudo_dmv reads id_ramal_ligacao_laudo_dmv.
@@ -578,9 +577,9 @@ Public Class Frm_Valid_Technical_Opinion
     ''' other layout reads only id_material_almox.
     ''' </summary>
     Private Sub Analyze_Table_Manager(ByVal Table_name As String, ByVal Id As Double, ByVal Column_Fase As Boolean)
-        Dim along_amount As Double = CDbl(0)
+        Dim adbl_amount As Double = 0
         Dim adbl_ids_warehouse(0 To 1) As Double
-        Dim astr_tabkle_name As String = String.Empty
+        Dim astr_table_name As String = String.Empty
         Dim astr_criterion As String = String.Empty
         Dim adtb_driver As ADODB.Recordset = New ADODB.RecordsetClass
 
@@ -588,11 +587,11 @@ Public Class Frm_Valid_Technical_Opinion
             ' The vw_ prefix is added to whatever name arrives, including one Analyze_Tables
             ' already prefixed with vw_. Whenever the prefixed name fails Valid_Table_Exists, the
             ' name passed in is used as is.
-            astr_tabkle_name = "vw_" & Table_name.Replace("`", "")
-            If Not Valid_Table_Exists(astr_tabkle_name, "") Then
-                astr_tabkle_name = Table_name
+            astr_table_name = "vw_" & Table_name.Replace("`", "")
+            If Not Valid_Table_Exists(astr_table_name, "") Then
+                astr_table_name = Table_name
             End If
-            astr_criterion = "SELECT * FROM `" & Integracao.BD_Falcon.Replace("`", "") & "`.`" & astr_tabkle_name & "` WHERE `id` = " & Id
+            astr_criterion = "SELECT * FROM `" & Integracao.BD_Falcon.Replace("`", "") & "`.`" & astr_table_name & "` WHERE `id` = " & Id
 
             If Query_Consult(astr_criterion, adtb_driver, True, True) Then
 
@@ -603,12 +602,12 @@ Public Class Frm_Valid_Technical_Opinion
                         If .RecordCount > 0 Then
 
                             ' With Column_Fase False, both slots read id_material_almox. For
-                            ' example, id_material_almox = 57 gives {57, 57}, and along_amount
+                            ' example, id_material_almox = 57 gives {57, 57}, and adbl_amount
                             ' stays 0.
                             adbl_ids_warehouse(0) = IIf(IsDBNull(.Fields(IIf(Column_Fase, "id_material_almox_fase", "id_material_almox")).Value), 0, .Fields(IIf(Column_Fase, "id_material_almox_fase", "id_material_almox")).Value)
                             adbl_ids_warehouse(1) = IIf(IsDBNull(.Fields(IIf(Column_Fase, "id_material_almox_neutro", "id_material_almox")).Value), 0, .Fields(IIf(Column_Fase, "id_material_almox_neutro", "id_material_almox")).Value)
 
-                            along_amount = IIf(Column_Fase, IIf(IsDBNull(.Fields("vl_total_comprimento").Value), 0, .Fields("vl_total_comprimento").Value), 0)
+                            adbl_amount = IIf(Column_Fase, IIf(IsDBNull(.Fields("vl_total_comprimento").Value), 0, .Fields("vl_total_comprimento").Value), 0)
 
                         End If
 
