@@ -268,11 +268,11 @@ Public Class Frm_BD_Backup_Completo
                     ' ---------------------------------------------
                     ' ABRE A TELA DE AGUARDE
                     ' ---------------------------------------------
-                    Dim D As New Frm_Aguarde
+                    Dim frm_Wait As New Frm_Aguarde
                     ' The wait window is shown owned by this form, so it stays above it during the
                     ' blocking loop.
-                    D.Show(Me)
-                    D.Top -= 75
+                    frm_Wait.Show(Me)
+                    frm_Wait.Top -= 75
 
                     ' ---------------------------------------------
                     ' ALTERA PARA INICIAR O PROCESSO DE BACKUP
@@ -310,7 +310,7 @@ Public Class Frm_BD_Backup_Completo
                         If int_Exit <> 0 Then
                             iint_Status(i) = 0
                             Me.Refresh()
-                            D.Close()
+                            frm_Wait.Close()
                             MessageBox.Show("Falha ao realizar o back-up do banco de dados """ & istr_DataBases(i) & """!", Clas_Main.Default_MessageBox_System, _
                                             MessageBoxButtons.OK, MessageBoxIcon.Error)
                             Exit Sub
@@ -329,7 +329,7 @@ Public Class Frm_BD_Backup_Completo
                     ' ---------------------------------------------
                     ' FECHA A TELA DE AGUARDE
                     ' ---------------------------------------------
-                    D.Close()
+                    frm_Wait.Close()
 
                     ' ---------------------------------------------
                     ' EXIBE A MENSAGEM DE EXITO

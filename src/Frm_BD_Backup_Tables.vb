@@ -210,7 +210,7 @@ Public Class Frm_BD_Backup_Tables
                     '/* Clas_MySQL.MySql_Host_Name - Contém o domínio
                     '/* Clas_MySQL.MySql_Port_Number - Contém a porta, pode deixar em branco
                     '/* Clas_MySQL.MySql_User_Name - Contém o usuário de acesso
-                    '/* Clas_MySQL.MySql_PassWord - Contém a senha
+                    '/* Clas_MySQL.MySql_PassWord - Contém a senha, que vai pela variável de ambiente MYSQL_PWD
                     '/* --routines - Exporta as procedures também
                     '/* Clas_MySQL.MySql_Schema_Name - Contém o banco de dados
                     '/******************************************************************************************************************

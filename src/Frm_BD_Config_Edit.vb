@@ -42,14 +42,14 @@ Public Class Frm_BD_Config_Edit
                 Me.BackgroundImage = My.Resources.login_falcon
                 Me.Lbl_Nome_Conexao.ForeColor = System.Drawing.SystemColors.Window
                 With Me.Btn_Cancel
-                    .FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+                    .FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(64, 64, 64)
                     .FlatAppearance.MouseDownBackColor = System.Drawing.Color.Gray
-                    .FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+                    .FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(64, 64, 64)
                 End With
                 With Me.Btn_Confirm
-                    .FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+                    .FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(64, 64, 64)
                     .FlatAppearance.MouseDownBackColor = System.Drawing.Color.Gray
-                    .FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+                    .FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(64, 64, 64)
                 End With
                 ' The form is centred again because its size changed.
                 Center_Form_By_Owner(Me, Me.Owner)
@@ -81,8 +81,8 @@ Public Class Frm_BD_Config_Edit
                 ' at run time and receives the trimmed name.
                 CallByName(Me.Owner, Me.istr_Method_Insert, CallType.Method, Me.Txt_Profile_Name.Text.Trim)
             Else
-                ' Rename passes one String array holding the previous name and then the new one,
-                ' so the owner's method must take that array.
+                ' CallByName spreads the array into two arguments, the previous name and then the
+                ' new one, so the owner's method takes those two strings.
                 CallByName(Me.Owner, Me.istr_Method_Rename, CallType.Method, New String() {Me.istr_Previous_Name, Me.Txt_Profile_Name.Text.Trim})
             End If
         End If

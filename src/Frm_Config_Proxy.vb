@@ -32,11 +32,11 @@ Public Class Frm_Config_Proxy
             ' focus.
             Select Case e.KeyCode
 
-                Case 83 ' S
+                Case Keys.S
                     e.SuppressKeyPress = True
                     Tsp_Tools_Bars_Tsb_Save.PerformClick()
 
-                Case 70 ' F
+                Case Keys.F
                     e.SuppressKeyPress = True
                     Tsp_Tools_Bars_Tsb_Close.PerformClick()
 
@@ -47,11 +47,11 @@ Public Class Frm_Config_Proxy
             Select Case e.KeyCode
 
                 ' Enter in any field saves the form instead of being passed to the text box.
-                Case 13 ' Enter
+                Case Keys.Enter
                     e.SuppressKeyPress = True
                     Tsp_Tools_Bars_Tsb_Save.PerformClick()
 
-                Case 27 ' Esc
+                Case Keys.Escape
                     e.SuppressKeyPress = True
                     Tsp_Tools_Bars_Tsb_Close.PerformClick()
 
