@@ -107,7 +107,7 @@ Public Class Frm_DePara_Un_Transformador
         Call Me.Initialize_Analyze()
 
         ' Not here means every row has a new code.
-        If Not Me.Valid_New_Installation_DataGridView Then
+        If Not Me.Has_Empty_Para_DataGridView Then
             With Me.Dwg_From_To
                 If .Rows.Count > 0 Then
                     ' The flag is reset before the loop; any row failing in Analyze_Consistency
@@ -769,10 +769,9 @@ Public Class Frm_DePara_Un_Transformador
     End Function
 
     ''' <summary>
-    ''' Returns True, not False, when at least one row has a missing or blank Para. It stops at the
-    ''' first such row.
+    ''' True when at least one row has a missing or blank Para. It stops at the first such row.
     ''' </summary>
-    Private Function Valid_New_Installation_DataGridView() As Boolean
+    Private Function Has_Empty_Para_DataGridView() As Boolean
         Dim int_index As Single = 0,
             bln_return As Boolean = False
 
