@@ -299,9 +299,8 @@ Public Class Frm_Cadastro_Cnf_User_Access_Profile
                                     " WHERE `id_user` = " & (Id)
             If Query_Consult(lstr_Sql, lobj, True, True) Then
                 With lobj
-                    ' A state of 1 means the recordset is open. A closed one is skipped without
-                    ' touching the boxes.
-                    If .State = 1 Then
+                    ' A closed recordset is skipped without touching the boxes.
+                    If .State = ObjectStateEnum.adStateOpen Then
                         If .RecordCount > 0 Then
                             Txt_Id_User.Text = IIf(IsDBNull(.Fields("id_user").Value), "0", .Fields("id_user").Value)
 
@@ -359,7 +358,7 @@ Public Class Frm_Cadastro_Cnf_User_Access_Profile
                 " WHERE `id` = " & Id
             If Query_Consult(lstr_Sql, lobj, True, True) Then
                 With lobj
-                    If .State = 1 Then
+                    If .State = ObjectStateEnum.adStateOpen Then
                         ' When no user matches, the name and profile boxes are cleared.
                         If .RecordCount > 0 Then
                             Txt_Ds_User.Text = IIf(IsDBNull(.Fields("nome").Value), "", .Fields("nome").Value)

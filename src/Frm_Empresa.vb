@@ -227,9 +227,8 @@ Public Class Frm_Empresa
 
                 With Rst_Empresa
 
-                    ' State 1 is the ADO open state, and only an open recordset is read and
-                    ' closed.
-                    If .State = 1 Then
+                    ' Only an open recordset is read and closed.
+                    If .State = ADODB.ObjectStateEnum.adStateOpen Then
 
                         If .RecordCount > 0 Then
 
