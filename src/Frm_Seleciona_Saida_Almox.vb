@@ -107,7 +107,7 @@ Public Class Frm_Seleciona_Saida_Almox
                 ' form see the key before the focused control.
                 Case Keys.Enter
                     e.SuppressKeyPress = True
-                    SelectNextControl(ActiveControl, True, True, True, False)
+                    SelectNextControl(ActiveControl, True, True, True, True)
 
             End Select
         End If
