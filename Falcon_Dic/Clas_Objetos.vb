@@ -68,14 +68,14 @@ Public Class Clas_Objetos
     ''' <summary>
     ''' Pesquisa da sub-tabela de um botão Btn_Localiza_[Sub_Tabela] (o sufixo do grupo já foi
     ''' tirado pelo formulário): abre a pesquisa sobre a view da sub-tabela (ou a tabela, sem view)
-    ''' e devolve o registro escolhido a Form.Localizar_Sub_Tabelas(Id, sub-tabela). A (critério),
-    ''' B (ordem) e C (agrupamento) vão para a pesquisa; Flag é o P15_Prefix.
+    ''' e devolve o registro escolhido a Form.Localizar_Sub_Tabelas(Id, sub-tabela). Criterion,
+    ''' Order_By, Group_By e Prefix vão para a pesquisa.
     ''' </summary>
-    Public Shared Sub Search_Sub_Table_Click(ByVal Form As Form, ByVal Button As Button, ByVal A As String, ByVal B As String, ByVal C As String, ByVal Flag As Boolean)
+    Public Shared Sub Search_Sub_Table_Click(ByVal Form As Form, ByVal Button As Button, ByVal Criterion As String, ByVal Order_By As String, ByVal Group_By As String, ByVal Prefix As Boolean)
         Dim lstr_Table As String = Button.Name.Replace(CO_Button_Search & "_", "").ToLower
         Dim lstr_Search As String = "vw_" & lstr_Table
         If Not Mod_Structure_Table.Valid_Table_Exists(lstr_Search, "") Then lstr_Search = lstr_Table
-        Clas_Pesquisa.Search_Table_Dinamic(Form, CO_Method_Search_Sub_Tables, lstr_Search, A, B, Nothing, C, 0, Flag, False, False, lstr_Table)
+        Clas_Pesquisa.Search_Table_Dinamic(Form, CO_Method_Search_Sub_Tables, lstr_Search, Criterion, Order_By, Nothing, Group_By, 0, Prefix, False, False, lstr_Table)
     End Sub
     ''' <summary>
     ''' Guarda no Tag de cada caixa Txt_[coluna] de Form a precisão e a escala ("14;3") das

@@ -2,11 +2,11 @@ Public Class Clas_Pesquisa
     ''' <summary>
     ''' Pesquisa dinâmica: abre Falcon_Sup.Frm_Pesquisa_Simples (dono Form) sobre a tabela ou view
     ''' Table do banco da empresa, com as colunas lidas do banco (nome, comentário como cabeçalho
-    ''' e tipo), e o registro escolhido volta por CallByName(Form, Method, valor da coluna N[, S4]).
-    ''' S1 é o critério, S2 a ordem (sem ordem, `id`), O as colunas (String(); Nothing = todas),
-    ''' S3 o agrupamento, F1 o P15_Prefix e F2 o P12_Completed_Query; F3 não muda a pesquisa.
+    ''' e tipo), e o registro escolhido volta por CallByName(Form, Method, valor da coluna
+    ''' Return_Column[, Second_Parameter]). Sem Order_By a ordem é `id`; Columns (String()) limita
+    ''' as colunas, Nothing = todas; F3 não muda a pesquisa.
     ''' </summary>
-    Public Shared Sub Search_Table_Dinamic(ByVal Form As Form, ByVal Method As String, ByVal Table As String, ByVal S1 As String, ByVal S2 As String, ByVal O As Object, ByVal S3 As String, ByVal N As Integer, ByVal F1 As Boolean, ByVal F2 As Boolean, ByVal F3 As Boolean, ByVal S4 As String)
+    Public Shared Sub Search_Table_Dinamic(ByVal Form As Form, ByVal Method As String, ByVal Table As String, ByVal Criterion As String, ByVal Order_By As String, ByVal Columns As Object, ByVal Group_By As String, ByVal Return_Column As Integer, ByVal Prefix As Boolean, ByVal Completed_Query As Boolean, ByVal F3 As Boolean, ByVal Second_Parameter As String)
         Dim llst_Columns As New List(Of String)
         Dim llst_Captions As New List(Of String)
         Dim llst_Types As New List(Of String)
@@ -15,7 +15,7 @@ Public Class Clas_Pesquisa
         lcmd_Columns.Parameters.Add(lcmd_Columns.CreateParameter("table", ADODB.DataTypeEnum.adVarChar, , , Table.Replace("`", "")))
         Dim lrst_Columns As ADODB.Recordset = lcmd_Columns.Execute()
         While Not lrst_Columns.EOF
-            If O Is Nothing OrElse CType(O, String()).Contains(lrst_Columns.Fields("COLUMN_NAME").Value.ToString) Then
+            If Columns Is Nothing OrElse CType(Columns, String()).Contains(lrst_Columns.Fields("COLUMN_NAME").Value.ToString) Then
                 llst_Columns.Add(lrst_Columns.Fields("COLUMN_NAME").Value.ToString)
                 llst_Captions.Add(IIf(lrst_Columns.Fields("COLUMN_COMMENT").Value.ToString.Trim.Length > 0, lrst_Columns.Fields("COLUMN_COMMENT").Value.ToString, lrst_Columns.Fields("COLUMN_NAME").Value.ToString))
                 llst_Types.Add(lrst_Columns.Fields("DATA_TYPE").Value.ToString.ToLower)
@@ -45,19 +45,19 @@ Public Class Clas_Pesquisa
         lfrm_Search.P0_Search_Window_Title = "Pesquisa - " & Table.Replace("`", "")
         lfrm_Search.P1_Origin_Method = Method
         lfrm_Search.P2_Table_Name = Table.Replace("`", "")
-        lfrm_Search.P3_Optional_Criterion = S1
-        lfrm_Search.P4_Order_By = IIf(S2.Trim.Length > 0, S2, "`id`")
+        lfrm_Search.P3_Optional_Criterion = Criterion
+        lfrm_Search.P4_Order_By = IIf(Order_By.Trim.Length > 0, Order_By, "`id`")
         lfrm_Search.P5_Columns_Friend_Alignment = larr_Captions
         lfrm_Search.P6_Columns_Name = llst_Columns.ToArray
         lfrm_Search.P7_Columns_Filter = lfrm_Search.P6_Columns_Name
         lfrm_Search.P8_Return_Result = True
-        lfrm_Search.P9_Group_By = S3
-        lfrm_Search.P10_Return_Columns_Deal = N
-        lfrm_Search.P11_Return_Second_Parameter = S4
-        lfrm_Search.P12_Completed_Query = F2
+        lfrm_Search.P9_Group_By = Group_By
+        lfrm_Search.P10_Return_Columns_Deal = Return_Column
+        lfrm_Search.P11_Return_Second_Parameter = Second_Parameter
+        lfrm_Search.P12_Completed_Query = Completed_Query
         lfrm_Search.P13_Filters_ComboBox = larr_Filters
         lfrm_Search.P14_Schema_Name = Falcon_Sup.Clas_Main.Integracao.BD_Falcon
-        lfrm_Search.P15_Prefix = F1
+        lfrm_Search.P15_Prefix = Prefix
         lfrm_Search.P16_Return_Third_Parameter = ""
         lfrm_Search.Show(Form)
     End Sub

@@ -103,12 +103,11 @@ Public Module Clas_Main
 
     ''' <summary>Código do sistema na tabela de sistemas do domínio; 0 quando não encontrado.</summary>
     Public Function Get_Id_System(ByVal Prefix As String) As Integer
-        Dim lrst As New ADODB.Recordset
         Try
             Dim lcmd As New ADODB.Command With {.ActiveConnection = Adodb_Connection,
                 .CommandText = "SELECT `id` FROM `" & Integracao.BD_Dominio & "`.`sistemas` WHERE `prefixo` = ?"}
             lcmd.Parameters.Add(lcmd.CreateParameter("prefixo", ADODB.DataTypeEnum.adVarChar, , , Prefix))
-            lrst = lcmd.Execute()
+            Dim lrst As ADODB.Recordset = lcmd.Execute()
             If lrst.RecordCount > 0 Then Return CInt(lrst.Fields("id").Value)
         Catch ex As Exception
         End Try
@@ -134,11 +133,11 @@ Public Module Clas_Main
 
     ''' <summary>
     ''' Filtro do KeyPress: deixa passar dígitos e teclas de controle (Backspace, Enter); com
-    ''' Flag aceita também o sinal negativo. Qualquer outro caractere vira ChrW(0) e é descartado.
+    ''' Allow_Negative aceita também o sinal negativo. Qualquer outro caractere vira ChrW(0) e é descartado.
     ''' </summary>
-    Public Sub SomenteInteger(ByRef KeyChar As Char, ByVal Field As Object, ByVal Flag As Boolean)
+    Public Sub SomenteInteger(ByRef KeyChar As Char, ByVal Field As Object, ByVal Allow_Negative As Boolean)
         If Char.IsDigit(KeyChar) OrElse Char.IsControl(KeyChar) Then Exit Sub
-        If Flag AndAlso KeyChar = "-"c Then Exit Sub
+        If Allow_Negative AndAlso KeyChar = "-"c Then Exit Sub
         KeyChar = ChrW(0)
     End Sub
 

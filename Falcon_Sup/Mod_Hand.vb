@@ -19,13 +19,13 @@ Public Module Mod_Hand
 
     ''' <summary>
     ''' Valor do campo Field no primeiro registro de `Schema`.`Table` que atende o critério; sem
-    ''' registro (ou com o campo nulo) devolve Default_Value. Flag1 e Flag2 são o Show_Message e o Log_Error de
+    ''' registro (ou com o campo nulo) devolve Default_Value. Show_Message e Log_Error vão para
     ''' Query_Consult. O campo pode vir com ou sem crases.
     ''' </summary>
-    Public Function Get_Value_Field_Table(ByVal Field As String, ByVal Table As String, ByVal Criterion As String, ByVal Default_Value As Object, ByVal Schema As String, ByVal Flag1 As Boolean, ByVal Flag2 As Boolean) As Object
+    Public Function Get_Value_Field_Table(ByVal Field As String, ByVal Table As String, ByVal Criterion As String, ByVal Default_Value As Object, ByVal Schema As String, ByVal Show_Message As Boolean, ByVal Log_Error As Boolean) As Object
         Dim lrst_Value As New ADODB.Recordset
         Dim lstr_Query As String = "SELECT `" & Field.Replace("`", "") & "` FROM `" & Schema.Replace("`", "") & "`.`" & Table.Replace("`", "") & "`" & IIf(Criterion.Trim.Length > 0, " WHERE " & Criterion, "") & " LIMIT 1"
-        If Query_Consult(lstr_Query, lrst_Value, Flag1, Flag2) Then
+        If Query_Consult(lstr_Query, lrst_Value, Show_Message, Log_Error) Then
             If lrst_Value.RecordCount > 0 Then
                 If Not IsDBNull(lrst_Value.Fields(0).Value) Then Return lrst_Value.Fields(0).Value
             End If

@@ -70,14 +70,14 @@ Public Module Mod_Head
         Return New String(Value.Where(Function(c) Char.IsDigit(c)).ToArray())
     End Function
     ''' <summary>
-    ''' Primeira letra maiúscula: de cada palavra, ou só do texto quando Flag é True; as
+    ''' Primeira letra maiúscula: de cada palavra, ou só do texto quando First_Letter_Only é True; as
     ''' demais letras ficam como foram digitadas.
     ''' </summary>
-    Public Function Get_First_ToUpper(ByVal Value As String, ByVal Flag As Boolean) As String
+    Public Function Get_First_ToUpper(ByVal Value As String, ByVal First_Letter_Only As Boolean) As String
         If Value Is Nothing Then Return ""
         Dim lchr_Text() As Char = Value.ToCharArray()
         For i As Integer = 0 To lchr_Text.Length - 1
-            If i = 0 OrElse (Not Flag AndAlso Char.IsWhiteSpace(lchr_Text(i - 1))) Then lchr_Text(i) = Char.ToUpper(lchr_Text(i))
+            If i = 0 OrElse (Not First_Letter_Only AndAlso Char.IsWhiteSpace(lchr_Text(i - 1))) Then lchr_Text(i) = Char.ToUpper(lchr_Text(i))
         Next
         Return New String(lchr_Text)
     End Function
