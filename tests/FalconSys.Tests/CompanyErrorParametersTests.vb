@@ -14,7 +14,7 @@ Public Class CompanyErrorParametersTests
 
     ''' <summary>A one-colour PNG file.</summary>
     Private Shared Function Png(ByVal Colour As Color) As String
-        Dim lstr_File As String = IO.Path.Combine(IO.Path.GetTempPath(), "falcon4_" & Colour.Name & ".png")
+        Dim lstr_File As String = IO.Path.Combine(IO.Path.GetTempPath(), "falcon_logo_" & Colour.Name & ".png")
         Using lbmp As New Bitmap(8, 6)
             Using lgrp As Graphics = Graphics.FromImage(lbmp)
                 lgrp.Clear(Colour)
@@ -56,7 +56,7 @@ Public Class CompanyErrorParametersTests
                    Dim lfrm As Frm_Empresa = Program.Open_Menu(Of Frm_Empresa)(lfrm_Main, "Mnu_Empresa")
                    Assert.Equal("1", UI.Control(Of TextBox)(lfrm, "Txt_Id_Empresa").Text)
 
-                   UI.Control(Of TextBox)(lfrm, "Txt_Sigla").Text = "DEMO4"
+                   UI.Control(Of TextBox)(lfrm, "Txt_Sigla").Text = "DEMO TESTE"
                    For Each lpar In {({"Txt_Cnpj", "11222333000181", "Txt_Cnpj_LostFocus"}), ({"Txt_Cep", "30140071", "Txt_Cep_LostFocus"}),
                                      ({"Txt_Fone", "31987654321", "Phones_LostFocus"}), ({"Txt_Fax", "33334444", "Phones_LostFocus"}),
                                      ({"Txt_Cidade", "belo horizonte", "Other_Fields_LostFocus"})}
@@ -77,7 +77,7 @@ Public Class CompanyErrorParametersTests
                    Assert.Equal(1L, CLng(Db.Scalar("SELECT COUNT(*) FROM `falcon_demo`.`empresa`")))
 
                    lfrm = Program.Open_Menu(Of Frm_Empresa)(lfrm_Main, "Mnu_Empresa")
-                   Assert.Equal("DEMO4", UI.Control(Of TextBox)(lfrm, "Txt_Sigla").Text)
+                   Assert.Equal("DEMO TESTE", UI.Control(Of TextBox)(lfrm, "Txt_Sigla").Text)
                    Assert.Equal("11.222.333/0001-81", UI.Control(Of TextBox)(lfrm, "Txt_Cnpj").Text)
                    Assert.Equal("30140-071", UI.Control(Of TextBox)(lfrm, "Txt_Cep").Text)
                    Assert.Equal("(31) 98765-4321", UI.Control(Of TextBox)(lfrm, "Txt_Fone").Text)
@@ -96,16 +96,16 @@ Public Class CompanyErrorParametersTests
 
     <Fact>
     Public Sub Failing_Query_Is_Logged_Listed_Detailed_And_Exported()
-        Dim lstr_Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "falcon4_xls_" & Guid.NewGuid.ToString("N"))
+        Dim lstr_Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "falcon_erros_xls_" & Guid.NewGuid.ToString("N"))
         IO.Directory.CreateDirectory(lstr_Folder)
         UI.Run(Sub()
                    Dim lfrm_Main As Frm_Principal = Program.Login()
                    ' The company screen's own query fails while its table is missing.
-                   Db.Exec("RENAME TABLE `falcon_demo`.`empresa` TO `falcon_demo`.`empresa_4`")
+                   Db.Exec("RENAME TABLE `falcon_demo`.`empresa` TO `falcon_demo`.`empresa_fora`")
                    Try
                        Program.Open_Menu(Of Frm_Empresa)(lfrm_Main, "Mnu_Empresa").Close()
                    Finally
-                       Db.Exec("RENAME TABLE `falcon_demo`.`empresa_4` TO `falcon_demo`.`empresa`")
+                       Db.Exec("RENAME TABLE `falcon_demo`.`empresa_fora` TO `falcon_demo`.`empresa`")
                    End Try
                    Assert.Contains(UI.Messages, Function(m) m.StartsWith("Erro: ") AndAlso m.Contains("empresa"))
                    Assert.Equal("admin", Db.Scalar("SELECT `login_usuario` FROM `falcon_demo`.`erro` WHERE `form` = 'Frm_Empresa' AND `sql` = 'SELECT * FROM `empresa`' AND `cod_usuario` = 1 AND DATE(`data`) = CURDATE()"))
@@ -158,65 +158,65 @@ Public Class CompanyErrorParametersTests
                    Dim ldwg As DataGridView = UI.Control(Of DataGridView)(lfrm, "Dwg_Configuracoes")
 
                    Edit(lfrm, "Cms_Action_Tsmi_New_Tsmi_String", Sub(f)
-                                                                    UI.Control(Of TextBox)(f, "Txt_Parameter_Name").Text = "p4_texto"
+                                                                    UI.Control(Of TextBox)(f, "Txt_Parameter_Name").Text = "teste_texto"
                                                                     UI.Control(Of TextBox)(f, "Txt_Value_String").Text = "abc"
                                                                     UI.Control(Of TextBox)(f, "Txt_Default_String").Text = "padrao"
                                                                     UI.Control(Of TextBox)(f, "Txt_Description").Text = "Texto de teste"
                                                                 End Sub)
                    Edit(lfrm, "Cms_Action_Tsmi_New_Tsmi_Integer", Sub(f)
-                                                                     UI.Control(Of TextBox)(f, "Txt_Parameter_Name").Text = "p4_inteiro"
+                                                                     UI.Control(Of TextBox)(f, "Txt_Parameter_Name").Text = "teste_inteiro"
                                                                      UI.Control(Of TextBox)(f, "Txt_Value_Integer").Text = "42"
                                                                  End Sub)
                    Edit(lfrm, "Cms_Action_Tsmi_New_Tsmi_Decimal", Sub(f)
-                                                                     UI.Control(Of TextBox)(f, "Txt_Parameter_Name").Text = "p4_real"
+                                                                     UI.Control(Of TextBox)(f, "Txt_Parameter_Name").Text = "teste_real"
                                                                      UI.Control(Of TextBox)(f, "Txt_Value_Decimal").Text = (3.25).ToString
                                                                  End Sub)
                    Edit(lfrm, "Cms_Action_Tsmi_New_Tsmi_Date", Sub(f)
-                                                                  UI.Control(Of TextBox)(f, "Txt_Parameter_Name").Text = "p4_data"
+                                                                  UI.Control(Of TextBox)(f, "Txt_Parameter_Name").Text = "teste_data"
                                                                   UI.Control(Of DateTimePicker)(f, "Dtp_Value_Date").Value = #1/2/2026 3:04:05 AM#
                                                               End Sub)
                    Edit(lfrm, "Cms_Action_Tsmi_New_Tsmi_Boolean", Sub(f)
-                                                                     UI.Control(Of TextBox)(f, "Txt_Parameter_Name").Text = "p4_logico"
+                                                                     UI.Control(Of TextBox)(f, "Txt_Parameter_Name").Text = "teste_logico"
                                                                      UI.Control(Of RadioButton)(f, "Rbt_Value_True").Checked = True
                                                                  End Sub)
                    Assert.Empty(UI.Messages)
-                   Assert.Equal({"abc", "padrao", "String", "1"}, {Param("p4_texto", "valor"), Param("p4_texto", "valor_padrao"), Param("p4_texto", "tipo"), Param("p4_texto", "acesso").ToString})
-                   Assert.Equal({"42", "Integer"}, {Param("p4_inteiro", "valor"), Param("p4_inteiro", "tipo")})
-                   Assert.Equal({"3.25", "Decimal"}, {Param("p4_real", "valor"), Param("p4_real", "tipo")})
-                   Assert.Equal({"2026-01-02 03:04:05", "Date"}, {Param("p4_data", "valor"), Param("p4_data", "tipo")})
-                   Assert.Equal({"True", "False", "Boolean"}, {Param("p4_logico", "valor"), Param("p4_logico", "valor_padrao"), Param("p4_logico", "tipo")})
-                   Assert.NotNull(Row(ldwg, "p4_logico"))
+                   Assert.Equal({"abc", "padrao", "String", "1"}, {Param("teste_texto", "valor"), Param("teste_texto", "valor_padrao"), Param("teste_texto", "tipo"), Param("teste_texto", "acesso").ToString})
+                   Assert.Equal({"42", "Integer"}, {Param("teste_inteiro", "valor"), Param("teste_inteiro", "tipo")})
+                   Assert.Equal({"3.25", "Decimal"}, {Param("teste_real", "valor"), Param("teste_real", "tipo")})
+                   Assert.Equal({"2026-01-02 03:04:05", "Date"}, {Param("teste_data", "valor"), Param("teste_data", "tipo")})
+                   Assert.Equal({"True", "False", "Boolean"}, {Param("teste_logico", "valor"), Param("teste_logico", "valor_padrao"), Param("teste_logico", "tipo")})
+                   Assert.NotNull(Row(ldwg, "teste_logico"))
 
                    ' A decimal opened and saved unchanged keeps its stored value.
-                   Choose(ldwg, "p4_real")
+                   Choose(ldwg, "teste_real")
                    Edit(lfrm, "Cms_Action_Tsmi_Edit", Sub(f) Return)
-                   Assert.Equal("3.25", Param("p4_real", "valor"))
+                   Assert.Equal("3.25", Param("teste_real", "valor"))
 
                    ' Edit one, then restore its default.
-                   Choose(ldwg, "p4_texto")
+                   Choose(ldwg, "teste_texto")
                    Edit(lfrm, "Cms_Action_Tsmi_Edit", Sub(f)
                                                          Assert.Equal("abc", UI.Control(Of TextBox)(f, "Txt_Value_String").Text)
                                                          UI.Control(Of TextBox)(f, "Txt_Value_String").Text = "novo"
                                                      End Sub)
-                   Assert.Equal("novo", Param("p4_texto", "valor"))
-                   Choose(ldwg, "p4_texto")
+                   Assert.Equal("novo", Param("teste_texto", "valor"))
+                   Choose(ldwg, "teste_texto")
                    Menu(lfrm, "Cms_Action_Tsmi_Default")
-                   Assert.Equal("padrao", Param("p4_texto", "valor"))
-                   Assert.Equal("padrao", Row(ldwg, "p4_texto").Cells("valor").Value)
+                   Assert.Equal("padrao", Param("teste_texto", "valor"))
+                   Assert.Equal("padrao", Row(ldwg, "teste_texto").Cells("valor").Value)
 
                    ' Delete one.
-                   Choose(ldwg, "p4_inteiro")
+                   Choose(ldwg, "teste_inteiro")
                    Menu(lfrm, "Cms_Action_Tsmi_Delete")
-                   Assert.Null(Param("p4_inteiro", "valor"))
-                   Assert.Null(Row(ldwg, "p4_inteiro"))
+                   Assert.Null(Param("teste_inteiro", "valor"))
+                   Assert.Null(Row(ldwg, "teste_inteiro"))
 
                    ' Search by the criterion box, then copy the row found.
-                   UI.Control(Of TextBox)(lfrm, "Txt_Criterion").Text = "p4_logi"
+                   UI.Control(Of TextBox)(lfrm, "Txt_Criterion").Text = "teste_logi"
                    UI.Click(lfrm, "Tsp_Barra_Opcoes_Tsb_Localizar")
-                   Assert.Equal({"p4_logico"}, ldwg.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("nome").Value.ToString).ToArray)
-                   Choose(ldwg, "p4_logico")
+                   Assert.Equal({"teste_logico"}, ldwg.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("nome").Value.ToString).ToArray)
+                   Choose(ldwg, "teste_logico")
                    Menu(lfrm, "Cms_Action_Tsmi_Copy")
-                   Assert.Equal("('p4_logico', 'True')", Clipboard.GetText)
+                   Assert.Equal("('teste_logico', 'True')", Clipboard.GetText)
                    Assert.Empty(UI.Messages)
                End Sub)
     End Sub
@@ -227,30 +227,30 @@ Public Class CompanyErrorParametersTests
                    Dim lfrm As Frm_Settings_Parameters = Program.Open_Menu(Of Frm_Settings_Parameters)(Program.Login(), "Mnu_Settings_Parameters")
                    Dim ldwg As DataGridView = UI.Control(Of DataGridView)(lfrm, "Dwg_Configuracoes")
                    Edit(lfrm, "Cms_Action_Tsmi_New_Tsmi_Integer", Sub(f)
-                                                                     UI.Control(Of TextBox)(f, "Txt_Parameter_Name").Text = "p12_inteiro"
+                                                                     UI.Control(Of TextBox)(f, "Txt_Parameter_Name").Text = "reaberto_inteiro"
                                                                      UI.Control(Of TextBox)(f, "Txt_Value_Integer").Text = "7"
                                                                  End Sub)
-                   Edit(lfrm, "Cms_Action_Tsmi_New_Tsmi_Decimal", Sub(f) UI.Control(Of TextBox)(f, "Txt_Parameter_Name").Text = "p12_real")
+                   Edit(lfrm, "Cms_Action_Tsmi_New_Tsmi_Decimal", Sub(f) UI.Control(Of TextBox)(f, "Txt_Parameter_Name").Text = "reaberto_real")
                    Edit(lfrm, "Cms_Action_Tsmi_New_Tsmi_String", Sub(f)
-                                                                    UI.Control(Of TextBox)(f, "Txt_Parameter_Name").Text = "p12_texto"
+                                                                    UI.Control(Of TextBox)(f, "Txt_Parameter_Name").Text = "reaberto_texto"
                                                                     UI.Control(Of TextBox)(f, "Txt_Value_String").Text = "D'Avila"
                                                                     UI.Control(Of TextBox)(f, "Txt_Default_String").Text = "O'Neil"
                                                                 End Sub)
-                   For Each lpar In {({"p12_inteiro", "Pnl_Value_Integer", "Integer"}), ({"p12_real", "Pnl_Value_Decimal", "Decimal"})}
+                   For Each lpar In {({"reaberto_inteiro", "Pnl_Value_Integer", "Integer"}), ({"reaberto_real", "Pnl_Value_Decimal", "Decimal"})}
                        Choose(ldwg, lpar(0))
                        Edit(lfrm, "Cms_Action_Tsmi_Edit", Sub(f) Assert.True(UI.Control(Of Panel)(f, lpar(1)).Visible, lpar(1)))
                        Assert.Equal(lpar(2), Param(lpar(0), "tipo"))
                    Next
-                   Assert.Equal("7", Param("p12_inteiro", "valor"))
-                   Assert.Equal({"D'Avila", "O'Neil"}, {Param("p12_texto", "valor"), Param("p12_texto", "valor_padrao")})
-                   Assert.Equal("D'Avila", Row(ldwg, "p12_texto").Cells("valor").Value)
+                   Assert.Equal("7", Param("reaberto_inteiro", "valor"))
+                   Assert.Equal({"D'Avila", "O'Neil"}, {Param("reaberto_texto", "valor"), Param("reaberto_texto", "valor_padrao")})
+                   Assert.Equal("D'Avila", Row(ldwg, "reaberto_texto").Cells("valor").Value)
                    Assert.Empty(UI.Messages)
                End Sub)
     End Sub
 
     <Fact>
     Public Sub Deleting_With_No_Parameter_Chosen_Shows_Its_Message()
-        Db.Exec("INSERT INTO `falcon_demo`.`configuracoes` (`nome`, `tipo`, `valor`, `valor_padrao`, `descricao`, `acesso`) VALUES ('', 'String', '', '', 'p4 sem nome', 1)")
+        Db.Exec("INSERT INTO `falcon_demo`.`configuracoes` (`nome`, `tipo`, `valor`, `valor_padrao`, `descricao`, `acesso`) VALUES ('', 'String', '', '', 'teste sem nome', 1)")
         Try
             UI.Run(Sub()
                        Dim lfrm As Frm_Settings_Parameters = Program.Open_Menu(Of Frm_Settings_Parameters)(Program.Login(), "Mnu_Settings_Parameters")
