@@ -1,5 +1,4 @@
 Imports Falcon_Sup
-Imports System.Diagnostics
 ''' <summary>
 ''' Dumps each listed MySQL database through mysqldump into the chosen folder, one file per database
 ''' named database_date_time.sql, and shows each one's progress as an icon row.

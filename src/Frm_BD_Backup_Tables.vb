@@ -1,7 +1,6 @@
 Imports Falcon_Sup.Clas_MySQL
 Imports Falcon_Sup.Clas_Main
 Imports ADODB
-Imports System.Diagnostics
 
 Public Class Frm_BD_Backup_Tables
 
