@@ -250,17 +250,15 @@ Public Class Frm_Sql_Commander
     End Sub
 
     Private Sub Execute_Sql(Comand_Value As String)
-        Dim SQL_Commands_List() As String = Nothing
         Dim Message_Result As String = String.Empty
         Dim Message_Arm() As String = Nothing
 
         Try
-            SQL_Commands_List = Split(Comand_Value, ";")
-
             Set_Log("# " & Format(Now, "dd/MM/yyyy HH:mm:ss"))
 
-            ' Only SQL_Commands_List(0), the text up to the first ';', is sent to the server.
-            Message_Result = Clas_MySQL.FillDataGridView_Result_Message(SQL_Commands_List(0), Me.Dwg_Result)
+            ' The whole text goes to the server, so every statement of a script runs and a ';'
+            ' inside a string literal stays part of its statement.
+            Message_Result = Clas_MySQL.FillDataGridView_Result_Message(Comand_Value, Me.Dwg_Result)
 
             'Verificar se é necessário colocar em uma lista mensagens
             If Message_Result.Contains("[") Then

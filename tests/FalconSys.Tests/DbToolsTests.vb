@@ -218,6 +218,9 @@ Public Class DbToolsTests
                    Run_Sql(lfrm, "UPDATE `cmd_upd` SET `nome` = 'x' WHERE `id` <= 2")
                    Assert.EndsWith(vbCrLf & "2 registro(s) afetado(s).", UI.Control(Of TextBox)(lfrm, "Txt_Log").Text)
                    Assert.Equal(2L, CLng(Db.Scalar("SELECT COUNT(*) FROM `falcon_demo`.`cmd_upd` WHERE `nome` = 'x'")))
+                   ' Every statement of a script runs, and a ';' inside a string stays in its statement.
+                   Run_Sql(lfrm, "UPDATE `cmd_upd` SET `nome` = 'y;z' WHERE `id` = 3; DELETE FROM `cmd_upd` WHERE `id` = 1")
+                   Assert.Equal("x y;z", CStr(Db.Scalar("SELECT GROUP_CONCAT(`nome` ORDER BY `id` SEPARATOR ' ') FROM `falcon_demo`.`cmd_upd`")))
                End Sub)
     End Sub
 
