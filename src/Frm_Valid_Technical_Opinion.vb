@@ -223,6 +223,7 @@ Public Class Frm_Valid_Technical_Opinion
 
     Private Sub Initialize_Analyze()
 
+        ibln_erro_analyze = False
         With Me.Dwg_Tables_Dmv
             For Each row As DataGridViewRow In .Rows
                 ' Rows whose tooltip already equals the pending message are left untouched. All
@@ -560,9 +561,12 @@ Public Class Frm_Valid_Technical_Opinion
 
                 End With
 
+            Else
+                ibln_erro_analyze = True
             End If
 
         Catch ex As Exception
+            ibln_erro_analyze = True
 
         Finally
 
@@ -617,9 +621,12 @@ Public Class Frm_Valid_Technical_Opinion
 
                 End With
 
+            Else
+                ibln_erro_analyze = True
             End If
 
         Catch ex As Exception
+            ibln_erro_analyze = True
 
         End Try
 

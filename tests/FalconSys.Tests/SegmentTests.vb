@@ -218,6 +218,16 @@ Public Class SegmentTests
                    Dim ldwg_View As DataGridView = UI.Control(Of DataGridView)(lfrm_View, "Dwg_ramal_ligacao_laudo_dmv")
                    Assert.True(ldwg_View.Visible)
                    Assert.Equal(5, ldwg_View.RowCount)
+
+                   ' A table the analysis cannot read makes it end with errors, and Process stays off.
+                   Db.Exec("ALTER TABLE `falcon_demo`.`ramal_ligacao_laudo_dmv` CHANGE `id_seq_fatd` `id_seq_fatura` BIGINT NULL")
+                   Try
+                       UI.Click(lfrm, "Tsp_Tools_Bars_Tsb_Analyze")
+                   Finally
+                       Db.Exec("ALTER TABLE `falcon_demo`.`ramal_ligacao_laudo_dmv` CHANGE `id_seq_fatura` `id_seq_fatd` BIGINT NULL")
+                   End Try
+                   Assert.Equal("Análise concluída com erros, verifique!", UI.Messages.Last)
+                   Assert.False(UI.Control(Of ToolStrip)(lfrm, "Tsp_Tools_Bars").Items("Tsp_Tools_Bars_Tsb_Process").Enabled)
                End Sub)
     End Sub
 
